@@ -1,0 +1,4 @@
+Partial Public Class Kumite
+    Inherits Form
+
+End Class
