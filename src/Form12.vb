@@ -1,7 +1,6 @@
 Imports System.IO
 Imports ClosedXML
 Imports ClosedXML.Excel
-Imports System.Windows
 
 Public Class Form12
 

@@ -220,6 +220,30 @@ Partial Public Class Kumite
         End If
     End Sub
 
+    Private Sub DataGridView1_CellFormatting_1(sender As Object, e As DataGridViewCellFormattingEventArgs)
+        Dim dgv = CType(sender, DataGridView)
+        If e.RowIndex >= 0 Then
+            Dim columnName As String = dgv.Columns(e.ColumnIndex).Name
+            If columnName = "TextboxData" OrElse columnName = "PointageData" OrElse columnName = "PenaliteData" OrElse columnName = "colText11" Then
+                e.CellStyle.Font = New Font(dgv.Font, FontStyle.Underline)
+                e.CellStyle.ForeColor = Color.Green
+            End If
+        End If
+    End Sub
+
+    Private Function GetDataTableFromDataGridView(dgv As DataGridView) As DataTable
+        Dim dt As New DataTable()
+        For Each col As DataGridViewColumn In dgv.Columns
+            dt.Columns.Add(col.Name)
+        Next
+        For Each row As DataGridViewRow In dgv.Rows
+            If Not row.IsNewRow Then
+                dt.Rows.Add(row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).ToArray())
+            End If
+        Next
+        Return dt
+    End Function
+
     Private Sub Button128_Click(sender As Object, e As EventArgs) Handles Button128.Click
         ' Vérifie si la DataGridView contient des données
         If DataGridView2.Rows.Count = 0 Then

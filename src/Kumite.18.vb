@@ -58,4 +58,38 @@ Partial Public Class Kumite
     End Sub
 
 
+    ''' <summary>
+    ''' Puts a finished flag-kata bout at the top of DataGridView2, newest first, and sends the same
+    ''' eight values to the connected client as a "KATA|" record.
+    ''' </summary>
+    Public Async Sub AjouterLigneKata(ByVal tatamiText As String, ByVal nom1Text As String, ByVal drapeaux1Text As String, ByVal info1Text As String, ByVal nom2Text As String, ByVal drapeaux2Text As String, ByVal info2Text As String, ByVal categorieText As String)
+        Dim valeurs As String() = {tatamiText, nom1Text, drapeaux1Text, info1Text, nom2Text, drapeaux2Text, info2Text, categorieText}
+        DataGridView2.Rows.Insert(0, New Object() {"Supprimer"}.Concat(valeurs).ToArray())
+        If clientSocket IsNot Nothing AndAlso clientSocket.Connected Then
+            Await System.Threading.Tasks.Task.Delay(100)
+            Await EnvoyerMessage("KATA" + "|" + String.Join("|", valeurs))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts a finished points-kata bout at the top of DataGridView3, newest first, and sends the same
+    ''' twelve values to the connected client as a "KATA2|" record.
+    ''' </summary>
+    Public Async Sub AjouterLigneKata2(ByVal tatamiText As String, ByVal nom1Text As String, ByVal partie1Text As String, ByVal partie2Text As String, ByVal total1Text As String, ByVal info1Text As String, ByVal nom2Text As String, ByVal partie1bText As String, ByVal partie2bText As String, ByVal total2Text As String, ByVal info2Text As String, ByVal categorieText As String)
+        Dim valeurs As String() = {tatamiText, nom1Text, partie1Text, partie2Text, total1Text, info1Text, nom2Text, partie1bText, partie2bText, total2Text, info2Text, categorieText}
+        DataGridView3.Rows.Insert(0, New Object() {"Supprimer"}.Concat(valeurs).ToArray())
+        If clientSocket IsNot Nothing AndAlso clientSocket.Connected Then
+            Await System.Threading.Tasks.Task.Delay(100)
+            Await EnvoyerMessage("KATA2" + "|" + String.Join("|", valeurs))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sends one record as a line of UTF-8 text, as the receiving console reads one command per line.
+    ''' </summary>
+    Private Async Function EnvoyerMessage(message As String) As Task
+        Dim donnees As Byte() = Encoding.UTF8.GetBytes(message & vbLf)
+        Await clientSocket.GetStream().WriteAsync(donnees, 0, donnees.Length)
+    End Function
+
 End Class

@@ -30,7 +30,7 @@ Partial Public Class Kumite
     Dim table As New DataTable("Table")
     Dim player2 As New SoundPlayer(Path.Combine(Application.StartupPath, "REP\alarme 2.wav"))
     Dim EndSoundPlayer As New SoundPlayer(Path.Combine(Application.StartupPath, "REP\beep2.wav"))
-    Private WithEvents frm2 As Form8
+    Private frm2 As Form2
     Dim flashing As Boolean = False
     Dim flashing_inter As Boolean = False
     Dim running As Boolean = False

@@ -550,6 +550,7 @@ Partial Public Class Kumite
         Label28.Text = tempsRestant.ToString("\ \ f")
     End Sub
 
+    Private _Form1Ref As Form8
     Public Property Form1Ref As Form8
         Get
             Return _Form1Ref

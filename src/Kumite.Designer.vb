@@ -63,4 +63,7 @@ Partial Class Kumite
     Friend WithEvents Label44 As Label
     Friend WithEvents NumericUpDown5 As NumericUpDown
     Friend WithEvents NumericUpDown6 As NumericUpDown
+
+    Private Sub InitializeComponent()
+    End Sub
 End Class

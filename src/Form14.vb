@@ -1,0 +1,3 @@
+Public Class Form14
+    Inherits Form
+End Class

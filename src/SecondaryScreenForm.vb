@@ -1,0 +1,5 @@
+Public Class SecondaryScreenForm
+    Inherits Form
+    Public Sub DemarrerChrono()
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class UC_Form12
+    Inherits UserControl
+End Class
