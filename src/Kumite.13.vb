@@ -432,7 +432,25 @@ Partial Public Class Kumite
         OpenForm11(13)
     End Sub
 
-    Private Sub Button71_Click(sender As Object, e As EventArgs)
+    Private Sub Button47_Click(sender As Object, e As EventArgs) Handles Button47.Click
+        ' Remet à zéro les notes rouges des sept juges.
+        For j As Integer = 1 To 7
+            For Each nud In ObtenirNumericUpDownsPourReset("juge" & j, "rouge")
+                nud.Value = 0
+            Next
+        Next
+    End Sub
+
+    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
+        ' Remet à zéro les notes bleues des sept juges.
+        For j As Integer = 1 To 7
+            For Each nud In ObtenirNumericUpDownsPourReset("juge" & j, "bleu")
+                nud.Value = 0
+            Next
+        Next
+    End Sub
+
+    Private Sub Button71_Click(sender As Object, e As EventArgs) Handles Button71.Click
         OpenForm11(14)
     End Sub
 

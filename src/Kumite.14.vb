@@ -42,7 +42,7 @@ Partial Public Class Kumite
 
 
 
-    Private Sub TextBox13_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox13_TextChanged(sender As Object, e As EventArgs) Handles TextBox13.TextChanged
         For Each f In Kata1Forms
             f.UpdateLabel6(TextBox13.Text)
         Next
@@ -52,7 +52,7 @@ Partial Public Class Kumite
 
     End Sub
 
-    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs) Handles TextBox12.TextChanged
         For Each f In Kata1Forms
             f.UpdateLabel5(TextBox12.Text)
         Next
@@ -63,7 +63,7 @@ Partial Public Class Kumite
     End Sub
 
 
-    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged
         For Each f In Kata1Forms
             f.UpdateLabel4(TextBox7.Text)
         Next
@@ -116,6 +116,26 @@ Partial Public Class Kumite
         End If
         Sync2ImageToForm10b()
         SyncImageToForm4b()
+    End Sub
+
+    Private Sub Button112_Click(sender As Object, e As EventArgs) Handles Button112.Click
+        Dim saveDialog As New SaveFileDialog()
+        If saveDialog.ShowDialog() = DialogResult.OK Then
+            PictureBox2.Image.Save(saveDialog.FileName)
+        End If
+    End Sub
+
+    Private Sub Button116_Click(sender As Object, e As EventArgs) Handles Button116.Click
+        PictureBox7.Image = Image.FromFile("REP/placeholder.png")
+        Sync2ImageToForm10b()
+        SyncImageToForm4b()
+    End Sub
+
+    Private Sub Button117_Click(sender As Object, e As EventArgs) Handles Button117.Click
+        Dim saveDialog As New SaveFileDialog()
+        If saveDialog.ShowDialog() = DialogResult.OK Then
+            PictureBox7.Image.Save(saveDialog.FileName)
+        End If
     End Sub
 
     Private Sub Label150_Click(sender As Object, e As EventArgs) Handles Label150.Click

@@ -244,6 +244,60 @@ Partial Public Class Kumite
         Return dt
     End Function
 
+    Private Sub Button126_Click(sender As Object, e As EventArgs) Handles Button126.Click
+        If DataGridView1.Rows.Count = 0 Then
+            MessageBox.Show("Aucune donnée à sauvegarder.", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End If
+        Using sfd As New SaveFileDialog()
+            sfd.Filter = "Fichier Excel (*.xlsx)|*.xlsx|Fichier CSV (*.csv)|*.csv"
+            sfd.Title = "Sauvegarder les données"
+            If sfd.ShowDialog() = DialogResult.OK Then
+                Dim ext As String = System.IO.Path.GetExtension(sfd.FileName).ToLower()
+                If ext = ".csv" Then
+                    SauvegarderEnCSV(sfd.FileName)
+                ElseIf ext = ".xlsx" Then
+                    ExportToExcel(sfd.FileName)
+                Else
+                    MessageBox.Show("Extension non prise en charge.")
+                End If
+            End If
+        End Using
+    End Sub
+
+    Private Sub Button127_Click(sender As Object, e As EventArgs) Handles Button127.Click
+        Using ofd As New OpenFileDialog()
+            ofd.Filter = "Fichier Excel (*.xlsx)|*.xlsx|Fichier CSV (*.csv)|*.csv"
+            ofd.Title = "Charger un fichier"
+            If ofd.ShowDialog() = DialogResult.OK Then
+                Dim ext As String = System.IO.Path.GetExtension(ofd.FileName).ToLower()
+                If ext = ".csv" Then
+                    ChargerDepuisCSV(ofd.FileName)
+                ElseIf ext = ".xlsx" Then
+                    ChargerDepuisExcel(ofd.FileName)
+                Else
+                    MessageBox.Show("Extension non prise en charge.")
+                End If
+            End If
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Writes DataGridView1 in the format ChargerDepuisCSV reads: a header line, then one line a
+    ''' row, values separated by ';'.
+    ''' </summary>
+    Private Sub SauvegarderEnCSV(cheminFichier As String)
+        Using writer As New StreamWriter(cheminFichier)
+            writer.WriteLine(String.Join(";", DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText)))
+            For Each row As DataGridViewRow In DataGridView1.Rows
+                If Not row.IsNewRow Then
+                    writer.WriteLine(String.Join(";", row.Cells.Cast(Of DataGridViewCell)().Select(Function(cell) Convert.ToString(cell.Value))))
+                End If
+            Next
+        End Using
+        MessageBox.Show("Données sauvegardées en CSV.")
+    End Sub
+
     Private Sub Button128_Click(sender As Object, e As EventArgs) Handles Button128.Click
         ' Vérifie si la DataGridView contient des données
         If DataGridView2.Rows.Count = 0 Then

@@ -359,6 +359,19 @@ Partial Public Class Kumite
         End If
     End Sub
 
+    Private Sub Button138_Click(sender As Object, e As EventArgs) Handles Button138.Click
+        ' Connects clientSocket to the other console typed in TextBox23 (IPv4) and TextBox24 (port),
+        ' so that AjouterLigneKumite/Kata/Kata2 send each recorded bout there.
+        Try
+            If clientSocket IsNot Nothing Then clientSocket.Close()
+            clientSocket = New Net.Sockets.TcpClient()
+            clientSocket.Connect(TextBox23.Text.Trim(), Integer.Parse(TextBox24.Text.Trim()))
+            MessageBox.Show("Connecté à " & TextBox23.Text.Trim() & ":" & TextBox24.Text.Trim())
+        Catch ex As Exception
+            MessageBox.Show("Erreur de connexion : " & ex.Message)
+        End Try
+    End Sub
+
     Private Sub Label51_Click(sender As Object, e As EventArgs)
 
     End Sub
@@ -449,7 +462,7 @@ Partial Public Class Kumite
 
 
     ' Méthode pour afficher ou cacher tous les Labels3 de tous les Tatami_forms
-    Private Sub Button140_Click(sender As Object, e As EventArgs)
+    Private Sub Button140_Click(sender As Object, e As EventArgs) Handles Button140.Click
         For Each tatamiForm In TatamiForms
             ' Each form's label is flipped on its own, so forms that were out of step stay out of
             ' step.

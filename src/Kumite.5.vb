@@ -34,8 +34,11 @@ Partial Public Class Kumite
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
-
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' Le pendant bleu de Button40 : seuls les trois noms sont effacés.
+        TextBox13.Text = ""
+        TextBox12.Text = ""
+        TextBox7.Text = ""
     End Sub
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
         ' The counter never goes below 1 through this button. Non-numeric text reads as 0 through
@@ -603,53 +606,21 @@ Partial Public Class Kumite
         Me.Enabled = Not Me.Enabled
 
     End Sub
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
-        Try
-
-        Catch ex As Exception
-        End Try
-        ' Each call flips Me.Enabled, so every cell click alternates the form between enabled and
-        ' disabled.
-        handleEnablance()
-
-        If Val(PointageRouge.Text) > 0 Then
-
-            ' The three checks run in sequence, and each re-reads PointageRouge after the previous
-            ' deduction. Ippon removes 3 points and one from Label13, Waza-ari 2 and one from
-            ' Label15, Yuko 1 and one from Label17.
-            If Val(TextBox8.Text = "Ippon 3") Then
-
-                Label13.Text = Val(Label13.Text) - 1
-                PointageRouge.Text = Val(PointageRouge.Text) - 3
-
-            Else
-
-            End If
-        End If
-        If Val(PointageRouge.Text) > 0 Then
-
-            If Val(TextBox8.Text = "Waza-ari 2") Then
-
-                Label15.Text = Val(Label15.Text) - 1
-                PointageRouge.Text = Val(PointageRouge.Text) - 2
-
-            Else
-
-            End If
-        End If
-        If Val(PointageRouge.Text) > 0 Then
-
-            If Val(TextBox8.Text = "Yuko 1") Then
-
-                Label17.Text = Val(Label17.Text) - 1
-                PointageRouge.Text = Val(PointageRouge.Text) - 1
-
-            Else
-
-            End If
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+        ' Suppressions
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
+            DataGridView1.Rows.RemoveAt(e.RowIndex)
         End If
     End Sub
 
+    Private Sub DataGridView1_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged
+        If DataGridView1.IsCurrentCellDirty Then
+            DataGridView1.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
+    End Sub
 
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         ' This button toggles the tatami displays: if any are open, all are closed and the list is

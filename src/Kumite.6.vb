@@ -108,7 +108,35 @@ Partial Public Class Kumite
     Private Sub Label8_Click(sender As Object, e As EventArgs)
 
     End Sub
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button121_Click(sender As Object, e As EventArgs) Handles Button121.Click
+        ' Fait clignoter le temps sur les écrans kata.
+        For Each frm10 As Form10 In Kata1Forms
+            frm10.StartFlashing()
+        Next
+    End Sub
+
+    Private Sub Button122_Click(sender As Object, e As EventArgs) Handles Button122.Click
+        ' Arrête le clignotement et réaffiche le temps.
+        For Each frm10 As Form10 In Kata1Forms
+            frm10.TimerFlash10.Stop()
+            frm10.UpdateLabel22visible(Button122.Enabled)
+        Next
+    End Sub
+
+    Private Sub Button125_Click(sender As Object, e As EventArgs) Handles Button125.Click
+        ' Commande à distance "click_button125" : ouvre ou ferme les écrans du minuteur.
+        ButtonOpenForm8.PerformClick()
+    End Sub
+
+    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim afficher As Boolean = (Button2.Text = "Afficher pointage")
+        Button2.Text = If(afficher, "Enlever pointage", "Afficher pointage")
+        Button2.BackColor = If(afficher, Color.Gray, Color.Green)
+        For Each frm10 As Form10 In Kata1Forms
+            If afficher Then frm10.Pointagevisible(Button2.Enabled) Else frm10.Pointageinvisible(Button2.Enabled)
+            frm10.MiseAJourCouleur()
+        Next
+        CalculerResultat()
     End Sub
     Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown1.ValueChanged
     End Sub

@@ -304,8 +304,10 @@ Partial Public Class Kumite
 
     End Sub
 
-    Private Sub Button75_Click(sender As Object, e As EventArgs)
-
+    Private Sub Button75_Click(sender As Object, e As EventArgs) Handles Button75.Click
+        PictureBox2.Image = Image.FromFile("REP/placeholder.png")
+        Sync2ImageToForm10r()
+        SyncImageToForm3r()
     End Sub
 
     ''' <summary>
@@ -413,7 +415,7 @@ Partial Public Class Kumite
     ''' Toggle for the Form2 score windows. The refresh below runs after either branch; after a
     ''' close only the Form3/Form4 loops and sync calls still have windows to reach.
     ''' </summary>
-    Private Sub Button72_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button72_Click_1(sender As Object, e As EventArgs) Handles Button72.Click
         If form2Instances.Count = 0 Then
             ShowForm2OnSecondaryScreens()
             ' Fonction qui ouvre un formulaire Form2 par écran
@@ -550,7 +552,7 @@ Partial Public Class Kumite
     ''' Each tick takes correction milliseconds off the remaining time, e.g. correction = 100 means
     ''' ten ticks make one second.
     ''' </summary>
-    Private Sub timerMain_Tick(sender As Object, e As EventArgs)
+    Private Sub timerMain_Tick(sender As Object, e As EventArgs) Handles timerMain.Tick
         ' On enlève le temps de la correction pour rester synchro le tempsRestant avec le TimerMain
         tempsRestant = tempsRestant.Subtract(TimeSpan.FromMilliseconds(correction))
 

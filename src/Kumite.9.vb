@@ -9,7 +9,7 @@ Partial Public Class Kumite
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Timer11_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer11_Tick(sender As Object, e As EventArgs) Handles Timer11.Tick
 
         ' Static keeps the state between ticks; the winner's score is shown on one tick and hidden
         ' on the next, while the other score stays visible.
@@ -58,7 +58,7 @@ Partial Public Class Kumite
         Next
     End Sub
 
-    Private Sub Timer13_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer13_Tick(sender As Object, e As EventArgs) Handles Timer13.Tick
         ' Val returns 0 for empty or non-numeric text, so blank score labels also count as 0-0 and
         ' blink.
         If Val(Label27.Text) = 0 And Val(Label28.Text) = 0 Then
@@ -200,7 +200,7 @@ Partial Public Class Kumite
     ''' The red name goes both to the winner windows and to every Kata1Forms window; these targets
     ''' must stay in step with TextBox15 and TextBox14.
     ''' </summary>
-    Private Sub TextBox16_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox16_TextChanged(sender As Object, e As EventArgs) Handles TextBox16.TextChanged
         ' Mettre à jour le formulaire GagnantRouge
         For Each form In GagnantRougeForms
             form.UpdateTB16(TextBox16.Text)
@@ -212,7 +212,7 @@ Partial Public Class Kumite
 
     End Sub
 
-    Private Sub TextBox15_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox15_TextChanged(sender As Object, e As EventArgs) Handles TextBox15.TextChanged
         For Each form In GagnantRougeForms
             form.UpdateTB15(TextBox15.Text)
         Next
@@ -221,7 +221,7 @@ Partial Public Class Kumite
         Next
     End Sub
 
-    Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs) Handles TextBox14.TextChanged
         ' Mettre à jour le formulaire GagnantRouge
         For Each form In GagnantRougeForms
             form.UpdateTB14(TextBox14.Text)
