@@ -2,7 +2,7 @@ Imports System.Globalization
 Partial Public Class Form10
     Inherits System.Windows.Forms.Form
 
-    Private lblAffichage10 As Label
+    Private lblAffichage10 As New Label
 
     Public Property ValeurInitiale As String
     Public Property ValeurInitiale1 As String
@@ -47,7 +47,7 @@ Partial Public Class Form10
         ' hidden.
         Label23.ForeColor = Color.White
     End Sub
-    Private Sub Form10_Load(sender As Object, e As EventArgs)
+    Private Sub Form10_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Initialiser le Label avec les paramètres nécessaires
         lblAffichage10.AutoSize = True
@@ -76,43 +76,46 @@ Partial Public Class Form10
         Kumite.MiseAJourCouleurEtCalcul()
 
         ' Mettre à jour les Labels avec les valeurs des propriétés
-        Label39.Text = ValeurInitiale8
-        Label40.Text = ValeurInitiale16
-        Label24.Text = ValeurInitiale4
-        Label25.Text = ValeurInitiale5
-        Label26.Text = ValeurInitiale6
-        Label27.Text = ValeurInitiale7
-        Label18.Text = ValeurInitiale1
-        Label19.Text = ValeurInitiale2
-        Label21.Text = ValeurInitiale3
-        ' Values 9 to 15 go into Label37 down to Label31 in reverse order.
-        Label31.Text = ValeurInitiale15
-        Label32.Text = ValeurInitiale14
-        Label33.Text = ValeurInitiale13
-        Label34.Text = ValeurInitiale12
-        Label35.Text = ValeurInitiale11
-        Label36.Text = ValeurInitiale10
-        Label37.Text = ValeurInitiale9
+        ' Button104 ouvre la fenêtre sans ValeurInitiale* : les notes gardent alors leur "0" de départ.
+        If ValeurInitiale1 IsNot Nothing Then
+            Label39.Text = ValeurInitiale8
+            Label40.Text = ValeurInitiale16
+            Label24.Text = ValeurInitiale4
+            Label25.Text = ValeurInitiale5
+            Label26.Text = ValeurInitiale6
+            Label27.Text = ValeurInitiale7
+            Label18.Text = ValeurInitiale1
+            Label19.Text = ValeurInitiale2
+            Label21.Text = ValeurInitiale3
+            ' Values 9 to 15 go into Label37 down to Label31 in reverse order.
+            Label31.Text = ValeurInitiale15
+            Label32.Text = ValeurInitiale14
+            Label33.Text = ValeurInitiale13
+            Label34.Text = ValeurInitiale12
+            Label35.Text = ValeurInitiale11
+            Label36.Text = ValeurInitiale10
+            Label37.Text = ValeurInitiale9
 
 
-        Label59.Text = ValeurInitiale17
-        Label58.Text = ValeurInitiale18
-        Label57.Text = ValeurInitiale19
-        Label56.Text = ValeurInitiale20
-        Label55.Text = ValeurInitiale21
-        Label54.Text = ValeurInitiale22
-        Label53.Text = ValeurInitiale23
-        Label42.Text = ValeurInitiale24
-        Label50.Text = ValeurInitiale25
-        Label49.Text = ValeurInitiale26
-        Label48.Text = ValeurInitiale27
-        Label47.Text = ValeurInitiale28
-        Label46.Text = ValeurInitiale29
-        Label45.Text = ValeurInitiale30
-        Label44.Text = ValeurInitiale31
-        Label41.Text = ValeurInitiale32
-        Label9.Text = ValeurInitiale40
-        Label67.Text = ValeurInitiale41
+            Label59.Text = ValeurInitiale17
+            Label58.Text = ValeurInitiale18
+            Label57.Text = ValeurInitiale19
+            Label56.Text = ValeurInitiale20
+            Label55.Text = ValeurInitiale21
+            Label54.Text = ValeurInitiale22
+            Label53.Text = ValeurInitiale23
+            Label42.Text = ValeurInitiale24
+            Label50.Text = ValeurInitiale25
+            Label49.Text = ValeurInitiale26
+            Label48.Text = ValeurInitiale27
+            Label47.Text = ValeurInitiale28
+            Label46.Text = ValeurInitiale29
+            Label45.Text = ValeurInitiale30
+            Label44.Text = ValeurInitiale31
+            Label41.Text = ValeurInitiale32
+            Label9.Text = ValeurInitiale40
+            Label67.Text = ValeurInitiale41
+        End If
 
         ' The texts above are still set on these hidden controls, so showing them later displays
         ' the values passed in.
@@ -221,7 +224,7 @@ Partial Public Class Form10
             End If
         End If
     End Sub
-    Private Sub Form10_Shown(sender As Object, e As EventArgs)
+    Private Sub Form10_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         ' Runs once the form is on screen, so the split and the centring use the client size at
         ' that moment.
         RedimensionnerPanels()

@@ -1,3 +1,4 @@
+Imports System.Globalization
 Imports System.Threading
 
 <Assembly: Apartment(ApartmentState.STA)>
@@ -5,13 +6,50 @@ Imports System.Threading
 
 ''' <summary>
 ''' Starts the console as MyApplication does: the default Kumite instance is the main window, shown
-''' once for the whole run on the test thread.
+''' once for the whole run on the test thread, in the French culture the program is written for.
 ''' </summary>
 Public Module Programme
     Public Function Console() As Kumite
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("fr-FR")
         Dim fenetre As Kumite = test.My.MyProject.Forms.Kumite
         If Not fenetre.Visible Then fenetre.Show()
         Application.DoEvents()
         Return fenetre
+    End Function
+
+    ''' <summary>Runs the message loop until the condition holds or the time is out.</summary>
+    Public Function Attendre(condition As Func(Of Boolean), Optional millisecondes As Integer = 5000) As Boolean
+        Dim chrono = Stopwatch.StartNew()
+        While Not condition()
+            If chrono.ElapsedMilliseconds > millisecondes Then Return False
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Runs an action that may open modal dialogs (message boxes, file dialogs), closes each one as
+    ''' it opens and returns their captions.
+    ''' </summary>
+    Public Function AvecDialogues(action As Action) As List(Of String)
+        Dim titres As New List(Of String)
+        Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler minuterie.Tick, Sub()
+                                       For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If f.Modal Then
+                                               titres.Add(f.Text)
+                                               f.Close()
+                                           End If
+                                       Next
+                                   End Sub
+        minuterie.Start()
+        Try
+            action()
+        Finally
+            minuterie.Stop()
+            minuterie.Dispose()
+        End Try
+        Return titres
     End Function
 End Module
