@@ -522,6 +522,10 @@ Partial Public Class Kumite
         ' Both grids are snapshotted on every tick. The fields always hold the latest extraction.
         LastExportedDataGrid1 = ExtraireDataGridView(DataGridView1)
         LastExportedDataGrid2 = ExtraireDataGridView(DataGridView2)
+        ' The lists' grids are taken from their open windows, for the getdata keys of Form12/13/14.
+        LastExportedDataGridForm12 = Application.OpenForms.OfType(Of Form12)().Select(Function(f) ExtraireDataGridView(f.DataGridView1)).FirstOrDefault()
+        LastExportedDataGridForm13 = Application.OpenForms.OfType(Of Form13)().Select(Function(f) ExtraireDataGridView(f.DataGridView1)).FirstOrDefault()
+        LastExportedDataGridForm14 = Application.OpenForms.OfType(Of Form14)().Select(Function(f) ExtraireDataGridView(f.DataGridView1)).FirstOrDefault()
     End Sub
 
     Private Sub TabPage19_Click(sender As Object, e As EventArgs) Handles TabPage19.Click
