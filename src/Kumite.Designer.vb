@@ -795,24 +795,24 @@ Partial Class Kumite
         Me.TabControl4.Location = New System.Drawing.Point(6, 6)
         Me.TabControl4.Name = "TabControl4"
         Me.TabControl4.Size = New System.Drawing.Size(492, 100)
-        Me.InformationR.Controls.Add(Me.Label1)
+        Me.InformationR.Controls.Add(Me.Label36)
         Me.InformationR.Controls.Add(Me.NomRouge)
-        Me.InformationR.Controls.Add(Me.Label3)
+        Me.InformationR.Controls.Add(Me.Label37)
         Me.InformationR.Controls.Add(Me.EquipeRouge)
         Me.InformationR.Name = "InformationR"
         Me.InformationR.Text = "Rouge"
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(8, 12)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Nom"
+        Me.Label36.AutoSize = True
+        Me.Label36.Location = New System.Drawing.Point(8, 12)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Text = "Nom"
         Me.NomRouge.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular)
         Me.NomRouge.Location = New System.Drawing.Point(70, 8)
         Me.NomRouge.Name = "NomRouge"
         Me.NomRouge.Size = New System.Drawing.Size(404, 26)
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(8, 42)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Équipe"
+        Me.Label37.AutoSize = True
+        Me.Label37.Location = New System.Drawing.Point(8, 42)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Text = "Équipe"
         Me.EquipeRouge.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular)
         Me.EquipeRouge.Location = New System.Drawing.Point(70, 38)
         Me.EquipeRouge.Name = "EquipeRouge"
@@ -3722,6 +3722,10 @@ Partial Class Kumite
         Me.TabPage8.Controls.Add(Me.NumericUpDown76)
         Me.TabPage8.Controls.Add(Me.CheckBox16)
         Me.TabPage8.Controls.Add(Me.Button140)
+        Me.TabPage8.Controls.Add(Me.Label32)
+        Me.TabPage8.Controls.Add(Me.Label1)
+        Me.TabPage8.Controls.Add(Me.Label3)
+        Me.TabPage8.Controls.Add(Me.Label4)
         Me.TabPage8.AutoScroll = True
         Me.TabPage8.Name = "TabPage8"
         Me.TabPage8.Text = "Réseau / paramètres"
@@ -3787,6 +3791,22 @@ Partial Class Kumite
         Me.Button140.Name = "Button140"
         Me.Button140.Size = New System.Drawing.Size(220, 32)
         Me.Button140.Text = "Afficher / masquer l’heure"
+        Me.Label32.AutoSize = True
+        Me.Label32.Location = New System.Drawing.Point(8, 424)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Text = "Télécommande Bluetooth — chrono, rouge, bleu :"
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(330, 424)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "00:00"
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(400, 424)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "0"
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(440, 424)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "0"
         Me.Panel2.Controls.Add(Me.Panel3)
         Me.Panel2.Controls.Add(Me.Button11)
         Me.Panel2.Controls.Add(Me.TabControl3)
@@ -3886,9 +3906,6 @@ Partial Class Kumite
         Me.Panel4.Controls.Add(Me.NumericUpDown2)
         Me.Panel4.Controls.Add(Me.Label31)
         Me.Panel4.Controls.Add(Me.Button85)
-        Me.Panel4.Controls.Add(Me.Label36)
-        Me.Panel4.Controls.Add(Me.Label37)
-        Me.Panel4.Controls.Add(Me.Label4)
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel4.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel4.Name = "Panel4"
@@ -3952,9 +3969,6 @@ Partial Class Kumite
         Me.Label9.Location = New System.Drawing.Point(578, 72)
         Me.Label9.Name = "Label9"
         Me.Label9.Text = "s"
-        Me.Label32.AutoSize = True
-        Me.Label32.Location = New System.Drawing.Point(610, 72)
-        Me.Label32.Name = "Label32"
         Me.Label40.AutoSize = True
         Me.Label40.Location = New System.Drawing.Point(905, 18)
         Me.Label40.Name = "Label40"
@@ -3993,17 +4007,6 @@ Partial Class Kumite
         Me.Button85.Size = New System.Drawing.Size(110, 34)
         Me.Button85.Text = "Activé"
         Me.Button85.UseVisualStyleBackColor = False
-        Me.Label36.AutoSize = True
-        Me.Label36.Location = New System.Drawing.Point(1180, 10)
-        Me.Label36.Name = "Label36"
-        Me.Label37.AutoSize = True
-        Me.Label37.Location = New System.Drawing.Point(1180, 30)
-        Me.Label37.Name = "Label37"
-        Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(1180, 90)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Text = "0"
-        Me.Label4.Visible = False
         Me.Column1.HeaderText = "Supprimer"
         Me.Column1.Name = "Supprimer"
         Me.Column1.Text = "Supprimer"

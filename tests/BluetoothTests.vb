@@ -40,7 +40,10 @@ Public Class BluetoothTests
 
     <Test>
     Public Sub AvecAppareilHC05LePremierPortQuiSOuvre()
-        Dim bthportExistait As Boolean = Registry.LocalMachine.OpenSubKey(Bthport) IsNot Nothing
+        ' The first key of the path that is missing now is the one to delete afterwards.
+        Dim parties = Appareil.Split("\"c)
+        Dim aEffacer = Enumerable.Range(1, parties.Length).Select(Function(n) String.Join("\", parties.Take(n))) _
+            .FirstOrDefault(Function(c) Registry.LocalMachine.OpenSubKey(c) Is Nothing)
         Using cle = Registry.LocalMachine.CreateSubKey(Appareil)
             cle.SetValue("Name", "HC-05")
         End Using
@@ -48,7 +51,7 @@ Public Class BluetoothTests
         Try
             port = k.TrouverPortBluetooth("HC-05")
         Finally
-            Registry.LocalMachine.DeleteSubKeyTree(If(bthportExistait, Appareil, Bthport))
+            Registry.LocalMachine.DeleteSubKeyTree(If(aEffacer, Appareil))
         End Try
         ' Any listed port that opens is taken, whatever is behind it: here /dev/ttyS0, or the
         ' socat link when ptyshim is preloaded (Mono lists the newest /dev entries first).
@@ -63,11 +66,14 @@ Public Class BluetoothTests
         ' Two linked pseudo-terminals: Mono lists both, the WMI replacement names the rfcomm one a
         ' Bluetooth link, the other a Communications Port, which the list leaves out.
         Dim liens = {"/dev/ttyUSB-rfcomm7", "/dev/ttyUSB8"}
+        Dim ongletAvant = k.TabControl1.SelectedTab
         Dim socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={liens(0)} pty,raw,echo=0,link={liens(1)}") With {.UseShellExecute = False})
         Try
             Attendre(Function() liens.All(Function(l) File.Exists(l)))
+            k.TabControl1.SelectedTab = k.TabPage8
             k.Button139.PerformClick()
         Finally
+            k.TabControl1.SelectedTab = ongletAvant
             socat.Kill()
             socat.WaitForExit()
             For Each lien In liens
