@@ -54,7 +54,7 @@ Public Class BluetoothTests
             Registry.LocalMachine.DeleteSubKeyTree(If(aEffacer, Appareil))
         End Try
         ' Any listed port that opens is taken, whatever is behind it: here /dev/ttyS0, or the
-        ' socat link when ptyshim is preloaded (Mono lists the newest /dev entries first).
+        ' socat link if Mono could open it (Mono lists the newest /dev entries first).
         Assert.That(SerialPort.GetPortNames(), Has.Member(port))
         Using essai As New SerialPort(port)
             Assert.DoesNotThrow(Sub() essai.Open())
