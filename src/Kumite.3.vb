@@ -62,7 +62,7 @@ Partial Public Class Kumite
             Case "kumite-button10" : Button10.PerformClick()
             Case "kumite-button9" : Button9.PerformClick()
             Case "kumite-button8" : Button8.PerformClick()
-            Case "kumite-button48" : Button48.PerformClick()
+            Case "kumite-button48" : Button39.PerformClick()
             Case "kumite-button38" : Button38.PerformClick()
             Case "kumite-button37" : Button37.PerformClick()
             Case "kumite-checkbox1-1" : CheckBox1.Checked = True

@@ -24,10 +24,12 @@ Public Class ReseauTests
         k.TabControl1.SelectedTab = k.TabPage1
         k.Button32.PerformClick()
         Dim avant = Val(k.PointageRouge.Text)
-        Using Envoyer("kumite-button5", "kumite-checkbox1-1", "note-1-rouge-athletique-8.5")
+        k.Button10.PerformClick()
+        Using Envoyer("kumite-button5", "kumite-checkbox1-1", "kumite-button48", "note-1-rouge-athletique-8.5")
             Assert.IsTrue(Attendre(Function() k.NumericUpDown20.Value = 8.5D))
         End Using
         Assert.AreEqual(avant + 3, Val(k.PointageRouge.Text))
+        Assert.AreEqual("0", k.PointageBleu.Text, "kumite-button48 retire l'ippon bleu")
         Assert.IsTrue(k.CheckBox1.Checked)
         k.TabControl1.SelectedTab = k.TabPage13
         k.TabControl7.SelectedTab = k.TabPage14
