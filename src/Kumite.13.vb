@@ -729,13 +729,12 @@ Partial Public Class Kumite
     End Sub
 
     Public Sub MiseAJourCouleurEtCalcul()
-        ' Both the recoloring and CalculerResultat are skipped while Form10 is Nothing or
-        ' disposed, so changes that reach only this method recompute nothing in that state.
+        ' The recoloring is skipped while Form10 is Nothing or disposed (an Is Nothing test does not
+        ' create the default instance); the totals are recomputed in every case.
         If Form10 IsNot Nothing AndAlso Not Form10.IsDisposed Then
             Form10.MiseAJourCouleur()
-            CalculerResultat()
-
         End If
+        CalculerResultat()
     End Sub
 
     Private Sub Button74_Click_1(sender As Object, e As EventArgs) Handles Button74.Click

@@ -191,6 +191,7 @@ Partial Public Class Kumite
                 Label146.Text = "0"
                 Label147.Text = "0"
         End Select
+        If msger.StartsWith("reset_juge") Then UpdateLabel132() : UpdateLabel133()
 
         ' === 🔹 TRAITEMENTS SUPPLÉMENTAIRES ===
 

@@ -538,6 +538,8 @@ Partial Public Class Kumite
             sum2 = CInt(Label135.Text) + CInt(Label137.Text) + CInt(Label139.Text) + CInt(Label141.Text) + CInt(Label143.Text) + CInt(Label145.Text) + CInt(Label147.Text)
         End If
         Label133.Text = sum2.ToString()
+        ' Every vote ends here, so the screen shows the winner after the last flag, whichever judge.
+        CouleurGagnant1()
     End Sub
 
     ''' <summary>
