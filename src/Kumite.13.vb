@@ -664,7 +664,8 @@ Partial Public Class Kumite
         End If
 
         ' This runs after both branches. After the closing branch the list is empty, so these
-        ' loops do nothing, but SyncImageToForm10r is still called.
+        ' loops do nothing, but SyncImageToForm10r is still called. The new windows get the red
+        ' photo and the logo through SyncImageToForm3r, as Button63 does for blue.
         For Each targetForm In GagnantRougeForms
             targetForm.UpdateLabel4(TextBox5.Text)
         Next
@@ -678,6 +679,7 @@ Partial Public Class Kumite
             targetForm.UpdateLabel6(TextBox21.Text)
         Next
 
+        SyncImageToForm3r()
         SyncImageToForm10r()
     End Sub
 

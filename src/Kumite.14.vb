@@ -260,8 +260,11 @@ Partial Public Class Kumite
                 If Not isLoading Then Timer16.Start()
             End If
 
-            ' Returning here skips the Form8 sync at the end of this method, so mirrored screens
-            ' keep the value from the previous tick.
+            ' Returning here skips the Form8 sync at the end of this method, so the screens are
+            ' given the final zero now; a late last tick would otherwise leave them short of it.
+            For Each screenForm As Form8 In form8Instances
+                If Not screenForm.IsDisposed Then screenForm.Label22.Text = Label184.Text : screenForm.Label23.Text = Label183.Text
+            Next
             Return
         End If
 

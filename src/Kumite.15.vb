@@ -145,9 +145,17 @@ Partial Public Class Kumite
     ''' </summary>
     ''' <param name="cheminFichier">Chemin complet du fichier Excel à charger</param>
     Private Sub ChargerDepuisExcel(cheminFichier As String)
+        ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
+        Dim workbook As XLWorkbook
+        Try
+            workbook = New XLWorkbook(cheminFichier)
+        Catch ex As Exception
+            MessageBox.Show("Fichier illisible : " & ex.Message)
+            Return
+        End Try
         DataGridView1.Rows.Clear()
         DataGridView1.Columns.Clear()
-        Using workbook As New XLWorkbook(cheminFichier)
+        Using workbook
             Dim worksheet = workbook.Worksheet(1)
             Dim range = worksheet.RangeUsed()
 

@@ -691,8 +691,8 @@ Partial Public Class Kumite
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         PictureBox4.Image = Image.FromFile("REP/placeholder.png")
-        ' Form8 gets the same Image object as PictureBox4, not a copy.
-        Form8.PictureBox4.Image = PictureBox4.Image
+        ' The open timer screens (form8Instances) get a copy of the placeholder.
+        SyncImage2ToForm8()
 
         ' These displays are emptied instead of receiving the placeholder. Only Form8 and Form10
         ' are given the placeholder image.

@@ -406,7 +406,6 @@ Partial Public Class Kumite
     End Sub
     Private Sub Button15_Click_2(sender As Object, e As EventArgs) Handles Button15.Click
 
-        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         ' The text is converted to a number here, so non-numeric text throws. Only a score already
         ' at or below zero is reset to 0.
         If PointageRouge.Text <= 0 Then
@@ -427,6 +426,8 @@ Partial Public Class Kumite
         End If
 
 
+        ' The gap is taken after the removal, so Label43 stays positive when red falls behind.
+        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If Val(Label42.Text) > 0 Then
             Label43.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         Else
@@ -445,7 +446,6 @@ Partial Public Class Kumite
     End Sub
     Private Sub Button30_Click_2(sender As Object, e As EventArgs) Handles Button30.Click
 
-        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If PointageRouge.Text <= 0 Then
             PointageRouge.Text = 0
         Else
@@ -459,6 +459,7 @@ Partial Public Class Kumite
             PointageRouge.Text = Val(PointageRouge.Text) - 2
         End If
 
+        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If Val(Label42.Text) > 0 Then
             Label43.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         Else
@@ -474,7 +475,6 @@ Partial Public Class Kumite
         Next
     End Sub
     Private Sub Button36_Click_2(sender As Object, e As EventArgs) Handles Button36.Click
-        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If PointageRouge.Text <= 0 Then
             PointageRouge.Text = 0
         Else
@@ -486,6 +486,7 @@ Partial Public Class Kumite
             Label17.Text = Val(Label17.Text) - 1
             PointageRouge.Text = Val(PointageRouge.Text) - 1
         End If
+        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If Val(Label42.Text) > 0 Then
             Label43.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         Else

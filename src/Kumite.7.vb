@@ -288,8 +288,13 @@ Partial Public Class Kumite
         Label6.Visible = True
         ' The combined-fight start is re-enabled only after Timer1 has been stopped.
         Button18.Enabled = True ' re active le start combiner 
+        Button19.Enabled = True
 
         Timer13.Stop()
+        ' A bout ended on time leaves its winner flashing (Timer11); the new one starts shown.
+        Timer11.Stop()
+        PointageRouge.Visible = True
+        PointageBleu.Visible = True
 
         ' The displays receive the zeroed scores only after all local state has been reset.
         For Each frm2 In form2Instances

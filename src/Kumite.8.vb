@@ -580,9 +580,9 @@ Partial Public Class Kumite
             Label28.Text = tempsRestant.ToString("\ \ f")
 
             If Button86.Text = "Activé" AndAlso Not alarmeJouee15s Then
-                ' Equality test: the beep fires only on a tick where the remaining time is exactly
-                ' that whole number of seconds. alarmeJouee15s then blocks repeats.
-                If tempsRestant.TotalSeconds = Val(NumericUpDown1.Text) Then
+                ' The beep fires on the tick that brings the remaining time down to that number of
+                ' seconds (16 ms ticks rarely land on it exactly). alarmeJouee15s then blocks repeats.
+                If tempsRestant.TotalSeconds <= Val(NumericUpDown1.Text) AndAlso tempsRestant.TotalSeconds + correction / 1000 > Val(NumericUpDown1.Text) Then
                     If Not isLoading Then
                         EndSoundPlayer.Play()
                     End If
