@@ -1465,11 +1465,11 @@ Partial Class Kumite
         Me.Button121.Location = New System.Drawing.Point(156, 2)
         Me.Button121.Name = "Button121"
         Me.Button121.Size = New System.Drawing.Size(150, 40)
-        Me.Button121.Text = "Effacer les notes"
+        Me.Button121.Text = "Faire clignoter le temps"
         Me.Button122.Location = New System.Drawing.Point(310, 2)
         Me.Button122.Name = "Button122"
         Me.Button122.Size = New System.Drawing.Size(150, 40)
-        Me.Button122.Text = "Effacer les noms"
+        Me.Button122.Text = "Arrêter le clignotement"
         Me.Button125.Location = New System.Drawing.Point(464, 2)
         Me.Button125.Name = "Button125"
         Me.Button125.Size = New System.Drawing.Size(146, 40)
@@ -3123,10 +3123,12 @@ Partial Class Kumite
         Me.Button77.Name = "Button77"
         Me.Button77.Size = New System.Drawing.Size(120, 28)
         Me.Button77.Text = "Effacer les noms"
+        Me.Button77.Visible = False
         Me.Button78.Location = New System.Drawing.Point(672, 6)
         Me.Button78.Name = "Button78"
         Me.Button78.Size = New System.Drawing.Size(120, 28)
         Me.Button78.Text = "Effacer les noms"
+        Me.Button78.Visible = False
         Me.Label148.AutoSize = True
         Me.Label148.Location = New System.Drawing.Point(8, 196)
         Me.Label148.Name = "Label148"
@@ -3180,6 +3182,7 @@ Partial Class Kumite
         Me.Button105.Name = "Button105"
         Me.Button105.Size = New System.Drawing.Size(150, 32)
         Me.Button105.Text = "Image par défaut"
+        Me.Button105.Visible = False
         Me.Label35.AutoSize = True
         Me.Label35.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold)
         Me.Label35.ForeColor = System.Drawing.Color.Blue
@@ -3199,10 +3202,12 @@ Partial Class Kumite
         Me.Button82.Name = "Button82"
         Me.Button82.Size = New System.Drawing.Size(150, 32)
         Me.Button82.Text = "Enregistrer…"
+        Me.Button82.Visible = False
         Me.Button81.Location = New System.Drawing.Point(606, 106)
         Me.Button81.Name = "Button81"
         Me.Button81.Size = New System.Drawing.Size(150, 32)
         Me.Button81.Text = "Image par défaut"
+        Me.Button81.Visible = False
         Me.TabPage17.Controls.Add(Me.Panel23)
         Me.TabPage17.AutoScroll = True
         Me.TabPage17.Name = "TabPage17"
