@@ -33,8 +33,9 @@ Public Class Form12
                     Dim valeurs As String() = ligne.Split(";"c)
                     ' Fields are placed by position: field 0 goes to the 🗑️ column, field 3 to
                     ' Tatami and field 9 to Heures. Values are not quoted, so a ';' typed inside a
-                    ' name becomes an extra field break.
-                    DataGridView1.Rows.Add(valeurs)
+                    ' name becomes an extra field break: such a line is skipped, as Rows.Add
+                    ' would fail on it and stop the Load.
+                    If valeurs.Length <= DataGridView1.Columns.Count Then DataGridView1.Rows.Add(valeurs)
                 Next
             End If
         End If
@@ -550,12 +551,16 @@ Public Class Form12
     End Function
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        ' Rows and columns are cleared before the file is checked, so an empty or short workbook
-        ' leaves the grid with no columns at all.
-        DataGridView1.Rows.Clear()
-        DataGridView1.Columns.Clear()
-
-        Using wb As New XLWorkbook(cheminFichier)
+        ' The list is cleared only once the file has been read and checked, so an unreadable,
+        ' empty or short workbook leaves it as it was.
+        Dim wb As XLWorkbook
+        Try
+            wb = New XLWorkbook(cheminFichier)
+        Catch ex As Exception
+            MessageBox.Show("Fichier illisible : " & ex.Message)
+            Return
+        End Try
+        Using wb
             Dim ws = wb.Worksheet(1)
             Dim range = ws.RangeUsed()
             ' Export2ToExcel puts the title in row 1, so the used range starts there and RowCount
@@ -564,6 +569,8 @@ Public Class Form12
                 MessageBox.Show("Fichier vide ou mal structuré.")
                 Exit Sub
             End If
+            DataGridView1.Rows.Clear()
+            DataGridView1.Columns.Clear()
 
             DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
 
@@ -637,25 +644,15 @@ Public Class Form12
 
     Private Sub ChargerDepuis2CSV(cheminFichier As String)
         DataGridView1.Rows.Clear()
-        DataGridView1.Columns.Clear()
 
         Dim lignes = File.ReadAllLines(cheminFichier)
         ' An empty file still leaves the grid cleared.
         If lignes.Length = 0 Then Exit Sub
 
-        ' Colonnes
-        Dim entetes = lignes(0).Split(";"c)
-        ' Columns come only from the header line, with the header text as both name and title. The
-        ' three button columns are not recreated here, so grid indices follow the file's own
-        ' columns.
-        For Each nomCol In entetes
-            DataGridView1.Columns.Add(nomCol, nomCol)
-        Next
-
-        ' Données
+        ' The grid keeps its columns and the header line is skipped. Each row gets the three
+        ' button cells in front, as Button2 adds them, so ✏️, ➕ and data.csv keep their indexes.
         For i As Integer = 1 To lignes.Length - 1
-            Dim valeurs = lignes(i).Split(";"c)
-            DataGridView1.Rows.Add(valeurs)
+            DataGridView1.Rows.Add(New Object() {"🗑️", "✏️", "➕"}.Concat(lignes(i).Split(";"c)).ToArray())
         Next
     End Sub
 
@@ -751,8 +748,7 @@ Public Class Form12
 
             For Each col As DataGridViewColumn In dgv.Columns
                 ' Keys are column names, which depend on how the columns were built: Column1 and
-                ' so on from the designer, Col1 and so on after an Excel load, or the header text
-                ' after a CSV load.
+                ' so on from the designer, Col1 and so on after an Excel load.
                 ligneDict(col.Name) = ligne.Cells(col.Index).Value
             Next
 

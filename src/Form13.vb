@@ -21,9 +21,10 @@ Partial Public Class Form13
             If lignes.Length > 0 Then
                 For Each ligne In lignes
                     ' A value containing ';' splits into extra fields here. A line with more
-                    ' fields than the grid has columns makes Rows.Add fail during Load.
+                    ' fields than the grid has columns would make Rows.Add fail during Load, so
+                    ' it is skipped.
                     Dim valeurs = ligne.Split(";"c)
-                    Me.DataGridView1.Rows.Add(valeurs)
+                    If valeurs.Length <= Me.DataGridView1.Columns.Count Then Me.DataGridView1.Rows.Add(valeurs)
                 Next
             End If
         End If
@@ -553,20 +554,26 @@ Partial Public Class Form13
     '//////////////////////// Code pour le Chargement  EXCEL \\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        DataGridView1.Rows.Clear()
-        DataGridView1.Columns.Clear()
-
-        Using wb As New XLWorkbook(cheminFichier)
+        Dim wb As XLWorkbook
+        Try
+            wb = New XLWorkbook(cheminFichier)
+        Catch ex As Exception
+            MessageBox.Show("Fichier illisible : " & ex.Message)
+            Return
+        End Try
+        Using wb
             Dim ws = wb.Worksheet(1)
             Dim usedRange = ws.RangeUsed()
 
-            ' A file with a title and headers but no bouts has 2 used rows and is rejected. Rows
-            ' and columns are already cleared at this point, so this exit leaves the grid with no
-            ' columns.
+            ' A file with a title and headers but no bouts has 2 used rows and is rejected. The
+            ' list is cleared only after this check, so an unreadable or empty file leaves it as
+            ' it was.
             If usedRange Is Nothing OrElse usedRange.RowCount() < 3 Then
                 MessageBox.Show("Fichier vide ou mal structuré.")
                 Exit Sub
             End If
+            DataGridView1.Rows.Clear()
+            DataGridView1.Columns.Clear()
 
             ' Désactivation pour éviter un redimensionnement coûteux
             DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
@@ -644,22 +651,15 @@ Partial Public Class Form13
 
     Private Sub ChargerDepuis2CSV(cheminFichier As String)
         DataGridView1.Rows.Clear()
-        DataGridView1.Columns.Clear()
 
         Dim lignes As String() = System.IO.File.ReadAllLines(cheminFichier)
         If lignes.Length = 0 Then Exit Sub
 
-        Dim entetes As String() = lignes(0).Split(";"c)
-
-        ' Unlike the Excel loader, no button columns are added. Every header field becomes a text
-        ' column starting at index 0.
-        For Each titre In entetes
-            DataGridView1.Columns.Add(titre, titre)
-        Next
-
+        ' The grid keeps its columns and the header line is skipped. Each row gets the three
+        ' button cells in front, as Button2 adds them, so ✏️, ➕ and dataKata13.csv keep their
+        ' indexes.
         For i As Integer = 1 To lignes.Length - 1
-            Dim valeurs As String() = lignes(i).Split(";"c)
-            DataGridView1.Rows.Add(valeurs)
+            DataGridView1.Rows.Add(New Object() {"🗑️", "✏️", "➕"}.Concat(lignes(i).Split(";"c)).ToArray())
         Next
     End Sub
     '//////Bouton de chargement de fichier

@@ -577,9 +577,17 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
+        ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
+        Dim workbook As XLWorkbook
+        Try
+            workbook = New XLWorkbook(cheminFichier)
+        Catch ex As Exception
+            MessageBox.Show("Fichier illisible : " & ex.Message)
+            Return
+        End Try
         DataGridView2.Rows.Clear()
         DataGridView2.Columns.Clear()
-        Using workbook As New XLWorkbook(cheminFichier)
+        Using workbook
             Dim worksheet = workbook.Worksheet(1)
             Dim range = worksheet.RangeUsed()
 

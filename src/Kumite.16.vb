@@ -116,10 +116,17 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub ChargerDepuis3Excel(cheminFichier As String)
+        ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
+        Dim workbook As ClosedXML.Excel.XLWorkbook
+        Try
+            workbook = New ClosedXML.Excel.XLWorkbook(cheminFichier)
+        Catch ex As Exception
+            MessageBox.Show("Fichier illisible : " & ex.Message)
+            Return
+        End Try
         DataGridView3.Rows.Clear()
         DataGridView3.Columns.Clear()
-
-        Using workbook As New ClosedXML.Excel.XLWorkbook(cheminFichier)
+        Using workbook
             Dim ws As IXLWorksheet = workbook.Worksheet(1)
             Dim range As IXLRange = ws.RangeUsed()
 

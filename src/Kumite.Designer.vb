@@ -3677,7 +3677,7 @@ Partial Class Kumite
         Me.Button136.Location = New System.Drawing.Point(8, 52)
         Me.Button136.Name = "Button136"
         Me.Button136.Size = New System.Drawing.Size(200, 36)
-        Me.Button136.Text = "Liste kata"
+        Me.Button136.Text = "Liste kata (drapeaux)"
         Me.Label207.AutoSize = True
         Me.Label207.Location = New System.Drawing.Point(216, 62)
         Me.Label207.Name = "Label207"
@@ -3685,11 +3685,11 @@ Partial Class Kumite
         Me.Button137.Location = New System.Drawing.Point(8, 94)
         Me.Button137.Name = "Button137"
         Me.Button137.Size = New System.Drawing.Size(200, 36)
-        Me.Button137.Text = "Troisième liste"
+        Me.Button137.Text = "Liste kata (points)"
         Me.Label208.AutoSize = True
         Me.Label208.Location = New System.Drawing.Point(216, 104)
         Me.Label208.Name = "Label208"
-        Me.Label208.Text = "Autre liste"
+        Me.Label208.Text = "Compétiteurs kata : envoyer vers l’onglet Kata – points"
         Me.Label209.AutoSize = True
         Me.Label209.Location = New System.Drawing.Point(8, 150)
         Me.Label209.Name = "Label209"

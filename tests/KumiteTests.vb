@@ -343,3 +343,71 @@ Public Class CombatKumiteTests
         Return lignes
     End Function
 End Class
+
+''' <summary>
+''' The smaller jobs of the console: one side's score back to zero, the score colours, the test
+''' beep, the flag-kata swap and the panels that follow the selected tab.
+''' </summary>
+<TestFixture>
+Public Class ConsoleTests
+    <Test>
+    Public Sub UnCoteRemisAZeroGardeLAutre()
+        Dim k = Console()
+        k.TabControl1.SelectedTab = k.TabPage1
+        k.Button32.PerformClick()
+        k.Button5.PerformClick()
+        k.Button10.PerformClick()
+        k.Button9.PerformClick()
+        k.MiseaZeroPointageRouge.PerformClick()
+        Assert.AreEqual({"0", "0", "5", "1"}, {k.PointageRouge.Text, k.Label13.Text, k.PointageBleu.Text, k.Label22.Text})
+        k.Button31.PerformClick()
+        Assert.AreEqual({"0", "0", "0"}, {k.PointageBleu.Text, k.Label22.Text, k.Label20.Text})
+    End Sub
+
+    <Test>
+    Public Sub LesCouleursDesScoresEtLeBipDEssai()
+        Dim k = Console()
+        k.TabControl1.SelectedTab = k.TabPage1
+        k.PointageRouge.ForeColor = Color.Gray
+        k.PointageBleu.ForeColor = Color.Gray
+        k.Button74.PerformClick()
+        Assert.AreEqual(Color.Red.ToArgb(), k.PointageRouge.ForeColor.ToArgb())
+        Assert.AreEqual(Color.Blue.ToArgb(), k.PointageBleu.ForeColor.ToArgb())
+        ' The beep plays REP\beep2.wav beside the program: a missing file throws here.
+        Dim dossier = Environment.CurrentDirectory
+        Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(Kumite).Assembly.Location)
+        Try
+            Assert.DoesNotThrow(Sub() k.Button4.PerformClick())
+        Finally
+            Environment.CurrentDirectory = dossier
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub LInversionAuxDrapeauxEchangeLesCompetiteurs()
+        Dim k = Console()
+        k.TabControl1.SelectedTab = k.TabPage13
+        k.TabControl7.SelectedTab = k.TabPage15
+        k.TextBox16.Text = "Aka" : k.TextBox15.Text = "Club A" : k.TextBox14.Text = "Kanku"
+        k.TextBox19.Text = "Ao" : k.TextBox18.Text = "Club B" : k.TextBox17.Text = "Unsu"
+        k.Button133.PerformClick()
+        Assert.AreEqual({"Ao", "Club B", "Unsu", "Aka", "Club A", "Kanku"},
+                        {k.TextBox16.Text, k.TextBox15.Text, k.TextBox14.Text, k.TextBox19.Text, k.TextBox18.Text, k.TextBox17.Text})
+        k.TabControl1.SelectedTab = k.TabPage1
+    End Sub
+
+    <Test>
+    Public Sub LesPanneauxSuiventLOnglet()
+        Dim k = Console()
+        k.TabControl1.SelectedTab = k.TabPage17
+        Assert.IsFalse(k.Panel2.Visible Or k.Panel4.Visible, "minuteur")
+        k.TabControl1.SelectedTab = k.TabPage13
+        Assert.IsTrue(k.Panel2.Visible And Not k.Panel4.Visible, "kata aux drapeaux")
+        k.TabControl1.SelectedTab = k.TabPage2
+        Assert.IsTrue(k.Panel2.Visible And k.Panel4.Visible, "kata aux points")
+        k.TabControl1.SelectedTab = k.TabPage18
+        Assert.IsFalse(k.Panel2.Visible Or k.Panel4.Visible, "résultats")
+        k.TabControl1.SelectedTab = k.TabPage1
+        Assert.IsTrue(k.Panel2.Visible And k.Panel4.Visible, "kumite")
+    End Sub
+End Class
