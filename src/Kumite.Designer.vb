@@ -1465,11 +1465,11 @@ Partial Class Kumite
         Me.Button121.Location = New System.Drawing.Point(156, 2)
         Me.Button121.Name = "Button121"
         Me.Button121.Size = New System.Drawing.Size(150, 40)
-        Me.Button121.Text = "Faire clignoter le temps"
+        Me.Button121.Text = "Temps clignotant"
         Me.Button122.Location = New System.Drawing.Point(310, 2)
         Me.Button122.Name = "Button122"
         Me.Button122.Size = New System.Drawing.Size(150, 40)
-        Me.Button122.Text = "Arrêter le clignotement"
+        Me.Button122.Text = "Temps fixe"
         Me.Button125.Location = New System.Drawing.Point(464, 2)
         Me.Button125.Name = "Button125"
         Me.Button125.Size = New System.Drawing.Size(146, 40)
