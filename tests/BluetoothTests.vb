@@ -86,15 +86,10 @@ Public Class BluetoothTests
     End Sub
 
     <Test>
-    Public Sub StartTimerDemarreLeChrono()
+    Public Sub StartEtStopTimerMenentLeChronoQuelleQueSoitLaCasse()
         k.Timer1.Stop()
         Commande("START_TIMER")
         Assert.IsTrue(k.Timer1.Enabled)
-    End Sub
-
-    <Test>
-    Public Sub StopTimerArreteLeChronoQuelleQueSoitLaCasse()
-        k.Timer1.Start()
         Commande("stop_timer")
         Assert.IsFalse(k.Timer1.Enabled)
     End Sub
@@ -107,17 +102,13 @@ Public Class BluetoothTests
     End Sub
 
     <Test>
-    Public Sub ScoreRougeAjouteUnALabel3()
+    Public Sub LesScoresAjoutentUnAuCompteurDeLeurCote()
         k.Label3.Text = "2"
-        Commande("SCORE_ROUGE+")
-        Assert.AreEqual("3", k.Label3.Text)
-    End Sub
-
-    <Test>
-    Public Sub ScoreBleuAjouteUnALabel4()
         k.Label4.Text = "5"
+        Commande("SCORE_ROUGE+")
+        Assert.AreEqual({"3", "5"}, {k.Label3.Text, k.Label4.Text})
         Commande("SCORE_BLEU+")
-        Assert.AreEqual("6", k.Label4.Text)
+        Assert.AreEqual({"3", "6"}, {k.Label3.Text, k.Label4.Text})
     End Sub
 
     <Test>

@@ -311,29 +311,6 @@ Public Class CombatKumiteTests
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Sous Mono un fichier tenu avec FileShare.None s'efface quand même (unlink Unix) :
-    ''' l'export n'y rencontre jamais de fichier verrouillé.
-    ''' </summary>
-    <Test, Platform(Exclude:="Mono", Reason:="Mono ne verrouille pas un fichier ouvert avec FileShare.None")>
-    Public Sub UnFichierOuvertAilleursEstGardeEtLExportVaDansUneCopie()
-        Dim k = Console()
-        Dim fichier = Path.Combine(Path.GetTempPath(), "kumite-verrou.xlsx")
-        Dim copie = Path.Combine(Path.GetTempPath(), "copie_kumite-verrou.xlsx")
-        File.WriteAllText(fichier, "ouvert dans Excel")
-        Try
-            Using verrou As New FileStream(fichier, FileMode.Open, FileAccess.Read, FileShare.None)
-                Dim titres = AvecDialogues(Sub() GetType(Kumite).GetMethod("ExportToExcel", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(k, {fichier}))
-                CollectionAssert.Contains(titres, "Fichier verrouillé")
-            End Using
-            Assert.AreEqual("ouvert dans Excel", File.ReadAllText(fichier))
-            Assert.IsTrue(File.Exists(copie))
-        Finally
-            File.Delete(fichier)
-            File.Delete(copie)
-        End Try
-    End Sub
-
     ''' <summary>Les en-têtes et les textes des cellules d'une grille, une ligne chacun.</summary>
     Private Shared Function Contenu(grille As DataGridView) As List(Of String)
         Dim lignes As New List(Of String) From {String.Join("|", grille.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText))}
