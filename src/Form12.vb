@@ -553,13 +553,8 @@ Public Class Form12
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
         ' The list is cleared only once the file has been read and checked, so an unreadable,
         ' empty or short workbook leaves it as it was.
-        Dim wb As XLWorkbook
-        Try
-            wb = New XLWorkbook(cheminFichier)
-        Catch ex As Exception
-            MessageBox.Show("Fichier illisible : " & ex.Message)
-            Return
-        End Try
+        Dim wb = OuvrirClasseur(cheminFichier)
+        If wb Is Nothing Then Return
         Using wb
             Dim ws = wb.Worksheet(1)
             Dim range = ws.RangeUsed()

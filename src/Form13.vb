@@ -554,13 +554,8 @@ Partial Public Class Form13
     '//////////////////////// Code pour le Chargement  EXCEL \\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        Dim wb As XLWorkbook
-        Try
-            wb = New XLWorkbook(cheminFichier)
-        Catch ex As Exception
-            MessageBox.Show("Fichier illisible : " & ex.Message)
-            Return
-        End Try
+        Dim wb = OuvrirClasseur(cheminFichier)
+        If wb Is Nothing Then Return
         Using wb
             Dim ws = wb.Worksheet(1)
             Dim usedRange = ws.RangeUsed()

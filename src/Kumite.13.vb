@@ -433,18 +433,17 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub Button47_Click(sender As Object, e As EventArgs) Handles Button47.Click
-        ' Remet à zéro les notes rouges des sept juges.
-        For j As Integer = 1 To 7
-            For Each nud In ObtenirNumericUpDownsPourReset("juge" & j, "rouge")
-                nud.Value = 0
-            Next
-        Next
+        RemettreNotesAZero("rouge")
     End Sub
 
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
-        ' Remet à zéro les notes bleues des sept juges.
+        RemettreNotesAZero("bleu")
+    End Sub
+
+    ' Remet à zéro les notes d'un côté pour les sept juges.
+    Private Sub RemettreNotesAZero(couleur As String)
         For j As Integer = 1 To 7
-            For Each nud In ObtenirNumericUpDownsPourReset("juge" & j, "bleu")
+            For Each nud In ObtenirNumericUpDownsPourReset("juge" & j, couleur)
                 nud.Value = 0
             Next
         Next

@@ -262,9 +262,7 @@ Partial Public Class Kumite
 
             ' Returning here skips the Form8 sync at the end of this method, so the screens are
             ' given the final zero now; a late last tick would otherwise leave them short of it.
-            For Each screenForm As Form8 In form8Instances
-                If Not screenForm.IsDisposed Then screenForm.Label22.Text = Label184.Text : screenForm.Label23.Text = Label183.Text
-            Next
+            SynchroniserForm8()
             Return
         End If
 
@@ -384,6 +382,10 @@ Partial Public Class Kumite
         End If
 
         ' ?? Synchronisation Form8
+        SynchroniserForm8()
+    End Sub
+
+    Private Sub SynchroniserForm8()
         For Each screenForm As Form8 In form8Instances
             If Not screenForm.IsDisposed Then
                 screenForm.Label22.Text = currentTime.ToString("hh\:mm\:ss")

@@ -146,13 +146,8 @@ Partial Public Class Kumite
     ''' <param name="cheminFichier">Chemin complet du fichier Excel à charger</param>
     Private Sub ChargerDepuisExcel(cheminFichier As String)
         ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
-        Dim workbook As XLWorkbook
-        Try
-            workbook = New XLWorkbook(cheminFichier)
-        Catch ex As Exception
-            MessageBox.Show("Fichier illisible : " & ex.Message)
-            Return
-        End Try
+        Dim workbook = OuvrirClasseur(cheminFichier)
+        If workbook Is Nothing Then Return
         DataGridView1.Rows.Clear()
         DataGridView1.Columns.Clear()
         Using workbook
@@ -229,14 +224,8 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub DataGridView1_CellFormatting_1(sender As Object, e As DataGridViewCellFormattingEventArgs)
-        Dim dgv = CType(sender, DataGridView)
-        If e.RowIndex >= 0 Then
-            Dim columnName As String = dgv.Columns(e.ColumnIndex).Name
-            If columnName = "TextboxData" OrElse columnName = "PointageData" OrElse columnName = "PenaliteData" OrElse columnName = "colText11" Then
-                e.CellStyle.Font = New Font(dgv.Font, FontStyle.Underline)
-                e.CellStyle.ForeColor = Color.Green
-            End If
-        End If
+        ' Same name-based styling as DataGridView2's handler, which works on its sender.
+        DataGridView2_CellFormatting(sender, e)
     End Sub
 
     Private Function GetDataTableFromDataGridView(dgv As DataGridView) As DataTable
@@ -578,13 +567,8 @@ Partial Public Class Kumite
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
         ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
-        Dim workbook As XLWorkbook
-        Try
-            workbook = New XLWorkbook(cheminFichier)
-        Catch ex As Exception
-            MessageBox.Show("Fichier illisible : " & ex.Message)
-            Return
-        End Try
+        Dim workbook = OuvrirClasseur(cheminFichier)
+        If workbook Is Nothing Then Return
         DataGridView2.Rows.Clear()
         DataGridView2.Columns.Clear()
         Using workbook

@@ -117,13 +117,8 @@ Partial Public Class Kumite
 
     Private Sub ChargerDepuis3Excel(cheminFichier As String)
         ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
-        Dim workbook As ClosedXML.Excel.XLWorkbook
-        Try
-            workbook = New ClosedXML.Excel.XLWorkbook(cheminFichier)
-        Catch ex As Exception
-            MessageBox.Show("Fichier illisible : " & ex.Message)
-            Return
-        End Try
+        Dim workbook = OuvrirClasseur(cheminFichier)
+        If workbook Is Nothing Then Return
         DataGridView3.Rows.Clear()
         DataGridView3.Columns.Clear()
         Using workbook
