@@ -291,18 +291,17 @@ Public Class CombatKumiteTests
         Dim dossier = Path.Combine(Path.GetTempPath(), "kumite-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dossier)
         ' Button126/Button127 demandent le fichier par un dialogue : l'étape fichier est appelée comme ils l'appellent.
-        Dim appeler = Sub(methode As String, fichier As String) GetType(Kumite).GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(k, {fichier})
         Try
             For Each paire In {({"ExportToExcel", "ChargerDepuisExcel"}, "r.xlsx"), ({"SauvegarderEnCSV", "ChargerDepuisCSV"}, "r.csv")}
                 Dim fichier = Path.Combine(dossier, paire.Item2)
-                AvecDialogues(Sub() appeler(paire.Item1(0), fichier))
-                appeler(paire.Item1(1), fichier)
+                AvecDialogues(Sub() Appeler(k, paire.Item1(0), fichier))
+                Appeler(k, paire.Item1(1), fichier)
                 Assert.AreEqual(avant, Contenu(k.DataGridView1), paire.Item2)
             Next
 
             ' Un fichier illisible est refusé et les résultats restent.
             File.WriteAllText(Path.Combine(dossier, "illisible.xlsx"), "pas un classeur")
-            Assert.IsNotEmpty(AvecDialogues(Sub() appeler("ChargerDepuisExcel", Path.Combine(dossier, "illisible.xlsx"))))
+            Assert.IsNotEmpty(AvecDialogues(Sub() Appeler(k, "ChargerDepuisExcel", Path.Combine(dossier, "illisible.xlsx"))))
             Assert.AreEqual(avant, Contenu(k.DataGridView1))
         Finally
             If k.DataGridView1.Rows.Count > 0 Then k.DataGridView1.Rows.RemoveAt(0)

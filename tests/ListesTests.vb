@@ -17,26 +17,6 @@ Public Class ListesTests
         Next
     End Sub
 
-    ''' <summary>Comme AvecDialogues, mais chaque boîte qui s'ouvre reçoit la réponse donnée (Oui ou Non à une confirmation).</summary>
-    Private Shared Function Repondre(reponse As DialogResult, action As Action) As List(Of String)
-        Dim titres As New List(Of String)
-        Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler minuterie.Tick, Sub()
-                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                           titres.Add(f.Text)
-                                           f.DialogResult = reponse
-                                       Next
-                                   End Sub
-        minuterie.Start()
-        Try
-            action()
-        Finally
-            minuterie.Stop()
-            minuterie.Dispose()
-        End Try
-        Return titres
-    End Function
-
     ''' <summary>
     ''' Ouvre une liste par son bouton de l'onglet « Listes ». Une exception dans son Load ferait
     ''' quitter tout le programme sous Mono : elle est recueillie et fait échouer le test.
@@ -108,9 +88,6 @@ Public Class ListesTests
     ''' Étape privée lancée après une boîte de fichier (enregistrer/charger), qu'un test ne peut pas
     ''' remplir : elle est appelée par réflexion avec le chemin que l'opérateur aurait choisi.
     ''' </summary>
-    Private Shared Sub Appeler(cible As Object, methode As String, chemin As String)
-        cible.GetType().GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cible, {chemin})
-    End Sub
 
     ''' <summary>
     ''' Enregistre une liste en Excel et en CSV, la recharge de chaque fichier, puis essaie de
@@ -178,17 +155,17 @@ Public Class ListesTests
                 Ajouter(f, "Chloé", "Dana")
                 Assert.AreEqual("", f.TextBox2.Text, "les champs sont vidés après l'ajout")
                 ' ✏️ charge la rencontre dans les champs ; Button6 l'y remet modifiée.
-                Repondre(DialogResult.OK, Sub() Cliquer(g, 1, 1))
+                AvecDialogues(Sub() Cliquer(g, 1, 1), DialogResult.OK)
                 Assert.AreEqual("Chloé", f.TextBox2.Text)
                 f.TextBox2.Text = "Chloe"
                 AvecDialogues(Sub() f.Button6.PerformClick())
                 Assert.AreEqual("Chloe", g.Rows(1).Cells(4).Value)
                 ' 🗑️ et Button7 demandent confirmation : Non garde, Oui retire.
-                Repondre(DialogResult.No, Sub() Cliquer(g, 0, 0))
+                AvecDialogues(Sub() Cliquer(g, 0, 0), DialogResult.No)
                 Assert.AreEqual(2, g.Rows.Count)
-                Repondre(DialogResult.Yes, Sub() Cliquer(g, 0, 0))
+                AvecDialogues(Sub() Cliquer(g, 0, 0), DialogResult.Yes)
                 Assert.AreEqual("Chloe", g.Rows.Cast(Of DataGridViewRow)().Single().Cells(4).Value)
-                Repondre(DialogResult.Yes, Sub() f.Button7.PerformClick())
+                AvecDialogues(Sub() f.Button7.PerformClick(), DialogResult.Yes)
                 Assert.AreEqual(0, g.Rows.Count)
             End Sub)
     End Sub
@@ -204,9 +181,9 @@ Public Class ListesTests
                 Ajouter(f, "Aiko", "Bruno")
                 k.Button32.PerformClick()
                 ' ➕ demande confirmation : Non ne transfère rien.
-                Repondre(DialogResult.No, Sub() Cliquer(f.DataGridView1, 2, 0))
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 2, 0), DialogResult.No)
                 Assert.AreEqual("", k.NomRouge.Text)
-                Repondre(DialogResult.Yes, Sub() Cliquer(f.DataGridView1, 2, 0))
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 2, 0), DialogResult.Yes)
                 CollectionAssert.AreEqual({"Aiko", "Lyon", "Bruno", "Nice", "4", "Seniors"},
                                           Textes(k.NomRouge, k.EquipeRouge, k.TextBox4, k.TextBox3, k.Label29, k.TextBox22))
                 ' Un clic sur un nom ouvre le choix du côté : le bleu de la liste devient le rouge de Kumite.
@@ -242,7 +219,7 @@ Public Class ListesTests
                 Assert.AreEqual(0, f.DataGridView1.Rows.Count, "la ligne au champ de trop est écartée")
                 f.NumericUpDown1.Value = 4
                 Ajouter(f, "Aiko", "Bruno")
-                Repondre(DialogResult.Yes, Sub() Cliquer(f.DataGridView1, 2, 0))
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 2, 0), DialogResult.Yes)
                 CollectionAssert.AreEqual({"Aiko", "Lyon", "Unsu", "Bruno", "Nice", "Jion", "Seniors", "4"},
                                           Textes(k.TextBox16, k.TextBox15, k.TextBox14, k.TextBox19, k.TextBox18, k.TextBox17, k.TextBox20, k.Label29))
                 EnregistrerEtRecharger(f)
@@ -263,11 +240,11 @@ Public Class ListesTests
                 f.NumericUpDown1.Value = 5
                 Ajouter(f, "Aiko", "Bruno")
                 CollectionAssert.AreEqual({"Erreur"}, AvecDialogues(Sub() f.Button6.PerformClick()), "rien à modifier avant ✏️")
-                Repondre(DialogResult.OK, Sub() Cliquer(f.DataGridView1, 1, 0))
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 1, 0), DialogResult.OK)
                 Assert.AreEqual("Jion", f.TextBox7.Text)
                 f.TextBox7.Text = "Kanku"
                 AvecDialogues(Sub() f.Button6.PerformClick())
-                Repondre(DialogResult.Yes, Sub() Cliquer(f.DataGridView1, 2, 0))
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 2, 0), DialogResult.Yes)
                 CollectionAssert.AreEqual({"Aiko", "Lyon", "Unsu", "Bruno", "Nice", "Kanku", "Seniors", "5"},
                                           Textes(k.TextBox5, k.TextBox2, k.TextBox1, k.TextBox13, k.TextBox12, k.TextBox7, k.TextBox21, k.Label29))
                 Dim gardees = Lignes(f.DataGridView1)

@@ -29,18 +29,16 @@ Public Module Programme
     End Function
 
     ''' <summary>
-    ''' Runs an action that may open modal dialogs (message boxes, file dialogs), closes each one as
-    ''' it opens and returns their captions.
+    ''' Runs an action that may open modal dialogs (message boxes, file dialogs), gives each one the
+    ''' answer (Cancel, as closing it does, unless another is asked for) and returns their captions.
     ''' </summary>
-    Public Function AvecDialogues(action As Action) As List(Of String)
+    Public Function AvecDialogues(action As Action, Optional reponse As DialogResult = DialogResult.Cancel) As List(Of String)
         Dim titres As New List(Of String)
         Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler minuterie.Tick, Sub()
-                                       For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If f.Modal Then
-                                               titres.Add(f.Text)
-                                               f.Close()
-                                           End If
+                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                           titres.Add(f.Text)
+                                           f.DialogResult = reponse
                                        Next
                                    End Sub
         minuterie.Start()
@@ -52,4 +50,9 @@ Public Module Programme
         End Try
         Return titres
     End Function
+
+    ''' <summary>Calls a private file step of a window, where its button would first open a file dialog.</summary>
+    Public Sub Appeler(cible As Object, methode As String, chemin As String)
+        cible.GetType().GetMethod(methode, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cible, {chemin})
+    End Sub
 End Module
