@@ -352,6 +352,8 @@ Partial Public Class Form13
                     fKumite.TextBox15.Text = selectedRow.Cells(8).Value.ToString()
                     fKumite.TextBox14.Text = selectedRow.Cells(9).Value.ToString()
                 End If
+                fKumite.Label29.Text = valeurTatami
+                fKumite.TextBox20.Text = valeurCategorie
 
             ElseIf action = "Combattant(e) Bleu" Then
 
@@ -367,6 +369,8 @@ Partial Public Class Form13
                     fKumite.TextBox18.Text = selectedRow.Cells(8).Value.ToString()
                     fKumite.TextBox17.Text = selectedRow.Cells(9).Value.ToString()
                 End If
+                fKumite.Label29.Text = valeurTatami
+                fKumite.TextBox20.Text = valeurCategorie
 
             ElseIf action = "Toutes les données tels quels" Then
                 fKumite.TextBox16.Text = selectedRow.Cells(4).Value?.ToString() ' Combattant(e) Rouge (exemple dans une colonne spécifique)

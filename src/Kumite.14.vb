@@ -417,6 +417,7 @@ Partial Public Class Kumite
             ' zero, nothing starts.
             dureeTotale = currentTime
             ElapsedStopwatch.Restart()
+            Timer16.Stop()
             If Not isLoading Then Timer15.Start()
             running1 = True
             alarmesActives = True

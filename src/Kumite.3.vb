@@ -89,9 +89,9 @@ Partial Public Class Kumite
             Case "kumite-senshu-rouge-0" : CheckBox11.Checked = False
             Case "kumite-senshu-bleu-1" : CheckBox12.Checked = True
             Case "kumite-senshu-bleu-0" : CheckBox12.Checked = False
-            ' Resetting scores has the same effect as a remote press of Button5.
             Case "kumite-resetscores"
-                Button5.PerformClick()
+                MiseaZeroPointageRouge.PerformClick()
+                Button31.PerformClick()
             Case "kumite-button32"
                 Button32.PerformClick()
 
@@ -319,7 +319,7 @@ Partial Public Class Kumite
                 End If
 
             ElseIf msger = "click_button125" Then
-                If Button125 IsNot Nothing Then Button125.PerformClick()
+                If Button125 IsNot Nothing Then Button125_Click(Button125, EventArgs.Empty)
             End If
 
             ' 📌 Gestion des alarmes

@@ -575,6 +575,7 @@ Partial Public Class Kumite
 
         alarmeActive = True
 
+        horlogeMain.Restart()
         timerMain.Start()
 
         ' Démarrer le chronomètre si ce n'est pas déjà fait

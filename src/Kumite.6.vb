@@ -125,7 +125,7 @@ Partial Public Class Kumite
 
     Private Sub Button125_Click(sender As Object, e As EventArgs) Handles Button125.Click
         ' Commande à distance "click_button125" : ouvre ou ferme les écrans du minuteur.
-        ButtonOpenForm8.PerformClick()
+        ButtonOpenForm8_Click_1(sender, e)
     End Sub
 
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click

@@ -161,6 +161,7 @@ Partial Public Class Kumite
 
         CheckForDiff()
 
+        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If Val(Label42.Text) > 0 Then
             Label43.Text = (Val(PointageRouge.Text) - Val(PointageBleu.Text))
         Else
@@ -203,7 +204,7 @@ Partial Public Class Kumite
         Next
 
         For Each frm4 In GagnantBleuForms
-            frm4.UpdateLabel2(TextBox4.Text)
+            frm4.UpdateLabel2(TextBox3.Text)
         Next
     End Sub
 
@@ -217,6 +218,7 @@ Partial Public Class Kumite
 
 
         Timer3.Stop() 'arete le timer
+        timerMain.Stop()
         MDX.TickCounter = 0 '0 hr ,0 min, 0 sec
         MDX.MNTE = Val(NumericUpDown5.Text) 'mon reglage de temps
         MDX.Seconds = Val(NumericUpDown6.Text)
@@ -303,6 +305,7 @@ Partial Public Class Kumite
 
         For Each frm2 In form2Instances
             frm2.UpdateLabel4(PointageBleu.Text)
+            frm2.Updatetime(Label27.Text, Label28.Text)
         Next
 
         For Each frm2 In form2Instances
@@ -634,6 +637,7 @@ Partial Public Class Kumite
         Label22.Text = 0
         CheckForDiff()
 
+        Label42.Text = Val(PointageRouge.Text) - Val(PointageBleu.Text)
         If Val(Label42.Text) > 0 Then
             Label43.Text = (Val(PointageRouge.Text) - Val(PointageBleu.Text))
         Else

@@ -68,6 +68,9 @@ Partial Public Class Kumite
             Next
         End If
 
+        For Each frm As Form4 In GagnantBleuForms
+            frm.PictureBox1.Image = Nothing
+        Next
         ' Runs on both branches; after a close the lists are empty and these loops do nothing.
         SyncImageToForm4()
         Sync1ImageToForm4()
@@ -77,9 +80,6 @@ Partial Public Class Kumite
         Next
         For Each frm As Form4 In GagnantBleuForms
             frm.UpdateLabel2(TextBox3.Text)
-        Next
-        For Each frm As Form4 In GagnantBleuForms
-            frm.PictureBox1.Image = Nothing
         Next
         Label180.Text = TextBox4.Text
     End Sub
@@ -368,9 +368,10 @@ Partial Public Class Kumite
     ''' <summary>
     ''' Toggle for the Form8 clock windows; the button reads "Afficher" after closing.
     ''' </summary>
-    Private Sub Button76_Click(sender As Object, e As EventArgs)
+    Private Sub Button76_Click(sender As Object, e As EventArgs) Handles Button76.Click
         If form2List.Count > 0 Then
             ' Le form2 est déjà ouvert ? Fermer toutes les fenêtres
+            Timer10.Stop()
             For Each frm In form2List
                 frm.Close()
             Next
@@ -409,6 +410,11 @@ Partial Public Class Kumite
 
             count += 1
         Next
+        ' Le chrono part du temps saisi (minutes : secondes).
+        timeRemaining = New TimeSpan(0, Val(TextBoxMinute.Text), Val(TextBoxSeconde.Text))
+        finTraitee = False
+        alarme15sJouee = False
+        Timer10.Start()
     End Sub
 
     ''' <summary>
@@ -520,6 +526,7 @@ Partial Public Class Kumite
             ' appears blank.
             f2.SetScreen(screens(i))
             f2.Updatetime(Label27.Text, Label28.Text)
+            f2.UpdateLabel5(Label29.Text)
             f2.UpdateLabel3(PointageRouge.Text)
             f2.UpdateLabel4(PointageBleu.Text)
             f2.UpdateLabel1(NomRouge.Text)
@@ -549,11 +556,13 @@ Partial Public Class Kumite
     End Sub
 
     ''' <summary>
-    ''' Each tick takes correction milliseconds off the remaining time, e.g. correction = 100 means
-    ''' ten ticks make one second.
+    ''' Each tick takes off the time really passed since the last tick (or the start), measured by
+    ''' horlogeMain: late ticks do not slow the clock.
     ''' </summary>
     Private Sub timerMain_Tick(sender As Object, e As EventArgs) Handles timerMain.Tick
-        ' On enlève le temps de la correction pour rester synchro le tempsRestant avec le TimerMain
+        ' On enlève le temps écoulé depuis le tick précédent pour rester synchro avec l'horloge
+        correction = horlogeMain.Elapsed.TotalMilliseconds
+        horlogeMain.Restart()
         tempsRestant = tempsRestant.Subtract(TimeSpan.FromMilliseconds(correction))
 
         If tempsRestant.TotalMilliseconds <= 0 Then

@@ -3902,7 +3902,6 @@ Partial Class Kumite
         Me.Panel4.Controls.Add(Me.Label44)
         Me.Panel4.Controls.Add(Me.NumericUpDown6)
         Me.Panel4.Controls.Add(Me.Label9)
-        Me.Panel4.Controls.Add(Me.Label32)
         Me.Panel4.Controls.Add(Me.Label40)
         Me.Panel4.Controls.Add(Me.NumericUpDown1)
         Me.Panel4.Controls.Add(Me.Label30)

@@ -109,6 +109,7 @@ Public Class BluetoothTests
         Assert.AreEqual({"3", "5"}, {k.Label3.Text, k.Label4.Text})
         Commande("SCORE_BLEU+")
         Assert.AreEqual({"3", "6"}, {k.Label3.Text, k.Label4.Text})
+        Assert.AreSame(k.Label3.Parent, k.Label32.Parent, "les compteurs ont leur légende sur leur onglet")
     End Sub
 
     <Test>

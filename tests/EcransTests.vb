@@ -95,6 +95,11 @@ Public Class EcransTests
             Assert.AreEqual(Color.Yellow, ecran.Label22.ForeColor, "chrono en marche")
             k.Button19.PerformClick()
             Assert.AreEqual(Color.White, ecran.Label23.ForeColor, "chrono en pause")
+            k.Button18.PerformClick()
+            Attendre(Function() False, 300)
+            k.Button32.PerformClick()
+            Assert.IsFalse(k.timerMain.Enabled, "la remise à zéro arrête le chrono")
+            Assert.AreEqual(k.Label27.Text & k.Label28.Text, ecran.Label22.Text & ecran.Label23.Text)
             k.CheckBox11.Checked = False
             Assert.IsFalse(ecran.Label25.Visible)
         Finally
@@ -115,6 +120,8 @@ Public Class EcransTests
         Dim k = Console()
         Dim image = ImageDeTest()
         Dim lignes = {k.DataGridView1.Rows.Count, k.DataGridView2.Rows.Count, k.DataGridView3.Rows.Count}
+        Dim logo = k.PictureBox4.Image
+        k.PictureBox4.Image = New Bitmap(9, 9)
         Dim cas As (Nom As TextBox, Equipe As TextBox, Photo As Button, Gagnant As Button, Rouge As Boolean)() = {
             (k.NomRouge, k.EquipeRouge, k.Button22, k.BoutonGagnantRouge, True),
             (k.TextBox4, k.TextBox3, k.Button25, k.Button3, False),
@@ -128,14 +135,15 @@ Public Class EcransTests
             Choisir(image, c.Photo)
             Cliquer(c.Gagnant)
             Dim ecran As Form = If(c.Rouge, CType(Ouverts(Of Form3)().Single(), Form), Ouverts(Of Form4)().Single())
-            Dim nom, equipe As Label, photo As PictureBox
+            Dim nom, equipe As Label, photo, logoEcran As PictureBox
             If c.Rouge Then
-                Dim r = CType(ecran, Form3) : nom = r.Label4 : equipe = r.Label2 : photo = r.PictureBox3
+                Dim r = CType(ecran, Form3) : nom = r.Label4 : equipe = r.Label2 : photo = r.PictureBox3 : logoEcran = r.PictureBox1
             Else
-                Dim b = CType(ecran, Form4) : nom = b.Label4 : equipe = b.Label2 : photo = b.PictureBox3
+                Dim b = CType(ecran, Form4) : nom = b.Label4 : equipe = b.Label2 : photo = b.PictureBox3 : logoEcran = b.PictureBox1
             End If
             Assert.AreEqual({c.Nom.Text, c.Equipe.Text}, {nom.Text, equipe.Text}, c.Gagnant.Name)
             Assert.AreEqual(Petite, photo.Image?.Size, c.Gagnant.Name)
+            Assert.AreEqual(New Size(9, 9), logoEcran.Image?.Size, c.Gagnant.Name)
             Cliquer(c.Gagnant)
             Assert.IsTrue(ecran.IsDisposed, c.Gagnant.Name)
             c.Nom.Text = "" : c.Equipe.Text = ""
@@ -143,6 +151,14 @@ Public Class EcransTests
         ' Un écran secondaire : chaque grille reçoit une ligne par victoire.
         Assert.AreEqual({lignes(0) + 2, lignes(1) + 2, lignes(2) + 2},
                         {k.DataGridView1.Rows.Count, k.DataGridView2.Rows.Count, k.DataGridView3.Rows.Count})
+        ' L'équipe rouge modifiée pendant que l'écran du gagnant bleu est ouvert n'y va pas.
+        k.TextBox3.Text = "Lyon"
+        Cliquer(k.Button3)
+        k.EquipeRouge.Text = "Osaka"
+        Assert.AreEqual("Lyon", Ouverts(Of Form4)().Single().Label2.Text)
+        Cliquer(k.Button3)
+        k.TextBox3.Text = "" : k.EquipeRouge.Text = ""
+        k.PictureBox4.Image = logo
         For Each p In {k.PictureBox1, k.PictureBox3, k.PictureBox6, k.PictureBox5, k.PictureBox2, k.PictureBox7}
             p.Image = Nothing
         Next
@@ -158,8 +174,10 @@ Public Class EcransTests
         k.NumericUpDown71.Value = 0 : k.NumericUpDown70.Value = 0 : k.NumericUpDown72.Value = 5
         k.CheckBoxRed.Checked = True : k.NudRedH.Value = 0 : k.NudRedM.Value = 0 : k.NudRedS.Value = 3
         k.CheckBoxBlue.Checked = False : k.CheckBoxYellow.Checked = False : k.CheckBoxGreen.Checked = False
+        k.CheckBox15.Checked = True
         Cliquer(k.Button73)
-        Cliquer(k.ButtonOpenForm8)
+        ' « Écrans minuteur » de Kata – points ouvre les écrans du minuteur.
+        Cliquer(k.Button125)
         Dim ecran = Ouverts(Of Form8)().Single()
         Try
             Assert.AreEqual("00:00:05", ecran.Label22.Text)
@@ -178,10 +196,15 @@ Public Class EcransTests
             Threading.Thread.Sleep(1000)
             Assert.IsTrue(Attendre(Function() Not k.Timer15.Enabled), "fin du décompte")
             Assert.AreEqual("00:00:000", ecran.Label22.Text & ecran.Label23.Text)
+            Assert.IsTrue(k.Timer16.Enabled, "clignote à la fin")
+            Cliquer(k.Button73)
+            Cliquer(k.Button120)
+            Assert.IsFalse(k.Timer16.Enabled, "un nouveau décompte arrête le clignotement")
             Cliquer(k.Button123)
             Assert.AreEqual({"00:00:05", "0"}, {ecran.Label22.Text, ecran.Label23.Text})
             Assert.AreEqual(Color.White, ecran.Label22.ForeColor)
         Finally
+            k.CheckBox15.Checked = False
             Cliquer(k.ButtonOpenForm8)
             k.NumericUpDown70.Value = 2 : k.NumericUpDown72.Value = 0
             Cliquer(k.Button73)
@@ -236,6 +259,22 @@ Public Class EcransTests
             Cliquer(k.Button73)
             Cliquer(k.Button123)
         End Try
+    End Sub
+
+    <Test>
+    Public Sub LeChronoDesEcransDecompteLeTempsSaisiJusquAZero()
+        Dim k = Console()
+        k.TextBoxMinute.Text = "0" : k.TextBoxSeconde.Text = "3"
+        Cliquer(k.Button76)
+        Dim ecrans = Ouverts(Of Form8)()
+        Try
+            Assert.AreEqual(Screen.AllScreens.Length - 1, ecrans.Count)
+            Assert.IsTrue(Attendre(Function() ecrans(0).Label22.Text.StartsWith("00:02")), "décompte depuis 00:03")
+            Assert.IsTrue(Attendre(Function() ecrans(0).Label22.Text = "00:00:0", 15000), "fin à zéro")
+        Finally
+            Cliquer(k.Button76)
+        End Try
+        Assert.IsTrue(ecrans.All(Function(f) f.IsDisposed))
     End Sub
 
     <Test>

@@ -120,6 +120,21 @@ Public Class CombatKumiteTests
     End Sub
 
     <Test>
+    Public Sub LeChronoSuitLHorlogeEtNeComptePasLesPauses()
+        Dim k = Onglet()
+        Dim restant = Function() CType(GetType(Kumite).GetField("tempsRestant", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(k), TimeSpan)
+        Dim montre As New Stopwatch()
+        For tour = 1 To 2
+            k.Button18.PerformClick() : montre.Start()
+            Attendre(Function() False, 1500)
+            k.Button19.PerformClick() : montre.Stop()
+            Attendre(Function() False, 500)
+        Next
+        Assert.AreEqual(1, (TimeSpan.FromMinutes(2) - restant()).TotalMilliseconds / montre.ElapsedMilliseconds, 0.1)
+        Onglet()
+    End Sub
+
+    <Test>
     Public Sub LesOptionsDuChronoBipentEtRougissentAuSeuil()
         Dim k = Onglet()
         Dim bipJoue = Function() CBool(GetType(Kumite).GetField("alarmeJouee15s", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(k))
@@ -231,15 +246,18 @@ Public Class CombatKumiteTests
     <Test>
     Public Sub LeTatamiEtLeMessageVontSurLesEcrans()
         Dim k = Onglet()
+        k.Button20.PerformClick()
+        Assert.AreEqual("1", k.Label29.Text, "jamais sous 1")
+        k.Button21.PerformClick()
         k.Button72.PerformClick()
         Try
             Dim ecran = Application.OpenForms.OfType(Of Form2)().Single()
+            Assert.AreEqual("2", ecran.Label5.Text, "l'écran s'ouvre sur le tatami réglé")
             k.Button20.PerformClick()
-            Assert.AreEqual("1", k.Label29.Text, "jamais sous 1")
+            Assert.AreEqual("1", ecran.Label5.Text)
             k.Button21.PerformClick()
             Assert.AreEqual({"2", "2"}, {k.Label29.Text, ecran.Label5.Text})
             k.Button20.PerformClick()
-            Assert.AreEqual("1", ecran.Label5.Text)
             k.TextBox6.Text = "Finale"
             Assert.AreEqual("Finale", ecran.Label28.Text)
             k.Button34.PerformClick()
@@ -332,12 +350,14 @@ Public Class ConsoleTests
         k.TabControl1.SelectedTab = k.TabPage1
         k.Button32.PerformClick()
         k.Button5.PerformClick()
-        k.Button10.PerformClick()
+        k.Button6.PerformClick()
         k.Button9.PerformClick()
         k.MiseaZeroPointageRouge.PerformClick()
-        Assert.AreEqual({"0", "0", "5", "1"}, {k.PointageRouge.Text, k.Label13.Text, k.PointageBleu.Text, k.Label22.Text})
+        Assert.AreEqual({"0", "0", "2", "2"}, {k.PointageRouge.Text, k.Label13.Text, k.PointageBleu.Text, k.Label43.Text}, "rouge 5, bleu 2 : l'écart reste positif")
+        k.Button10.PerformClick()
+        k.Button5.PerformClick()
         k.Button31.PerformClick()
-        Assert.AreEqual({"0", "0", "0"}, {k.PointageBleu.Text, k.Label22.Text, k.Label20.Text})
+        Assert.AreEqual({"0", "0", "0", "3"}, {k.PointageBleu.Text, k.Label22.Text, k.Label20.Text, k.Label43.Text})
     End Sub
 
     <Test>

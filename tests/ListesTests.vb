@@ -222,6 +222,13 @@ Public Class ListesTests
                 AvecDialogues(Sub() Cliquer(f.DataGridView1, 2, 0), DialogResult.Yes)
                 CollectionAssert.AreEqual({"Aiko", "Lyon", "Unsu", "Bruno", "Nice", "Jion", "Seniors", "4"},
                                           Textes(k.TextBox16, k.TextBox15, k.TextBox14, k.TextBox19, k.TextBox18, k.TextBox17, k.TextBox20, k.Label29))
+                ' Un nom envoyé d'un seul côté emporte le tatami et la catégorie de sa rencontre.
+                For Each cote In {"Combattant(e) Rouge", "Combattant(e) Bleu"}
+                    k.Label29.Text = "1" : k.TextBox20.Text = ""
+                    Cliquer(f.DataGridView1, 7, 0)
+                    f.Controls.OfType(Of ComboBox)().Single(Function(c) c.Visible).SelectedItem = cote
+                    CollectionAssert.AreEqual({"4", "Seniors"}, Textes(k.Label29, k.TextBox20), cote)
+                Next
                 EnregistrerEtRecharger(f)
                 Dim gardees = Lignes(f.DataGridView1)
                 f.Button1.PerformClick()

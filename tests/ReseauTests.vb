@@ -31,15 +31,20 @@ Public Class ReseauTests
         Assert.AreEqual(avant + 3, Val(k.PointageRouge.Text))
         Assert.AreEqual("0", k.PointageBleu.Text, "kumite-button48 retire l'ippon bleu")
         Assert.IsTrue(k.CheckBox1.Checked)
+        k.Button9.PerformClick()
+        Using Envoyer("kumite-resetscores")
+            Assert.IsTrue(Attendre(Function() k.PointageRouge.Text = "0" And k.PointageBleu.Text = "0"))
+        End Using
         k.TabControl1.SelectedTab = k.TabPage13
         k.TabControl7.SelectedTab = k.TabPage14
         Using Envoyer("rouge_juge1")
             Assert.IsTrue(Attendre(Function() k.Button87.Text = "Drapeau"))
         End Using
         k.TabControl1.SelectedTab = k.TabPage17
-        Using Envoyer("starttimer")
-            Assert.IsTrue(Attendre(Function() k.Timer15.Enabled))
+        Using Envoyer("starttimer", "click_button125")
+            Assert.IsTrue(Attendre(Function() k.Timer15.Enabled And Application.OpenForms.OfType(Of Form8)().Any()))
         End Using
+        k.ButtonOpenForm8.PerformClick()
         k.Button124.PerformClick()
         k.TabControl1.SelectedTab = k.TabPage1
         k.CheckBox1.Checked = False
