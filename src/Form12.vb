@@ -551,11 +551,9 @@ Public Class Form12
     End Function
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        ' The list is cleared only once the file has been read and checked, so an unreadable,
-        ' empty or short workbook leaves it as it was.
-        Dim wb = OuvrirClasseur(cheminFichier)
-        If wb Is Nothing Then Return
-        Using wb
+        ' The list is cleared only once the file has been checked, so an empty or short workbook
+        ' leaves it as it was.
+        Using wb As New XLWorkbook(cheminFichier)
             Dim ws = wb.Worksheet(1)
             Dim range = ws.RangeUsed()
             ' Export2ToExcel puts the title in row 1, so the used range starts there and RowCount

@@ -558,15 +558,12 @@ Partial Public Class Form13
     '//////////////////////// Code pour le Chargement  EXCEL \\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        Dim wb = OuvrirClasseur(cheminFichier)
-        If wb Is Nothing Then Return
-        Using wb
+        Using wb As New XLWorkbook(cheminFichier)
             Dim ws = wb.Worksheet(1)
             Dim usedRange = ws.RangeUsed()
 
             ' A file with a title and headers but no bouts has 2 used rows and is rejected. The
-            ' list is cleared only after this check, so an unreadable or empty file leaves it as
-            ' it was.
+            ' list is cleared only after this check, so an empty file leaves it as it was.
             If usedRange Is Nothing OrElse usedRange.RowCount() < 3 Then
                 MessageBox.Show("Fichier vide ou mal structuré.")
                 Exit Sub

@@ -145,12 +145,9 @@ Partial Public Class Kumite
     ''' </summary>
     ''' <param name="cheminFichier">Chemin complet du fichier Excel à charger</param>
     Private Sub ChargerDepuisExcel(cheminFichier As String)
-        ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
-        Dim workbook = OuvrirClasseur(cheminFichier)
-        If workbook Is Nothing Then Return
         DataGridView1.Rows.Clear()
         DataGridView1.Columns.Clear()
-        Using workbook
+        Using workbook As New XLWorkbook(cheminFichier)
             Dim worksheet = workbook.Worksheet(1)
             Dim range = worksheet.RangeUsed()
 
@@ -566,12 +563,9 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
-        Dim workbook = OuvrirClasseur(cheminFichier)
-        If workbook Is Nothing Then Return
         DataGridView2.Rows.Clear()
         DataGridView2.Columns.Clear()
-        Using workbook
+        Using workbook As New XLWorkbook(cheminFichier)
             Dim worksheet = workbook.Worksheet(1)
             Dim range = worksheet.RangeUsed()
 

@@ -116,12 +116,10 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub ChargerDepuis3Excel(cheminFichier As String)
-        ' The file is opened before the grid is cleared, so an unreadable file leaves the results.
-        Dim workbook = OuvrirClasseur(cheminFichier)
-        If workbook Is Nothing Then Return
         DataGridView3.Rows.Clear()
         DataGridView3.Columns.Clear()
-        Using workbook
+
+        Using workbook As New ClosedXML.Excel.XLWorkbook(cheminFichier)
             Dim ws As IXLWorksheet = workbook.Worksheet(1)
             Dim range As IXLRange = ws.RangeUsed()
 

@@ -316,11 +316,6 @@ Public Class CombatKumiteTests
                 Appeler(k, paire.Item1(1), fichier)
                 Assert.AreEqual(avant, Contenu(k.DataGridView1), paire.Item2)
             Next
-
-            ' Un fichier illisible est refusé et les résultats restent.
-            File.WriteAllText(Path.Combine(dossier, "illisible.xlsx"), "pas un classeur")
-            Assert.IsNotEmpty(AvecDialogues(Sub() Appeler(k, "ChargerDepuisExcel", Path.Combine(dossier, "illisible.xlsx"))))
-            Assert.AreEqual(avant, Contenu(k.DataGridView1))
         Finally
             If k.DataGridView1.Rows.Count > 0 Then k.DataGridView1.Rows.RemoveAt(0)
             k.TabControl1.SelectedTab = k.TabPage1

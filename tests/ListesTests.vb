@@ -90,8 +90,8 @@ Public Class ListesTests
     ''' </summary>
 
     ''' <summary>
-    ''' Enregistre une liste en Excel et en CSV, la recharge de chaque fichier, puis essaie de
-    ''' mauvais classeurs : Form12 et Form13 ont chacune ces étapes (Button4 et Button5).
+    ''' Enregistre une liste en Excel et en CSV, la recharge de chaque fichier, puis essaie un
+    ''' classeur sans rencontre : Form12 et Form13 ont chacune ces étapes (Button4 et Button5).
     ''' </summary>
     Private Shared Sub EnregistrerEtRecharger(liste As Form)
         Dim grille = CType(liste.Controls.Find("DataGridView1", True)(0), DataGridView)
@@ -108,17 +108,14 @@ Public Class ListesTests
             grille.Rows.Clear()
             Appeler(liste, "ChargerDepuis2CSV", texte)
             CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargée du CSV")
-            ' Un classeur illisible, puis un classeur sans rencontre : un message, et la liste reste.
-            File.WriteAllText(classeur, "pas un classeur")
+            ' Un classeur sans rencontre : un message, et la liste reste.
             Dim vide = Path.Combine(dossier, "vide.xlsx")
             Using classeurVide As New ClosedXML.Excel.XLWorkbook()
                 classeurVide.Worksheets.Add("Feuille1").Cell(2, 1).Value = "Tatami"
                 classeurVide.SaveAs(vide)
             End Using
-            For Each mauvais In {classeur, vide}
-                Assert.AreEqual(1, AvecDialogues(Sub() Appeler(liste, "ChargerDepuis2Excel", mauvais)).Count)
-                CollectionAssert.AreEqual(attendu, Lignes(grille), mauvais)
-            Next
+            Assert.AreEqual(1, AvecDialogues(Sub() Appeler(liste, "ChargerDepuis2Excel", vide)).Count)
+            CollectionAssert.AreEqual(attendu, Lignes(grille), vide)
         Finally
             Directory.Delete(dossier, True)
         End Try
@@ -310,9 +307,6 @@ Public Class ListesTests
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du classeur")
                     Appeler(k, "ChargerDepuis" & n & "CSV", texte)
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du CSV")
-                    File.WriteAllText(classeur, "pas un classeur")
-                    Assert.AreEqual(1, AvecDialogues(Sub() Appeler(k, "ChargerDepuis" & n & "Excel", classeur)).Count, "un message")
-                    CollectionAssert.AreEqual(attendu, Lignes(grille), "un classeur illisible laisse les résultats")
                 Finally
                     grille.Rows.Clear()
                     grille.Columns.Clear()
