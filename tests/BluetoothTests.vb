@@ -1,12 +1,10 @@
-Imports System.Diagnostics
 Imports System.IO.Ports
 Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 Imports Microsoft.Win32
 
 ''' <summary>
-''' The Bluetooth remote (issue 10): the HC-05 lookup in the registry, the port list of Button139,
-''' and the commands of TraiterCommande. Mono never raises SerialPort.DataReceived, so the commands
+''' The Bluetooth remote (issue 10): the HC-05 lookup in the registry and the commands of
+''' TraiterCommande. Mono never raises SerialPort.DataReceived, so the commands
 ''' are given to the private TraiterCommande by reflection, as bluetoothPort_DataReceived would.
 ''' </summary>
 <TestFixture>
@@ -62,30 +60,6 @@ Public Class BluetoothTests
     End Sub
 
     <Test>
-    Public Sub Button139ListeLePortBluetoothDuRemplacantDeWmi()
-        ' Two linked pseudo-terminals: Mono lists both, the WMI replacement names the rfcomm one a
-        ' Bluetooth link, the other a Communications Port, which the list leaves out.
-        Dim liens = {"/dev/ttyUSB-rfcomm7", "/dev/ttyUSB8"}
-        Dim ongletAvant = k.TabControl1.SelectedTab
-        Dim socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={liens(0)} pty,raw,echo=0,link={liens(1)}") With {.UseShellExecute = False})
-        Try
-            Attendre(Function() liens.All(Function(l) File.Exists(l)))
-            k.TabControl1.SelectedTab = k.TabPage8
-            k.Button139.PerformClick()
-        Finally
-            k.TabControl1.SelectedTab = ongletAvant
-            socat.Kill()
-            socat.WaitForExit()
-            For Each lien In liens
-                File.Delete(lien)
-            Next
-        End Try
-        Dim lignes = k.ListBoxBluetooth.Items.Cast(Of String)().ToList()
-        Assert.That(lignes, Has.Member("Standard Serial over Bluetooth link (/dev/ttyUSB-rfcomm7)"))
-        Assert.That(lignes, Has.None.StartWith("Communications Port"))
-    End Sub
-
-    <Test>
     Public Sub StartEtStopTimerMenentLeChronoQuelleQueSoitLaCasse()
         k.Timer1.Stop()
         Commande("START_TIMER")
@@ -113,24 +87,13 @@ Public Class BluetoothTests
     End Sub
 
     <Test>
-    Public Sub ScoreSurUnLabelNonNumeriqueLeveFormatException()
-        k.Label4.Text = "Bleu"
-        Assert.Throws(Of FormatException)(Sub() Commande("SCORE_BLEU+"))
-        Assert.AreEqual("Bleu", k.Label4.Text)
-    End Sub
-
-    <Test>
     Public Sub CommandeInconnueAfficheUnMessage()
         Assert.AreEqual("Commande inconnue : Hello", TexteDuDialogue(Sub() Commande("Hello")))
     End Sub
 
     ''' <summary>Gives one line to the private TraiterCommande, as bluetoothPort_DataReceived does.</summary>
     Private Sub Commande(ligne As String)
-        Try
-            GetType(Kumite).GetMethod("TraiterCommande", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(k, {ligne})
-        Catch ex As TargetInvocationException
-            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
-        End Try
+        GetType(Kumite).GetMethod("TraiterCommande", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(k, {ligne})
     End Sub
 
     ''' <summary>

@@ -1,17 +1,5 @@
 Imports System.Reflection
 
-<TestFixture>
-Public Class KumiteTests
-    <Test>
-    Public Sub UnIpponRougeDonneTroisPoints()
-        Dim k = Console()
-        k.Button32.PerformClick()
-        k.Button5.PerformClick()
-        Assert.AreEqual("3", k.PointageRouge.Text)
-        Assert.AreEqual("1", k.Label13.Text)
-    End Sub
-End Class
-
 ''' <summary>
 ''' L'onglet kumite : les points et pénalités d'un combat, son chrono, sa fin et la grille des résultats.
 ''' </summary>

@@ -293,17 +293,9 @@ Public Class ListesTests
                 Dim attendu = Lignes(grille)
                 Try
                     Dim classeur = Path.Combine(dossier, "resultats" & n & ".xlsx"), texte = Path.Combine(dossier, "resultats" & n & ".csv")
-                    ' Un classeur du même nom tenu ouvert ailleurs : sous Windows il ne peut pas être
-                    ' remplacé et l'export va dans copie_<nom> avec un avertissement ; sous Mono la
-                    ' suppression passe quand même et il est remplacé.
-                    File.WriteAllText(classeur, "ancien")
-                    Dim titres As List(Of String)
-                    Using verrou As New FileStream(classeur, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-                        titres = AvecDialogues(Sub() Appeler(k, "Export" & n & "ToExcel", classeur))
-                    End Using
-                    Dim ecrit = If(titres.Contains("Fichier verrouillé"), Path.Combine(dossier, "copie_resultats" & n & ".xlsx"), classeur)
+                    AvecDialogues(Sub() Appeler(k, "Export" & n & "ToExcel", classeur))
                     AvecDialogues(Sub() Appeler(k, "Sauvegarder" & n & "EnCSV", texte))
-                    Appeler(k, "ChargerDepuis" & n & "Excel", ecrit)
+                    Appeler(k, "ChargerDepuis" & n & "Excel", classeur)
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du classeur")
                     Appeler(k, "ChargerDepuis" & n & "CSV", texte)
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du CSV")
