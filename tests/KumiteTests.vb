@@ -292,6 +292,9 @@ Public Class CombatKumiteTests
     Public Sub LesResultatsSExportentEtSeRechargent()
         Dim k = Onglet()
         k.TabControl1.SelectedTab = k.TabPage18
+        ' Les chargements refont les colonnes de la grille : ses colonnes et ses lignes sont remises à la fin.
+        Dim colonnes = k.DataGridView1.Columns.Cast(Of DataGridViewColumn)().ToArray()
+        Dim lignes = k.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).ToArray()).ToList()
         k.AjouterLigneKumite("2", "Aiko", "1", "0", "0", "3", "Oui", "", "Bea", "0", "0", "1", "1", "Non", "", "Seniors")
         Dim avant = Contenu(k.DataGridView1)
         Dim dossier = Path.Combine(Path.GetTempPath(), "kumite-" & Guid.NewGuid().ToString("N"))
@@ -305,7 +308,10 @@ Public Class CombatKumiteTests
                 Assert.AreEqual(avant, Contenu(k.DataGridView1), paire.Item2)
             Next
         Finally
-            If k.DataGridView1.Rows.Count > 0 Then k.DataGridView1.Rows.RemoveAt(0)
+            k.DataGridView1.Rows.Clear()
+            k.DataGridView1.Columns.Clear()
+            k.DataGridView1.Columns.AddRange(colonnes)
+            lignes.ForEach(Sub(v) k.DataGridView1.Rows.Add(v))
             k.TabControl1.SelectedTab = k.TabPage1
             Directory.Delete(dossier, True)
         End Try
