@@ -76,7 +76,8 @@ Partial Public Class Form10
         Kumite.MiseAJourCouleurEtCalcul()
 
         ' Mettre à jour les Labels avec les valeurs des propriétés
-        ' Button104 ouvre la fenêtre sans ValeurInitiale* : les notes gardent alors leur "0" de départ.
+        ' Button104 ouvre la fenêtre sans ValeurInitiale* : les notes gardent alors leur "0" de départ,
+        ' que Double.Parse lit encore (restauration à 5 ou 7 juges ci-dessous, CalculerResultat).
         If ValeurInitiale1 IsNot Nothing Then
             Label39.Text = ValeurInitiale8
             Label40.Text = ValeurInitiale16
