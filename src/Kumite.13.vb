@@ -309,6 +309,7 @@ Partial Public Class Kumite
         Dim form11Instance As New Form11(index)
         AddHandler form11Instance.ValueSelected, AddressOf UpdateNumericUpDown
         form11Instance.ShowDialog()
+        form11Instance.Dispose()
     End Sub
 
     ''' <summary>

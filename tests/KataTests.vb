@@ -361,7 +361,8 @@ Public Class KataTests
     Public Sub UneNoteChoisieDansLeSelecteurVaAuBonJugeEtChangeLeTotal()
         Dim k = Console()
         Points(k)
-        Dim modal, choisi As Boolean
+        Dim modal As Boolean
+        Dim selecteur As Form11 = Nothing
         Dim tours = 0
         ' Le sélecteur est modal : une minuterie le remplit pendant son ShowDialog, et au bout de
         ' 5 s ferme tout dialogue resté ouvert plutôt que de bloquer la suite.
@@ -373,8 +374,8 @@ Public Class KataTests
                                            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
                                                f.Close()
                                            Next
-                                       ElseIf choix IsNot Nothing AndAlso choix.Visible AndAlso Not choisi Then
-                                           choisi = True
+                                       ElseIf choix IsNot Nothing AndAlso choix.Visible AndAlso selecteur Is Nothing Then
+                                           selecteur = choix
                                            modal = choix.Modal
                                            choix.TextBox1.Text = "8,5"
                                            choix.Button1.PerformClick()
@@ -385,6 +386,7 @@ Public Class KataTests
             minuterie.Start()
             k.Button55.PerformClick()
             Assert.IsTrue(modal, "le sélecteur s'ouvre en dialogue")
+            Assert.IsTrue(selecteur.IsDisposed, "le sélecteur fermé est libéré")
             Assert.AreEqual(8.5D, k.NumericUpDown20.Value, "index 0 : juge 1 rouge, première note")
             Assert.AreEqual(0D, k.NumericUpDown18.Value)
             Assert.AreEqual(15.5D, Nombre(k.Label153))
