@@ -190,6 +190,8 @@ Public Class KataTests
             k.Button98.PerformClick()
             Assert.AreEqual("Gagnant(e)", ecran.Label67.Text)
             Assert.IsTrue(ecran.Label67.Visible AndAlso Not ecran.Label9.Visible)
+            k.Button84.PerformClick()
+            Assert.IsFalse(ecran.Label9.Visible OrElse ecran.Label67.Visible, "la remise à zéro enlève le gagnant")
         Finally
             Drapeaux(k, k.TabPage15)
             k.Button104.PerformClick()
