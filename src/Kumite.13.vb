@@ -155,6 +155,10 @@ Partial Public Class Kumite
 
             Label152.Visible = False
             Label158.Visible = False
+            ' The hidden technical parts go back to their start value, so a result row does not
+            ' record those of an earlier weighted bout.
+            Label152.Text = "0"
+            Label158.Text = "0"
             Label83.Visible = False
             Label53.Visible = False
             MiseAJourCouleurEtCalcul()

@@ -261,6 +261,12 @@ Public Class KataTests
             k.RadioButton1.PerformClick()
             Assert.IsFalse(k.NumericUpDown19.Visible)
             Assert.AreEqual(22.5D, Nombre(k.Label153), "sans technique, la seule partie athlétique")
+            k.Button56.PerformClick()
+            k.Button56.PerformClick()
+            Dim ligne = k.DataGridView3.Rows(0)
+            Dim techniques = {ligne.Cells(4).Value, ligne.Cells(9).Value}
+            k.DataGridView3.Rows.Remove(ligne)
+            Assert.AreEqual({"0", "0"}, techniques, "aucune partie technique cachée dans la ligne")
         Finally
             RemettreLesPoints(k)
         End Try
