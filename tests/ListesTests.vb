@@ -85,11 +85,6 @@ Public Class ListesTests
     End Function
 
     ''' <summary>
-    ''' Étape privée lancée après une boîte de fichier (enregistrer/charger), qu'un test ne peut pas
-    ''' remplir : elle est appelée par réflexion avec le chemin que l'opérateur aurait choisi.
-    ''' </summary>
-
-    ''' <summary>
     ''' Enregistre une liste en Excel et en CSV, la recharge de chaque fichier, puis essaie un
     ''' classeur sans rencontre : Form12 et Form13 ont chacune ces étapes (Button4 et Button5).
     ''' </summary>
