@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Le kata par les commandes de Kumite : les drapeaux des juges (TabPage13), les notes et leurs modes
 ''' de calcul (TabPage2), l'écran de kata Form10 sur le second écran et le choix d'une note (Form11).
 ''' </summary>
@@ -159,6 +159,9 @@ Public Class KataTests
     <Test>
     Public Sub LEcranDeKataAuxDrapeauxMontreLesNomsLeTempsEtLeGagnant()
         Dim k = Console()
+        ' Cinq juges restés choisis aux points : l'écran aux drapeaux garde ses notes lisibles.
+        Points(k)
+        k.Button111.PerformClick()
         Drapeaux(k, k.TabPage15)
         k.TextBox16.Text = "Aiko" : k.TextBox19.Text = "Ben" : k.TextBox20.Text = "Kata U18"
         k.Button104.PerformClick()
@@ -197,6 +200,8 @@ Public Class KataTests
             k.Button104.PerformClick()
             Assert.AreEqual(0, Application.OpenForms.OfType(Of Form10)().Count())
             RemettreLesDrapeaux(k)
+            Points(k)
+            RemettreLesPoints(k)
         End Try
     End Sub
 
