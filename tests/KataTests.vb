@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Le kata par les commandes de Kumite : les drapeaux des juges (TabPage13), les notes et leurs modes
 ''' de calcul (TabPage2), l'écran de kata Form10 sur le second écran et le choix d'une note (Form11).
 ''' </summary>
