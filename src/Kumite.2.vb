@@ -54,6 +54,7 @@ Partial Public Class Kumite
     Dim alarmesActives As Boolean = False
     Dim ElapsedStopwatch As New Stopwatch()
     Dim horlogeMain As New Stopwatch()
+    Dim horloge10 As New Stopwatch()
     Dim label32Value As Integer = 0
     Dim label33Value As Integer = 0
     Private originalFontSizes As New Dictionary(Of Control, Single)()

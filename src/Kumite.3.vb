@@ -45,6 +45,7 @@ Partial Public Class Kumite
                 ' The button is clicked before timerMain is started, so the click handler runs
                 ' first.
                 Button18.PerformClick()
+                If Not timerMain.Enabled Then horlogeMain.Restart()
                 timerMain.Start()
             Case "kumite-button19"
                 Button19.PerformClick()

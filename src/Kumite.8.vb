@@ -311,11 +311,13 @@ Partial Public Class Kumite
     End Sub
 
     ''' <summary>
-    ''' Counts down a fixed 10 ms per tick, whatever time has really passed between ticks.
+    ''' Each tick takes off the time really passed since the last tick (or Button76's start),
+    ''' measured by horloge10.
     ''' </summary>
     Private Sub Timer10_Tick(sender As Object, e As EventArgs) Handles Timer10.Tick
-        ' Décrément basé sur 10 ms
-        timeRemaining = timeRemaining.Subtract(TimeSpan.FromMilliseconds(10))
+        ' On enlève le temps écoulé depuis le tick précédent
+        timeRemaining = timeRemaining.Subtract(horloge10.Elapsed)
+        horloge10.Restart()
 
         ' Vérifie si le temps est écoulé
         If timeRemaining.TotalMilliseconds <= 0 Then
@@ -339,7 +341,7 @@ Partial Public Class Kumite
         Dim formatted As String = String.Format("{0}:{1}:{2}",
         timeRemaining.Minutes.ToString("00"),
         timeRemaining.Seconds.ToString("00"),
-        timeRemaining.Milliseconds.ToString("0"))
+        (timeRemaining.Milliseconds \ 100).ToString())
 
         ' Runs on the first tick at or under 15 s, then alarme15sJouee keeps it from repeating
         ' until that flag is reset.
@@ -414,6 +416,7 @@ Partial Public Class Kumite
         timeRemaining = New TimeSpan(0, Val(TextBoxMinute.Text), Val(TextBoxSeconde.Text))
         finTraitee = False
         alarme15sJouee = False
+        horloge10.Restart()
         Timer10.Start()
     End Sub
 
@@ -561,9 +564,10 @@ Partial Public Class Kumite
     ''' </summary>
     Private Sub timerMain_Tick(sender As Object, e As EventArgs) Handles timerMain.Tick
         ' On enlève le temps écoulé depuis le tick précédent pour rester synchro avec l'horloge
-        correction = horlogeMain.Elapsed.TotalMilliseconds
+        Dim ecoule As TimeSpan = horlogeMain.Elapsed
         horlogeMain.Restart()
-        tempsRestant = tempsRestant.Subtract(TimeSpan.FromMilliseconds(correction))
+        correction = ecoule.TotalMilliseconds
+        tempsRestant = tempsRestant.Subtract(ecoule)
 
         If tempsRestant.TotalMilliseconds <= 0 Then
             'Quand tempsRestant atteint 0 on arrête le Timer timerMain

@@ -265,12 +265,15 @@ Public Class EcransTests
     Public Sub LeChronoDesEcransDecompteLeTempsSaisiJusquAZero()
         Dim k = Console()
         k.TextBoxMinute.Text = "0" : k.TextBoxSeconde.Text = "3"
+        Dim montre = Stopwatch.StartNew()
         Cliquer(k.Button76)
         Dim ecrans = Ouverts(Of Form8)()
         Try
             Assert.AreEqual(Screen.AllScreens.Length - 1, ecrans.Count)
             Assert.IsTrue(Attendre(Function() ecrans(0).Label22.Text.StartsWith("00:02")), "décompte depuis 00:03")
+            StringAssert.IsMatch("^00:02:\d$", ecrans(0).Label22.Text, "les dixièmes")
             Assert.IsTrue(Attendre(Function() ecrans(0).Label22.Text = "00:00:0", 15000), "fin à zéro")
+            Assert.Less(montre.ElapsedMilliseconds, 5500, "en temps réel")
         Finally
             Cliquer(k.Button76)
         End Try

@@ -313,6 +313,9 @@ Public Class KataTests
     <Test>
     Public Sub LEcranDeKataAuxPointsSuitLesNotesLesNomsEtLePointage()
         Dim k = Console()
+        k.TabControl1.SelectedTab = k.TabPage1
+        k.NumericUpDown5.Value = 2 : k.NumericUpDown6.Value = 0
+        k.Button33.PerformClick()
         Points(k)
         k.TextBox5.Text = "Aiko" : k.TextBox13.Text = "Ben"
         k.NumericUpDown20.Value = 7.5D
@@ -320,6 +323,7 @@ Public Class KataTests
         Try
             Dim ecran = EcranKata()
             Assert.AreEqual({"Aiko", "Ben"}, {ecran.Label2.Text, ecran.Label6.Text})
+            Assert.AreEqual({k.Label27.Text, k.Label28.Text}, {ecran.Label22.Text, ecran.Label23.Text}, "le temps de la console")
             Assert.AreEqual(7.5D, Nombre(ecran.Label18))
             Assert.AreEqual("Enlever pointage", k.Button2.Text)
             Assert.IsTrue(ecran.Panel6.Visible AndAlso ecran.Label9.Visible)

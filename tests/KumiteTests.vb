@@ -118,6 +118,12 @@ Public Class CombatKumiteTests
             k.Button19.PerformClick() : montre.Stop()
             Attendre(Function() False, 500)
         Next
+        ' Un départ à distance pendant qu'un autre onglet est affiché ne compte pas la pause non plus.
+        k.TabControl1.SelectedTab = k.TabPage17
+        Attendre(Function() False, 2000)
+        k.TraiterMessage("kumite-button18") : montre.Start()
+        Attendre(Function() False, 1500)
+        k.TraiterMessage("kumite-button19") : montre.Stop()
         Assert.AreEqual(1, (TimeSpan.FromMinutes(2) - restant()).TotalMilliseconds / montre.ElapsedMilliseconds, 0.1)
         Onglet()
     End Sub
