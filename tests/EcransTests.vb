@@ -32,9 +32,12 @@ Public Class EcransTests
 
     ''' <summary>
     ''' Répond au dialogue de fichier comme l'opérateur : le chemin tapé dans la zone du nom, puis le
-    ''' bouton Ouvrir/Enregistrer. Les messages qui suivent sont fermés.
+    ''' bouton Ouvrir/Enregistrer. Les messages qui suivent sont fermés. Le dialogue de Mono s'ouvre
+    ''' dans le dernier dossier retenu (~/.mono/mwf_config) ou, s'il n'existe plus, sur le Bureau :
+    ''' dans un dossier absent, il refuse tout fichier.
     ''' </summary>
     Private Shared Sub Choisir(chemin As String, bouton As Button)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler minuterie.Tick,
             Sub()
