@@ -17,6 +17,7 @@ Public Class Form12
 
             If result = DialogResult.Yes Then
                 DataGridView1.Rows.RemoveAt(e.RowIndex)
+                Button3.Tag = Nothing
             End If
         End If
     End Sub
@@ -26,8 +27,8 @@ Public Class Form12
     End Sub
 
     Private Sub Form12_Load(sender As Object, e As EventArgs) Handles Me.Load
-        If System.IO.File.Exists("data.csv") Then
-            Dim lignes As String() = System.IO.File.ReadAllLines("data.csv")
+        If System.IO.File.Exists(Path.Combine(Application.StartupPath, "data.csv")) Then
+            Dim lignes As String() = System.IO.File.ReadAllLines(Path.Combine(Application.StartupPath, "data.csv"))
             If lignes.Length > 0 Then
                 For Each ligne As String In lignes
                     Dim valeurs As String() = ligne.Split(";"c)
@@ -214,7 +215,7 @@ Public Class Form12
             Dim valeurExistante = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
             ' IsNumeric only checks the form of the text. The value must also lie within the
             ' editor's 1 to 100 range to be accepted.
-            If IsNumeric(valeurExistante) Then
+            If IsNumeric(valeurExistante) AndAlso Convert.ToDecimal(valeurExistante) >= numericEditor.Minimum AndAlso Convert.ToDecimal(valeurExistante) <= numericEditor.Maximum Then
                 numericEditor.Value = Convert.ToDecimal(valeurExistante)
             Else
                 numericEditor.Value = 1 ' valeur par défaut
@@ -246,13 +247,13 @@ Public Class Form12
             Return
         End If
 
-        ' From here on nothing happens unless a Kumite window is open. This also applies to the ✏️
-        ' column, which never uses that window.
+        ' From here on nothing happens unless a Kumite window is open, except in the ✏️ column,
+        ' which never uses that window.
         Dim f As Kumite
-        If Not Application.OpenForms.OfType(Of Kumite).Any() Then
+        If Not Application.OpenForms.OfType(Of Kumite).Any() AndAlso e.ColumnIndex <> 1 Then
             Return
         End If
-        f = Application.OpenForms.OfType(Of Kumite).First()
+        f = Application.OpenForms.OfType(Of Kumite).FirstOrDefault()
 
 
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
@@ -260,11 +261,11 @@ Public Class Form12
         ' ✏️ SI clique sur la colonne ✏️ (modifier)
         If e.ColumnIndex = 1 Then
             ' Fills the inputs but leaves the row unchanged until Button6 is pressed. The row
-            ' index is kept in Button3.Tag, while Button6 writes to CurrentRow.
+            ' index is kept in Button3.Tag, where Button6 writes the changes back.
             DataGridView1.Rows(e.RowIndex).Selected = True
 
             ' 1) Remplissage des champs sans modifier l'existant
-            NumericUpDown1.Value = Convert.ToDecimal(DataGridView1.Rows(e.RowIndex).Cells(3).Value)
+            NumericUpDown1.Value = Math.Max(NumericUpDown1.Minimum, Math.Min(Convert.ToDecimal(DataGridView1.Rows(e.RowIndex).Cells(3).Value), NumericUpDown1.Maximum))
             TextBox2.Text = DataGridView1.Rows(e.RowIndex).Cells(4).Value.ToString()
             TextBox3.Text = DataGridView1.Rows(e.RowIndex).Cells(5).Value.ToString()
             TextBox5.Text = DataGridView1.Rows(e.RowIndex).Cells(6).Value.ToString()
@@ -376,6 +377,8 @@ Public Class Form12
         ' Réinitialiser pour éviter une exécution en double
         clickedRow = -1
         clickedColumn = -1
+        ' Sans choix retenu, reprendre la même action à l'ouverture suivante la déclenche encore.
+        comboAction.SelectedIndex = -1
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -551,102 +554,111 @@ Public Class Form12
     End Function
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        ' The list is cleared only once the file has been checked, so an empty or short workbook
-        ' leaves it as it was.
-        Using wb As New XLWorkbook(cheminFichier)
-            Dim ws = wb.Worksheet(1)
-            Dim range = ws.RangeUsed()
-            ' Export2ToExcel puts the title in row 1, so the used range starts there and RowCount
-            ' is the last used row. A count below 3 means there is no data row.
-            If range Is Nothing OrElse range.RowCount() < 3 Then
-                MessageBox.Show("Fichier vide ou mal structuré.")
-                Exit Sub
-            End If
-            DataGridView1.Rows.Clear()
-            DataGridView1.Columns.Clear()
+        ' The list is cleared only once the file has been read and checked, so an empty, short or
+        ' unreadable workbook leaves it as it was.
+        Try
+            Using wb As New XLWorkbook(cheminFichier)
+                Dim ws = wb.Worksheet(1)
+                Dim range = ws.RangeUsed()
+                ' Export2ToExcel puts the title in row 1, so the used range starts there and RowCount
+                ' is the last used row. A count below 3 means there is no data row.
+                If range Is Nothing OrElse range.RowCount() < 3 Then
+                    MessageBox.Show("Fichier vide ou mal structuré.")
+                    Exit Sub
+                End If
+                DataGridView1.Rows.Clear()
+                DataGridView1.Columns.Clear()
 
-            DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+                DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
 
-            ' 🗑️ Colonne Supprimer
-            Dim btnSupprColonne As New DataGridViewButtonColumn()
-            btnSupprColonne.Name = "Supprimer"
-            btnSupprColonne.HeaderText = "🗑️"
-            btnSupprColonne.Text = "🗑️"
-            btnSupprColonne.UseColumnTextForButtonValue = True
-            btnSupprColonne.Width = 30
-            DataGridView1.Columns.Add(btnSupprColonne)
+                ' 🗑️ Colonne Supprimer
+                Dim btnSupprColonne As New DataGridViewButtonColumn()
+                btnSupprColonne.Name = "Supprimer"
+                btnSupprColonne.HeaderText = "🗑️"
+                btnSupprColonne.Text = "🗑️"
+                btnSupprColonne.UseColumnTextForButtonValue = True
+                btnSupprColonne.Width = 30
+                DataGridView1.Columns.Add(btnSupprColonne)
 
-            ' ✏️ Colonne Modifier
-            Dim btnModif As New DataGridViewButtonColumn()
-            btnModif.Name = "Modifier"
-            btnModif.HeaderText = "✏️"
-            btnModif.Text = "✏️"
-            btnModif.UseColumnTextForButtonValue = True
-            btnModif.Width = 30
-            DataGridView1.Columns.Add(btnModif)
+                ' ✏️ Colonne Modifier
+                Dim btnModif As New DataGridViewButtonColumn()
+                btnModif.Name = "Modifier"
+                btnModif.HeaderText = "✏️"
+                btnModif.Text = "✏️"
+                btnModif.UseColumnTextForButtonValue = True
+                btnModif.Width = 30
+                DataGridView1.Columns.Add(btnModif)
 
-            ' ➕ Colonne Ajouter
-            Dim btnAdd As New DataGridViewButtonColumn()
-            btnAdd.Name = "Ajouter"
-            btnAdd.HeaderText = "➕"
-            btnAdd.Text = "➕"
-            btnAdd.UseColumnTextForButtonValue = True
-            btnAdd.Width = 30
-            ' Excel column c lands at grid index c + 2, after the three button columns. For
-            ' example, column 1 (Tatami) goes to index 3.
-            DataGridView1.Columns.Add(btnAdd)
+                ' ➕ Colonne Ajouter
+                Dim btnAdd As New DataGridViewButtonColumn()
+                btnAdd.Name = "Ajouter"
+                btnAdd.HeaderText = "➕"
+                btnAdd.Text = "➕"
+                btnAdd.UseColumnTextForButtonValue = True
+                btnAdd.Width = 30
+                ' Excel column c lands at grid index c + 2, after the three button columns. For
+                ' example, column 1 (Tatami) goes to index 3.
+                DataGridView1.Columns.Add(btnAdd)
 
-            ' Créer les colonnes de données
-            For col As Integer = 1 To range.ColumnCount()
-                Dim nomColonne As String = ws.Cell(2, col).GetValue(Of String)()
-                Dim dgvCol As New DataGridViewTextBoxColumn()
-                dgvCol.Name = "Col" & col
-                dgvCol.HeaderText = nomColonne
-
-                ' These widths repeat the designer's for the seven data columns. Anything past
-                ' column 7 gets 100.
-                Select Case col
-                    Case 1 : dgvCol.Width = 60
-                    Case 2 : dgvCol.Width = 140
-                    Case 3 : dgvCol.Width = 125
-                    Case 4 : dgvCol.Width = 140
-                    Case 5 : dgvCol.Width = 125
-                    Case 6 : dgvCol.Width = 140
-                    Case 7 : dgvCol.Width = 80
-                    Case Else : dgvCol.Width = 100
-                End Select
-                DataGridView1.Columns.Add(dgvCol)
-
-            Next
-
-            ' Ajouter les données
-            For row As Integer = 3 To range.RowCount()
-                Dim ligne As New List(Of Object)
-                ligne.Add("🗑️") ' Colonne 0
-                ligne.Add("✏️") ' Colonne 1
-                ligne.Add("➕") ' Colonne 2
-                ' Every cell is read as text, so Tatami comes back as a string here.
+                ' Créer les colonnes de données
                 For col As Integer = 1 To range.ColumnCount()
-                    ligne.Add(ws.Cell(row, col).GetValue(Of String)())
+                    Dim nomColonne As String = ws.Cell(2, col).GetValue(Of String)()
+                    Dim dgvCol As New DataGridViewTextBoxColumn()
+                    dgvCol.Name = "Col" & col
+                    dgvCol.HeaderText = nomColonne
+
+                    ' These widths repeat the designer's for the seven data columns. Anything past
+                    ' column 7 gets 100.
+                    Select Case col
+                        Case 1 : dgvCol.Width = 60
+                        Case 2 : dgvCol.Width = 140
+                        Case 3 : dgvCol.Width = 125
+                        Case 4 : dgvCol.Width = 140
+                        Case 5 : dgvCol.Width = 125
+                        Case 6 : dgvCol.Width = 140
+                        Case 7 : dgvCol.Width = 80
+                        Case Else : dgvCol.Width = 100
+                    End Select
+                    DataGridView1.Columns.Add(dgvCol)
+
                 Next
-                DataGridView1.Rows.Add(ligne.ToArray())
-            Next
-        End Using
+
+                ' Ajouter les données
+                For row As Integer = 3 To range.RowCount()
+                    Dim ligne As New List(Of Object)
+                    ligne.Add("🗑️") ' Colonne 0
+                    ligne.Add("✏️") ' Colonne 1
+                    ligne.Add("➕") ' Colonne 2
+                    ' Every cell is read as text, so Tatami comes back as a string here.
+                    For col As Integer = 1 To range.ColumnCount()
+                        ligne.Add(ws.Cell(row, col).GetValue(Of String)())
+                    Next
+                    DataGridView1.Rows.Add(ligne.ToArray())
+                Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
 
     Private Sub ChargerDepuis2CSV(cheminFichier As String)
-        DataGridView1.Rows.Clear()
+        ' The file is read before the list is cleared, so an unreadable one leaves it as it was.
+        Try
+            Dim lignes = File.ReadAllLines(cheminFichier)
+            DataGridView1.Rows.Clear()
 
-        Dim lignes = File.ReadAllLines(cheminFichier)
-        ' An empty file still leaves the grid cleared.
-        If lignes.Length = 0 Then Exit Sub
+            ' An empty file still leaves the grid cleared.
+            If lignes.Length = 0 Then Exit Sub
 
-        ' The grid keeps its columns and the header line is skipped. Each row gets the three
-        ' button cells in front, as Button2 adds them, so ✏️, ➕ and data.csv keep their indexes.
-        For i As Integer = 1 To lignes.Length - 1
-            DataGridView1.Rows.Add(New Object() {"🗑️", "✏️", "➕"}.Concat(lignes(i).Split(";"c)).ToArray())
-        Next
+            ' The grid keeps its columns and the header line is skipped. Each row gets the three
+            ' button cells in front, as Button2 adds them, so ✏️, ➕ and data.csv keep their indexes.
+            For i As Integer = 1 To lignes.Length - 1
+                DataGridView1.Rows.Add(New Object() {"🗑️", "✏️", "➕"}.Concat(lignes(i).Split(";"c)).ToArray())
+            Next
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -679,8 +691,8 @@ Public Class Form12
     End Sub
 
     ''' <summary>
-    ''' CurrentRow is the row holding the current cell when the button is pressed. A ✏️ click also
-    ''' sets it.
+    ''' The changes go to the row that ✏️ loaded (Button3.Tag), whichever cell was clicked since;
+    ''' with none loaded, to CurrentRow, the row holding the current cell.
     ''' </summary>
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         ' Vérifier qu'une ligne est sélectionnée
@@ -690,7 +702,7 @@ Public Class Form12
         End If
 
         ' Modifier seulement les champs (3 à 8)
-        Dim rowIndex As Integer = DataGridView1.CurrentRow.Index
+        Dim rowIndex As Integer = If(Button3.Tag IsNot Nothing AndAlso CInt(Button3.Tag) < DataGridView1.Rows.Count, CInt(Button3.Tag), DataGridView1.CurrentRow.Index)
         ' Only cells 3 to 8 change. The time in cell 9 keeps its value, and DateTimePicker1 is not
         ' read.
         DataGridView1.Rows(rowIndex).Cells(3).Value = NumericUpDown1.Value
@@ -704,8 +716,8 @@ Public Class Form12
     End Sub
 
     Private Sub Form12_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        ' "data.csv" is a relative path, so it resolves against the process's current directory.
-        Using writer As New StreamWriter("data.csv")
+        ' data.csv stays in the program's folder, whatever folder a file dialog has made current.
+        Using writer As New StreamWriter(Path.Combine(Application.StartupPath, "data.csv"))
             For Each row As DataGridViewRow In DataGridView1.Rows
                 If Not row.IsNewRow Then
                     ' Every cell is written, the three button columns included, with no header
@@ -727,6 +739,7 @@ Public Class Form12
                 ' Cleared rows stay cleared across sessions because FormClosing rewrites data.csv
                 ' from the grid.
                 DataGridView1.Rows.Clear()
+                Button3.Tag = Nothing
             End If
         End If
     End Sub

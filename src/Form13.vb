@@ -14,10 +14,9 @@ Partial Public Class Form13
 
     Private Sub Form13_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Relative path, resolved against the current working directory rather than the
-        ' executable's folder.
-        If System.IO.File.Exists("dataKata13.csv") Then
-            Dim lignes = System.IO.File.ReadAllLines("dataKata13.csv")
+        ' Kept in the program's folder, whatever folder a file dialog has made current.
+        If System.IO.File.Exists(Path.Combine(Application.StartupPath, "dataKata13.csv")) Then
+            Dim lignes = System.IO.File.ReadAllLines(Path.Combine(Application.StartupPath, "dataKata13.csv"))
             If lignes.Length > 0 Then
                 For Each ligne In lignes
                     ' A value containing ';' splits into extra fields here. A line with more
@@ -125,6 +124,7 @@ Partial Public Class Form13
         If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             If MessageBox.Show("Supprimer cette ligne ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 DataGridView1.Rows.RemoveAt(e.RowIndex)
+                Button3.Tag = Nothing
             End If
         End If
     End Sub
@@ -210,9 +210,8 @@ Partial Public Class Form13
             numericEditor.SetBounds(finalPosN.X, finalPosN.Y, rectN.Width, rectN.Height)
 
             Dim cellVal = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
-            If IsNumeric(cellVal) Then
-                ' The editor accepts only 1 to 100. Assigning a number outside that range, such as
-                ' a tatami cell holding 0 or 150, throws ArgumentOutOfRangeException.
+            ' The editor accepts only 1 to 100: a tatami cell holding 0 or 150 starts it at 1.
+            If IsNumeric(cellVal) AndAlso Convert.ToDecimal(cellVal) >= numericEditor.Minimum AndAlso Convert.ToDecimal(cellVal) <= numericEditor.Maximum Then
                 numericEditor.Value = Convert.ToDecimal(cellVal)
             Else
                 numericEditor.Value = 1
@@ -246,12 +245,11 @@ Partial Public Class Form13
 
         Else
             ' Vérifier s'il y a une instance de Kumite ouverte
-            If Not Application.OpenForms().OfType(Of Kumite).Any() Then
+            If Not Application.OpenForms().OfType(Of Kumite).Any() AndAlso e.ColumnIndex <> 1 Then
                 Exit Sub
             End If
-            ' The open-form check above comes before the column test, so the edit button in column
-            ' 1 also does nothing while no Kumite form is open.
-            Dim fKumite As Kumite = Application.OpenForms().OfType(Of Kumite).First()
+            ' The edit button in column 1 loads the row whether or not a Kumite form is open.
+            Dim fKumite As Kumite = Application.OpenForms().OfType(Of Kumite).FirstOrDefault()
 
             ' Vérifier que la ligne est bien dans la table
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
@@ -264,7 +262,7 @@ Partial Public Class Form13
                 DataGridView1.Rows(e.RowIndex).Selected = True
 
                 ' Charger les données dans les champs de modification
-                NumericUpDown1.Value = Convert.ToDecimal(DataGridView1.Rows(e.RowIndex).Cells(3).Value)
+                NumericUpDown1.Value = Math.Max(NumericUpDown1.Minimum, Math.Min(Convert.ToDecimal(DataGridView1.Rows(e.RowIndex).Cells(3).Value), NumericUpDown1.Maximum))
                 TextBox2.Text = DataGridView1.Rows(e.RowIndex).Cells(4).Value.ToString()   ' Nom Combattant(e) Rouge
                 TextBox3.Text = DataGridView1.Rows(e.RowIndex).Cells(5).Value.ToString()    ' Équipe Combattant(e) Rouge
                 TextBox1.Text = DataGridView1.Rows(e.RowIndex).Cells(6).Value.ToString()   ' Champ Kata
@@ -274,8 +272,7 @@ Partial Public Class Form13
                 TextBox6.Text = DataGridView1.Rows(e.RowIndex).Cells(10).Value.ToString()    ' Catégorie
 
 
-                ' Button6 saves into DataGridView1.CurrentRow, not into this Tag. The click that
-                ' led here has made this row current.
+                ' Button6 saves into the row kept in this Tag, whichever cell is clicked before.
                 Button3.Tag = e.RowIndex ' Stocke l'index de la ligne à modifier
                 ' Affichage d'un message d'information
                 MessageBox.Show("Modifiez les champs et cliquez sur 'Enregistrer'.")
@@ -390,10 +387,11 @@ Partial Public Class Form13
 
         ' Cacher la combo box après l'action
         comboAction.Visible = False
-        ' SelectedIndex is left unchanged, so picking the same entry at the next opening raises no
-        ' SelectedIndexChanged.
         clickedRow = -1
         clickedColumn = -1
+        ' Without a kept choice, picking the same entry at the next opening raises
+        ' SelectedIndexChanged again.
+        comboAction.SelectedIndex = -1
 
     End Sub
 
@@ -558,105 +556,116 @@ Partial Public Class Form13
     '//////////////////////// Code pour le Chargement  EXCEL \\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        Using wb As New XLWorkbook(cheminFichier)
-            Dim ws = wb.Worksheet(1)
-            Dim usedRange = ws.RangeUsed()
+        ' An unreadable workbook, or one open in the spreadsheet application, only gives a message.
+        Try
+            Using wb As New XLWorkbook(cheminFichier)
+                Dim ws = wb.Worksheet(1)
+                Dim usedRange = ws.RangeUsed()
 
-            ' A file with a title and headers but no bouts has 2 used rows and is rejected. The
-            ' list is cleared only after this check, so an empty file leaves it as it was.
-            If usedRange Is Nothing OrElse usedRange.RowCount() < 3 Then
-                MessageBox.Show("Fichier vide ou mal structuré.")
-                Exit Sub
-            End If
-            DataGridView1.Rows.Clear()
-            DataGridView1.Columns.Clear()
+                ' A file with a title and headers but no bouts has 2 used rows and is rejected. The
+                ' list is cleared only after this check, so an empty or unreadable file leaves it as it
+                ' was.
+                If usedRange Is Nothing OrElse usedRange.RowCount() < 3 Then
+                    MessageBox.Show("Fichier vide ou mal structuré.")
+                    Exit Sub
+                End If
+                DataGridView1.Rows.Clear()
+                DataGridView1.Columns.Clear()
 
-            ' Désactivation pour éviter un redimensionnement coûteux
-            DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+                ' Désactivation pour éviter un redimensionnement coûteux
+                DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
 
-            ' Ajout des colonnes boutons
-            Dim colBtnSupprimer2 As New DataGridViewButtonColumn()
-            colBtnSupprimer2.Name = "Supprimer"
-            colBtnSupprimer2.HeaderText = "🗑️"
-            colBtnSupprimer2.Text = "🗑️"
-            colBtnSupprimer2.UseColumnTextForButtonValue = True
-            colBtnSupprimer2.Width = 30
-            DataGridView1.Columns.Add(colBtnSupprimer2)
+                ' Ajout des colonnes boutons
+                Dim colBtnSupprimer2 As New DataGridViewButtonColumn()
+                colBtnSupprimer2.Name = "Supprimer"
+                colBtnSupprimer2.HeaderText = "🗑️"
+                colBtnSupprimer2.Text = "🗑️"
+                colBtnSupprimer2.UseColumnTextForButtonValue = True
+                colBtnSupprimer2.Width = 30
+                DataGridView1.Columns.Add(colBtnSupprimer2)
 
-            Dim colBtnModifier2 As New DataGridViewButtonColumn()
-            colBtnModifier2.Name = "Modifier"
-            colBtnModifier2.HeaderText = "✏️"
-            colBtnModifier2.Text = "✏️"
-            colBtnModifier2.UseColumnTextForButtonValue = True
-            colBtnModifier2.Width = 30
-            DataGridView1.Columns.Add(colBtnModifier2)
+                Dim colBtnModifier2 As New DataGridViewButtonColumn()
+                colBtnModifier2.Name = "Modifier"
+                colBtnModifier2.HeaderText = "✏️"
+                colBtnModifier2.Text = "✏️"
+                colBtnModifier2.UseColumnTextForButtonValue = True
+                colBtnModifier2.Width = 30
+                DataGridView1.Columns.Add(colBtnModifier2)
 
-            Dim colBtnAjouter2 As New DataGridViewButtonColumn()
-            colBtnAjouter2.Name = "Ajouter"
-            colBtnAjouter2.HeaderText = "➕"
-            colBtnAjouter2.Text = "➕"
-            colBtnAjouter2.UseColumnTextForButtonValue = True
-            colBtnAjouter2.Width = 30
-            DataGridView1.Columns.Add(colBtnAjouter2)
+                Dim colBtnAjouter2 As New DataGridViewButtonColumn()
+                colBtnAjouter2.Name = "Ajouter"
+                colBtnAjouter2.HeaderText = "➕"
+                colBtnAjouter2.Text = "➕"
+                colBtnAjouter2.UseColumnTextForButtonValue = True
+                colBtnAjouter2.Width = 30
+                DataGridView1.Columns.Add(colBtnAjouter2)
 
-            ' Récupération des en-têtes depuis la 2e ligne du fichier Excel
-            Dim columnCount = usedRange.ColumnCount()
-            For col As Integer = 1 To columnCount
-                Dim headerText As String = ws.Cell(2, col).GetValue(Of String)()
-                Dim column As New DataGridViewTextBoxColumn()
-                ' The handlers shown address columns by index, so these names differ from the
-                ' designer's without affecting them.
-                column.Name = "Col" & col
-                column.HeaderText = headerText
+                ' Récupération des en-têtes depuis la 2e ligne du fichier Excel
+                Dim columnCount = usedRange.ColumnCount()
+                For col As Integer = 1 To columnCount
+                    Dim headerText As String = ws.Cell(2, col).GetValue(Of String)()
+                    Dim column As New DataGridViewTextBoxColumn()
+                    ' The handlers shown address columns by index, so these names differ from the
+                    ' designer's without affecting them.
+                    column.Name = "Col" & col
+                    column.HeaderText = headerText
 
-                ' Widths follow the grid's own column order, with 1 the tatami and 9 the time.
-                Select Case col
-                    Case 1 : column.Width = 60
-                    Case 2 : column.Width = 140
-                    Case 3 : column.Width = 125
-                    Case 4 : column.Width = 140
-                    Case 5 : column.Width = 140
-                    Case 6 : column.Width = 125
-                    Case 7 : column.Width = 140
-                    Case 8 : column.Width = 125
-                    Case 9 : column.Width = 80
-                    Case Else : column.Width = 100
-                End Select
+                    ' Widths follow the grid's own column order, with 1 the tatami and 9 the time.
+                    Select Case col
+                        Case 1 : column.Width = 60
+                        Case 2 : column.Width = 140
+                        Case 3 : column.Width = 125
+                        Case 4 : column.Width = 140
+                        Case 5 : column.Width = 140
+                        Case 6 : column.Width = 125
+                        Case 7 : column.Width = 140
+                        Case 8 : column.Width = 125
+                        Case 9 : column.Width = 80
+                        Case Else : column.Width = 100
+                    End Select
 
-                DataGridView1.Columns.Add(column)
-            Next
-
-            ' Chargement des données à partir de la 3e ligne
-            Dim rowCount = usedRange.RowCount()
-            ' Absolute sheet rows are paired with the used range's row count. They line up only
-            ' because the title occupies A1, which makes the range start at row 1.
-            For r As Integer = 3 To rowCount
-                Dim newRow As New List(Of Object)
-                newRow.Add("🗑️")
-                newRow.Add("✏️")
-                newRow.Add("➕")
-                For c As Integer = 1 To usedRange.ColumnCount()
-                    newRow.Add(ws.Cell(r, c).GetValue(Of String)())
+                    DataGridView1.Columns.Add(column)
                 Next
-                DataGridView1.Rows.Add(newRow.ToArray())
-            Next
-        End Using
+
+                ' Chargement des données à partir de la 3e ligne
+                Dim rowCount = usedRange.RowCount()
+                ' Absolute sheet rows are paired with the used range's row count. They line up only
+                ' because the title occupies A1, which makes the range start at row 1.
+                For r As Integer = 3 To rowCount
+                    Dim newRow As New List(Of Object)
+                    newRow.Add("🗑️")
+                    newRow.Add("✏️")
+                    newRow.Add("➕")
+                    For c As Integer = 1 To usedRange.ColumnCount()
+                        newRow.Add(ws.Cell(r, c).GetValue(Of String)())
+                    Next
+                    DataGridView1.Rows.Add(newRow.ToArray())
+                Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     '//////////////////////// Code pour le Chargement  CSV \\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\
 
     Private Sub ChargerDepuis2CSV(cheminFichier As String)
-        DataGridView1.Rows.Clear()
+        ' The file is read before the list is cleared, so an unreadable one leaves it as it was.
+        Try
+            Dim lignes As String() = System.IO.File.ReadAllLines(cheminFichier)
+            DataGridView1.Rows.Clear()
 
-        Dim lignes As String() = System.IO.File.ReadAllLines(cheminFichier)
-        If lignes.Length = 0 Then Exit Sub
+            If lignes.Length = 0 Then Exit Sub
 
-        ' The grid keeps its columns and the header line is skipped. Each row gets the three
-        ' button cells in front, as Button2 adds them, so ✏️, ➕ and dataKata13.csv keep their
-        ' indexes.
-        For i As Integer = 1 To lignes.Length - 1
-            DataGridView1.Rows.Add(New Object() {"🗑️", "✏️", "➕"}.Concat(lignes(i).Split(";"c)).ToArray())
-        Next
+            ' The grid keeps its columns and the header line is skipped. Each row gets the three
+            ' button cells in front, as Button2 adds them, so ✏️, ➕ and dataKata13.csv keep their
+            ' indexes.
+            For i As Integer = 1 To lignes.Length - 1
+                DataGridView1.Rows.Add(New Object() {"🗑️", "✏️", "➕"}.Concat(lignes(i).Split(";"c)).ToArray())
+            Next
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
     '//////Bouton de chargement de fichier
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -683,8 +692,8 @@ Partial Public Class Form13
             Exit Sub
         End If
 
-        ' Récupérer l'index de la ligne sélectionnée
-        Dim selectedIndex As Integer = DataGridView1.CurrentRow.Index
+        ' Récupérer l'index de la ligne chargée par ✏️ (Button3.Tag), sinon de la ligne sélectionnée
+        Dim selectedIndex As Integer = If(Button3.Tag IsNot Nothing AndAlso CInt(Button3.Tag) < DataGridView1.Rows.Count, CInt(Button3.Tag), DataGridView1.CurrentRow.Index)
 
         ' Mettre à jour la ligne sélectionnée avec les nouvelles valeurs des champs
         DataGridView1.Rows(selectedIndex).Cells(3).Value = NumericUpDown1.Value  ' Tatami
@@ -705,7 +714,7 @@ Partial Public Class Form13
         ' button columns, and no header line. Form13_Load can then re-add each line at the same
         ' column indexes. This differs from the exported CSV, which drops columns 0 to 2 and
         ' starts with a header.
-        Using writer As New StreamWriter("dataKata13.csv")
+        Using writer As New StreamWriter(Path.Combine(Application.StartupPath, "dataKata13.csv"))
             For Each row As DataGridViewRow In DataGridView1.Rows
                 If Not row.IsNewRow Then
                     Dim cells = row.Cells.Cast(Of DataGridViewCell)().Select(Function(cell) Convert.ToString(cell.Value))
@@ -725,6 +734,7 @@ Partial Public Class Form13
                 ' The session file is rebuilt from the grid on close, so an emptied list stays
                 ' empty in the next session.
                 DataGridView1.Rows.Clear()
+                Button3.Tag = Nothing
             End If
         End If
     End Sub

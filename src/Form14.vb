@@ -5,8 +5,8 @@
 ''' </summary>
 Partial Public Class Form14
 
-    ' Fichier de session, relatif au dossier courant comme dataKata13.csv.
-    Private Const FichierSession As String = "dataKata14.csv"
+    ' Fichier de session, dans le dossier du programme comme dataKata13.csv.
+    Private ReadOnly FichierSession As String = Path.Combine(Application.StartupPath, "dataKata14.csv")
 
     ' Ligne chargée par ✏️ dans les champs, que Button6 remplace ; -1 quand aucune.
     Private ligneModifiee As Integer = -1

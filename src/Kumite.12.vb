@@ -2,15 +2,23 @@ Partial Public Class Kumite
     Inherits Form
 
     Private Sub Calculf10()
+        If RadioButton2.Checked Then
+            ' The sums are written first, so Label153, Label38 and each form's Label9 and Label67
+            ' below copy the current ones. Example: NumericUpDown59 = 8.2 and NumericUpDown60 =
+            ' 7.6 give NumericUpDown69 = 15.8. Setting Value outside the control's
+            ' Minimum..Maximum throws ArgumentOutOfRangeException, so Maximum must hold the largest
+            ' possible pair sum.
+            NumericUpDown69.Value = NumericUpDown59.Value + NumericUpDown60.Value
+            NumericUpDown68.Value = NumericUpDown65.Value + NumericUpDown66.Value
+        End If
         ' The panel buttons are tested in this order, and only the first green one is handled.
         ' Button110 leads to the Juge3 display calls and Button111 to Juge5. Button113 and
         ' Button114 both lead to Juge7: Button113 mirrors one high and one low per mark, Button114
-        ' two of each. If no button is green, only the sum step at the end runs.
+        ' two of each. If no button is green, only the sum step above runs.
         If Button110.BackColor = Color.Green Then
             ' RadioButton1 mirrors only NumericUpDown32, NumericUpDown35 and the AT extremes.
             ' RadioButton2 adds the two parts of each sum, the Tech extremes and the Juge…tech
-            ' calls. With neither checked, this branch shows and mirrors nothing, and the sums at
-            ' the end are not recomputed.
+            ' calls. With neither checked, this branch shows and mirrors nothing.
             If RadioButton1.Checked Then
                 ' In this mode each pair of labels shows one value twice. In the RadioButton2
                 ' path, Label150 and Label125 instead show the parts of the sums. Decimal.ToString
@@ -49,13 +57,13 @@ Partial Public Class Kumite
                     frm.Label9.Text = NumericUpDown69.Value.ToString()
                     frm.Label67.Text = NumericUpDown68.Value.ToString()
                 Next
+                Label54.Visible = True
+                Label150.Visible = True
+                Label84.Visible = True
+                Label125.Visible = True
+                Label152.Visible = True
+                Label158.Visible = True
             End If
-            Label54.Visible = True
-            Label150.Visible = True
-            Label84.Visible = True
-            Label125.Visible = True
-            Label152.Visible = True
-            Label158.Visible = True
         ElseIf Button111.BackColor = Color.Green Then
             If RadioButton1.Checked Then
                 Label153.Text = NumericUpDown32.Value.ToString()
@@ -222,16 +230,6 @@ Partial Public Class Kumite
                     frm.Label67.Text = NumericUpDown68.Value.ToString()
                 Next
             End If
-        End If
-        If RadioButton2.Checked Then
-            ' These sums are written only after Label153, Label38 and each form's Label9 and
-            ' Label67 have already copied NumericUpDown69 and NumericUpDown68 above. Those labels
-            ' therefore show the sums as they stood when this method was entered. Example:
-            ' NumericUpDown59 = 8.2 and NumericUpDown60 = 7.6 give NumericUpDown69 = 15.8. Setting
-            ' Value outside the control's Minimum..Maximum throws ArgumentOutOfRangeException, so
-            ' Maximum must hold the largest possible pair sum.
-            NumericUpDown69.Value = NumericUpDown59.Value + NumericUpDown60.Value
-            NumericUpDown68.Value = NumericUpDown65.Value + NumericUpDown66.Value
         End If
     End Sub
 

@@ -658,9 +658,9 @@ Partial Public Class Kumite
 
 
                 newForm.Show()
-                ' Called once for each window opened, so two or three secondary screens give two
-                ' or three calls. The red side's fields come first, then the blue side's.
-                AjouterLigneKata2(Label29.Text, TextBox5.Text, Label150.Text, Label152.Text, Label153.Text, TextBox1.Text, TextBox13.Text, Label125.Text, Label158.Text, Label38.Text, TextBox7.Text, TextBox21.Text)
+                ' Called with the first window only, so the bout is recorded once however many
+                ' screens open. The red side's fields come first, then the blue side's.
+                If i = 0 Then AjouterLigneKata2(Label29.Text, TextBox5.Text, Label150.Text, Label152.Text, Label153.Text, TextBox1.Text, TextBox13.Text, Label125.Text, Label158.Text, Label38.Text, TextBox7.Text, TextBox21.Text)
                 GagnantRougeForms.Add(newForm)
 
             Next
@@ -711,8 +711,8 @@ Partial Public Class Kumite
 
                 newForm.Show()
                 ' Here the blue side's fields come first, then the red side's, which is the
-                ' reverse of the call in Button56_Click.
-                AjouterLigneKata2(Label29.Text, TextBox13.Text, Label125.Text, Label158.Text, Label38.Text, TextBox7.Text, TextBox5.Text, Label150.Text, Label152.Text, Label153.Text, TextBox1.Text, TextBox21.Text)
+                ' reverse of the call in Button56_Click. As there, only the first window records.
+                If i = 0 Then AjouterLigneKata2(Label29.Text, TextBox13.Text, Label125.Text, Label158.Text, Label38.Text, TextBox7.Text, TextBox5.Text, Label150.Text, Label152.Text, Label153.Text, TextBox1.Text, TextBox21.Text)
                 GagnantBleuForms.Add(newForm)
 
             Next

@@ -713,9 +713,6 @@ Partial Public Class Kumite
         Else
             ' Ouvrir une seule instance de Form8
             Dim newScreenForm As New Form8()
-            ' The form is added before the screen check. When no secondary screen exists, it stays
-            ' in the list without being shown, and the next click closes it.
-            form8Instances.Add(newScreenForm)
 
             Dim allScreens = Screen.AllScreens
             Dim secondaryScreens = allScreens.Where(Function(s) Not s.Primary).ToList()
@@ -724,6 +721,8 @@ Partial Public Class Kumite
                 MessageBox.Show("Aucun écran secondaire détecté.")
                 Return
             End If
+            ' Listed only once there is a screen to show it on, so the next click opens it again.
+            form8Instances.Add(newScreenForm)
 
             ' Uses at most three secondary screens.
             Dim screensToUse As Integer = Math.Min(3, secondaryScreens.Count)

@@ -111,31 +111,37 @@ Partial Public Class Kumite
     ''' </summary>
     ''' <param name="cheminFichier">Chemin complet du fichier CSV à charger</param>
     Private Sub ChargerDepuisCSV(cheminFichier As String)
-        ' Vide le DataGridView existant avant d’importer les nouvelles données
-        DataGridView1.Rows.Clear()
-        DataGridView1.Columns.Clear()
+        ' Lecture de toutes les lignes du fichier CSV, avant de vider la grille : un fichier
+        ' illisible la laisse telle quelle
+        Try
+            Dim allLines As String() = File.ReadAllLines(cheminFichier)
 
-        ' Lecture de toutes les lignes du fichier CSV
-        Dim allLines As String() = File.ReadAllLines(cheminFichier)
-        ' An empty file leaves the grid with no rows and no columns, because both were cleared
-        ' above.
-        If allLines.Length = 0 Then Return
+            ' Vide le DataGridView existant avant d’importer les nouvelles données
+            DataGridView1.Rows.Clear()
+            DataGridView1.Columns.Clear()
 
-        ' Lecture de la première ligne pour créer les colonnes dans le DataGridView
-        ' Cette ligne doit contenir les en-têtes séparés par des points-virgules
-        Dim headers = allLines(0).Split(";"c)
-        For Each header In headers
-            ' Ajoute une colonne avec le nom et l’étiquette (header)
-            DataGridView1.Columns.Add(header, header)
-        Next
+            ' An empty file leaves the grid with no rows and no columns, because both were cleared
+            ' above.
+            If allLines.Length = 0 Then Return
 
-        ' Parcours de toutes les autres lignes du fichier CSV
-        For i As Integer = 1 To allLines.Length - 1
-            ' Sépare chaque ligne par des points-virgules pour récupérer les cellules
-            Dim cells = allLines(i).Split(";"c)
-            ' Ajoute la ligne au DataGridView avec les valeurs correspondantes
-            DataGridView1.Rows.Add(cells)
-        Next
+            ' Lecture de la première ligne pour créer les colonnes dans le DataGridView
+            ' Cette ligne doit contenir les en-têtes séparés par des points-virgules
+            Dim headers = allLines(0).Split(";"c)
+            For Each header In headers
+                ' Ajoute une colonne avec le nom et l’étiquette (header)
+                DataGridView1.Columns.Add(header, header)
+            Next
+
+            ' Parcours de toutes les autres lignes du fichier CSV
+            For i As Integer = 1 To allLines.Length - 1
+                ' Sépare chaque ligne par des points-virgules pour récupérer les cellules
+                Dim cells = allLines(i).Split(";"c)
+                ' Ajoute la ligne au DataGridView avec les valeurs correspondantes
+                DataGridView1.Rows.Add(cells)
+            Next
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
@@ -145,42 +151,52 @@ Partial Public Class Kumite
     ''' </summary>
     ''' <param name="cheminFichier">Chemin complet du fichier Excel à charger</param>
     Private Sub ChargerDepuisExcel(cheminFichier As String)
-        DataGridView1.Rows.Clear()
-        DataGridView1.Columns.Clear()
-        Using workbook As New XLWorkbook(cheminFichier)
-            Dim worksheet = workbook.Worksheet(1)
-            Dim range = worksheet.RangeUsed()
+        Try
+            Using workbook As New XLWorkbook(cheminFichier)
+                Dim worksheet = workbook.Worksheet(1)
+                Dim range = worksheet.RangeUsed()
+                ' The grid is cleared only once the workbook is open and its first sheet holds
+                ' something, so an empty or unreadable file leaves it as it was.
+                If range Is Nothing Then
+                    MessageBox.Show("Fichier vide ou mal structuré.")
+                    Exit Sub
+                End If
+                DataGridView1.Rows.Clear()
+                DataGridView1.Columns.Clear()
 
-            ' Supprimer is inserted as column 0 before the sheet's columns, because the
-            ' CellContentClick handlers delete a row only when column index 0 is clicked. Each
-            ' data row gets the matching "Supprimer" text in front (see the row loop below).
-            DataGridView1.Columns.Add("Supprimer", "Supprimer")
-            Dim colCount = range.ColumnCount()
-            For col = 1 To colCount
-                Dim headerText = worksheet.Cell(2, col).GetValue(Of String)()
-                ' Columns are named Col1, Col2 and so on rather than by header text. The
-                ' name-based styling in the CellFormatting handlers therefore does not match
-                ' columns loaded this way.
-                DataGridView1.Columns.Add("Col" & col.ToString(), headerText)
-            Next
-
-            Dim rowCount = range.RowCount()
-            ' This reads the layout that Export2ToExcel and ExportToExcel write: row 1 is the
-            ' merged title, row 2 the headers, and data starts at row 3. ColumnCount and RowCount
-            ' are counted from the used range, but cells are read from column 1 and row 1. The two
-            ' agree only when the sheet starts at A1, as the export does. For example, an export
-            ' with 3 visible columns and 4 data rows gives A1:C6, so colCount is 3 and rows 3 to 6
-            ' are read.
-            For rowIndex = 3 To rowCount
-                Dim rowValues As New List(Of String)
-                rowValues.Add("Supprimer")
-                Dim colCount2 = range.ColumnCount()
-                For cellIndex = 1 To colCount2
-                    rowValues.Add(worksheet.Cell(rowIndex, cellIndex).GetValue(Of String)())
+                ' Supprimer is inserted as column 0 before the sheet's columns, because the
+                ' CellContentClick handlers delete a row only when column index 0 is clicked. Each
+                ' data row gets the matching "Supprimer" text in front (see the row loop below).
+                DataGridView1.Columns.Add("Supprimer", "Supprimer")
+                Dim colCount = range.ColumnCount()
+                For col = 1 To colCount
+                    Dim headerText = worksheet.Cell(2, col).GetValue(Of String)()
+                    ' Columns are named Col1, Col2 and so on rather than by header text. The
+                    ' name-based styling in the CellFormatting handlers therefore does not match
+                    ' columns loaded this way.
+                    DataGridView1.Columns.Add("Col" & col.ToString(), headerText)
                 Next
-                DataGridView1.Rows.Add(rowValues.ToArray())
-            Next
-        End Using
+
+                Dim rowCount = range.RowCount()
+                ' This reads the layout that Export2ToExcel and ExportToExcel write: row 1 is the
+                ' merged title, row 2 the headers, and data starts at row 3. ColumnCount and RowCount
+                ' are counted from the used range, but cells are read from column 1 and row 1. The two
+                ' agree only when the sheet starts at A1, as the export does. For example, an export
+                ' with 3 visible columns and 4 data rows gives A1:C6, so colCount is 3 and rows 3 to 6
+                ' are read.
+                For rowIndex = 3 To rowCount
+                    Dim rowValues As New List(Of String)
+                    rowValues.Add("Supprimer")
+                    Dim colCount2 = range.ColumnCount()
+                    For cellIndex = 1 To colCount2
+                        rowValues.Add(worksheet.Cell(rowIndex, cellIndex).GetValue(Of String)())
+                    Next
+                    DataGridView1.Rows.Add(rowValues.ToArray())
+                Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     ' 2. Suppression
@@ -536,63 +552,78 @@ Partial Public Class Kumite
     End Function
 
     Private Sub ChargerDepuis2CSV(cheminFichier As String)
-        ' Vide le DataGridView existant avant d’importer les nouvelles données
-        DataGridView2.Rows.Clear()
-        DataGridView2.Columns.Clear()
+        ' Lecture de toutes les lignes du fichier CSV, avant de vider la grille : un fichier
+        ' illisible la laisse telle quelle
+        Try
+            Dim allLines As String() = File.ReadAllLines(cheminFichier)
 
-        ' Lecture de toutes les lignes du fichier CSV
-        Dim allLines As String() = File.ReadAllLines(cheminFichier)
-        ' An empty file leaves DataGridView2 with no rows and no columns.
-        If allLines.Length = 0 Then Return
+            ' Vide le DataGridView existant avant d’importer les nouvelles données
+            DataGridView2.Rows.Clear()
+            DataGridView2.Columns.Clear()
 
-        ' Lecture de la première ligne pour créer les colonnes dans le DataGridView
-        ' Cette ligne doit contenir les en-têtes séparés par des points-virgules
-        Dim headers = allLines(0).Split(";"c)
-        For Each header In headers
-            ' Ajoute une colonne avec le nom et l’étiquette (header)
-            DataGridView2.Columns.Add(header, header)
-        Next
+            ' An empty file leaves DataGridView2 with no rows and no columns.
+            If allLines.Length = 0 Then Return
 
-        ' Parcours de toutes les autres lignes du fichier CSV
-        For i As Integer = 1 To allLines.Length - 1
-            ' Sépare chaque ligne par des points-virgules pour récupérer les cellules
-            Dim cells = allLines(i).Split(";"c)
-            ' Ajoute la ligne au DataGridView avec les valeurs correspondantes
-            DataGridView2.Rows.Add(cells)
-        Next
+            ' Lecture de la première ligne pour créer les colonnes dans le DataGridView
+            ' Cette ligne doit contenir les en-têtes séparés par des points-virgules
+            Dim headers = allLines(0).Split(";"c)
+            For Each header In headers
+                ' Ajoute une colonne avec le nom et l’étiquette (header)
+                DataGridView2.Columns.Add(header, header)
+            Next
+
+            ' Parcours de toutes les autres lignes du fichier CSV
+            For i As Integer = 1 To allLines.Length - 1
+                ' Sépare chaque ligne par des points-virgules pour récupérer les cellules
+                Dim cells = allLines(i).Split(";"c)
+                ' Ajoute la ligne au DataGridView avec les valeurs correspondantes
+                DataGridView2.Rows.Add(cells)
+            Next
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     Private Sub ChargerDepuis2Excel(cheminFichier As String)
-        DataGridView2.Rows.Clear()
-        DataGridView2.Columns.Clear()
-        Using workbook As New XLWorkbook(cheminFichier)
-            Dim worksheet = workbook.Worksheet(1)
-            Dim range = worksheet.RangeUsed()
+        Try
+            Using workbook As New XLWorkbook(cheminFichier)
+                Dim worksheet = workbook.Worksheet(1)
+                Dim range = worksheet.RangeUsed()
+                ' Cleared only once the workbook is open and not empty, as in ChargerDepuisExcel.
+                If range Is Nothing Then
+                    MessageBox.Show("Fichier vide ou mal structuré.")
+                    Exit Sub
+                End If
+                DataGridView2.Rows.Clear()
+                DataGridView2.Columns.Clear()
 
-            ' Supprimer is inserted as column 0 before the sheet's columns, because
-            ' DataGridView2_CellContentClick deletes a row only when column index 0 is clicked.
-            DataGridView2.Columns.Add("Supprimer", "Supprimer")
-            Dim colCount = range.ColumnCount()
-            For col = 1 To colCount
-                Dim headerText = worksheet.Cell(2, col).GetValue(Of String)()
-                ' Columns are named Col1, Col2 and so on. The name-based styling in
-                ' DataGridView2_CellFormatting therefore does not match columns loaded this way.
-                DataGridView2.Columns.Add("Col" & col.ToString(), headerText)
-            Next
-
-            Dim rowCount = range.RowCount()
-            ' Row 1 is the merged title and row 2 the headers, so data starts at row 3. This
-            ' matches Export2ToExcel and assumes the used range starts at A1.
-            For rowIndex = 3 To rowCount
-                Dim rowValues As New List(Of String)
-                rowValues.Add("Supprimer")
-                Dim colCount2 = range.ColumnCount()
-                For cellIndex = 1 To colCount2
-                    rowValues.Add(worksheet.Cell(rowIndex, cellIndex).GetValue(Of String)())
+                ' Supprimer is inserted as column 0 before the sheet's columns, because
+                ' DataGridView2_CellContentClick deletes a row only when column index 0 is clicked.
+                DataGridView2.Columns.Add("Supprimer", "Supprimer")
+                Dim colCount = range.ColumnCount()
+                For col = 1 To colCount
+                    Dim headerText = worksheet.Cell(2, col).GetValue(Of String)()
+                    ' Columns are named Col1, Col2 and so on. The name-based styling in
+                    ' DataGridView2_CellFormatting therefore does not match columns loaded this way.
+                    DataGridView2.Columns.Add("Col" & col.ToString(), headerText)
                 Next
-                DataGridView2.Rows.Add(rowValues.ToArray())
-            Next
-        End Using
+
+                Dim rowCount = range.RowCount()
+                ' Row 1 is the merged title and row 2 the headers, so data starts at row 3. This
+                ' matches Export2ToExcel and assumes the used range starts at A1.
+                For rowIndex = 3 To rowCount
+                    Dim rowValues As New List(Of String)
+                    rowValues.Add("Supprimer")
+                    Dim colCount2 = range.ColumnCount()
+                    For cellIndex = 1 To colCount2
+                        rowValues.Add(worksheet.Cell(rowIndex, cellIndex).GetValue(Of String)())
+                    Next
+                    DataGridView2.Rows.Add(rowValues.ToArray())
+                Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
 #End Region

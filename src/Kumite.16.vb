@@ -95,63 +95,76 @@ Partial Public Class Kumite
 #End Region
 #Region "Charger3"
     Private Sub ChargerDepuis3CSV(cheminFichier As String)
-        DataGridView3.Rows.Clear()
-        DataGridView3.Columns.Clear()
+        ' The file is read before the grid is cleared, so an unreadable one leaves it as it was.
+        Try
+            Dim lignes = System.IO.File.ReadAllLines(cheminFichier)
+            DataGridView3.Rows.Clear()
+            DataGridView3.Columns.Clear()
 
-        Dim lignes = System.IO.File.ReadAllLines(cheminFichier)
-        ' An empty file leaves the grid with no rows and no columns.
-        If lignes.Length = 0 Then Return
+            ' An empty file leaves the grid with no rows and no columns.
+            If lignes.Length = 0 Then Return
 
-        ' The split is on ';' with no quote handling, so a value containing ';' spills into the
-        ' next column. The first line gives both the column name and the header text.
-        Dim headers = lignes(0).Split(";"c)
-        For Each header In headers
-            DataGridView3.Columns.Add(header, header)
-        Next
+            ' The split is on ';' with no quote handling, so a value containing ';' spills into the
+            ' next column. The first line gives both the column name and the header text.
+            Dim headers = lignes(0).Split(";"c)
+            For Each header In headers
+                DataGridView3.Columns.Add(header, header)
+            Next
 
-        For i = 1 To lignes.Length - 1
-            Dim values = lignes(i).Split(";"c)
-            DataGridView3.Rows.Add(values)
-        Next
+            For i = 1 To lignes.Length - 1
+                Dim values = lignes(i).Split(";"c)
+                DataGridView3.Rows.Add(values)
+            Next
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     Private Sub ChargerDepuis3Excel(cheminFichier As String)
-        DataGridView3.Rows.Clear()
-        DataGridView3.Columns.Clear()
+        Try
+            Using workbook As New ClosedXML.Excel.XLWorkbook(cheminFichier)
+                Dim ws As IXLWorksheet = workbook.Worksheet(1)
+                Dim range As IXLRange = ws.RangeUsed()
+                ' Cleared only once the workbook is open and not empty, as in ChargerDepuisExcel.
+                If range Is Nothing Then
+                    MessageBox.Show("Fichier vide ou mal structuré.")
+                    Exit Sub
+                End If
+                DataGridView3.Rows.Clear()
+                DataGridView3.Columns.Clear()
 
-        Using workbook As New ClosedXML.Excel.XLWorkbook(cheminFichier)
-            Dim ws As IXLWorksheet = workbook.Worksheet(1)
-            Dim range As IXLRange = ws.RangeUsed()
+                ' Ajouter la colonne "Supprimer"
+                DataGridView3.Columns.Add("Supprimer", "Supprimer")
 
-            ' Ajouter la colonne "Supprimer"
-            DataGridView3.Columns.Add("Supprimer", "Supprimer")
-
-            ' Créer les colonnes Col1, Col2, ... selon ce qu'il y a en ligne 2
-            Dim nbColonnes = range.ColumnCount()
-            For col = 1 To nbColonnes
-                Dim headerText As String = ws.Cell(2, col).GetValue(Of String)()
-                DataGridView3.Columns.Add("Col" & col.ToString(), headerText)
-            Next
-
-            ' Lire les données à partir de la ligne 3
-            Dim nbLignes = range.RowCount()
-            ' RowCount is used as the last row number. This only lines up when the used range
-            ' starts at row 1, as in files written by Export3ToExcel, where row 1 is the title,
-            ' row 2 the headers and data starts at row 3.
-            For row = 3 To nbLignes
-                Dim rowData As New List(Of String)
-
-                ' This placeholder fills the Supprimer column, so every data value moves one cell
-                ' to the right.
-                rowData.Add("Supprimer")
-
-                For col = 1 To range.ColumnCount()
-                    rowData.Add(ws.Cell(row, col).GetValue(Of String)())
+                ' Créer les colonnes Col1, Col2, ... selon ce qu'il y a en ligne 2
+                Dim nbColonnes = range.ColumnCount()
+                For col = 1 To nbColonnes
+                    Dim headerText As String = ws.Cell(2, col).GetValue(Of String)()
+                    DataGridView3.Columns.Add("Col" & col.ToString(), headerText)
                 Next
-                DataGridView3.Rows.Add(rowData.ToArray())
-            Next
 
-        End Using
+                ' Lire les données à partir de la ligne 3
+                Dim nbLignes = range.RowCount()
+                ' RowCount is used as the last row number. This only lines up when the used range
+                ' starts at row 1, as in files written by Export3ToExcel, where row 1 is the title,
+                ' row 2 the headers and data starts at row 3.
+                For row = 3 To nbLignes
+                    Dim rowData As New List(Of String)
+
+                    ' This placeholder fills the Supprimer column, so every data value moves one cell
+                    ' to the right.
+                    rowData.Add("Supprimer")
+
+                    For col = 1 To range.ColumnCount()
+                        rowData.Add(ws.Cell(row, col).GetValue(Of String)())
+                    Next
+                    DataGridView3.Rows.Add(rowData.ToArray())
+                Next
+
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Erreur lors du chargement : " & ex.Message)
+        End Try
     End Sub
 
     Private Sub Button131_Click(sender As Object, e As EventArgs) Handles Button131.Click

@@ -20,23 +20,23 @@ Partial Public Class Kumite
             ' The button column sits at index 0, so data values in each row start at index 1.
             DataGridView1.Columns.Add(deleteButtonColumn)
 
-            ' Add the data columns
+            ' Add the data columns, in the order of the row inserted below
             DataGridView1.Columns.Add("LabelData", "Label29")
             DataGridView1.Columns.Add("TextboxData", "NomRouge")
             DataGridView1.Columns.Add("IpponRData", "Label13")
             DataGridView1.Columns.Add("WazaariRData", "Label15")
             DataGridView1.Columns.Add("YokoRData", "Label17")
             DataGridView1.Columns.Add("PointageData", "PointageRouge")
+            DataGridView1.Columns.Add("colText11", "Résultat11")
             DataGridView1.Columns.Add("PenaliteData", "PénalitéRouge")
             DataGridView1.Columns.Add("TextboxBleuData", "NomBleu")
             DataGridView1.Columns.Add("IpponBData", "Label22")
             DataGridView1.Columns.Add("WazaariBData", "Label20")
             DataGridView1.Columns.Add("YokoBData", "Label18")
             DataGridView1.Columns.Add("PointageBleuData", "PointageBleu")
+            DataGridView1.Columns.Add("colText12", "Résultat12")
             DataGridView1.Columns.Add("PenaliteBleuData", "PénalitéBleu")
             DataGridView1.Columns.Add("CategorieData", "Categorie")
-            DataGridView1.Columns.Add("colText11", "Résultat11")
-            DataGridView1.Columns.Add("colText12", "Résultat12")
 
         End If
 

@@ -26,27 +26,36 @@ Partial Public Class Kumite
 
     Private Sub EcouterMessages()
         While True
+            Dim listener As New TcpListener(IPAddress.Any, 5000)
             Try
-                Dim listener As New TcpListener(IPAddress.Any, 5000)
                 listener.Start()
-                Dim client As TcpClient = listener.AcceptTcpClient()
-                Dim stream As NetworkStream = client.GetStream()
-                Dim reader As New StreamReader(stream)
+                Using client As TcpClient = listener.AcceptTcpClient()
+                    Dim stream As NetworkStream = client.GetStream()
+                    Dim reader As New StreamReader(stream)
 
-                ' Recevoir le message
-                Dim message As String = reader.ReadLine()?.Trim()
+                    ' Recevoir le message
+                    Dim message As String = reader.ReadLine()?.Trim()
 
-                ' Debug : affiche le message reçu
-                Debug.WriteLine("Message reçu: " & message)
+                    ' Debug : affiche le message reçu
+                    Debug.WriteLine("Message reçu: " & message)
 
-                ProcessMessage(message)
+                    ' A connection closed before a whole line brings no message. The controls
+                    ' belong to the window's thread, so the message is handled there.
+                    If message IsNot Nothing Then Me.Invoke(Sub() ProcessMessage(message))
 
-                ' Fermer le client et la connexion
-                reader.Close()
-                stream.Close()
-                client.Close()
+                    ' Fermer le client et la connexion
+                    reader.Close()
+                    stream.Close()
+                    client.Close()
+                End Using
+            Catch ex As SocketException When ex.SocketErrorCode = SocketError.AddressAlreadyInUse
+                ' Port 5000 is already held (by Serveur): listening stops instead of retrying forever.
+                Debug.WriteLine("Erreur ListenForClients: " & ex.Message)
+                Exit While
             Catch ex As Exception
                 Debug.WriteLine("Erreur ListenForClients: " & ex.Message)
+            Finally
+                listener.Stop()
             End Try
         End While
     End Sub
@@ -576,7 +585,6 @@ Partial Public Class Kumite
         alarmeActive = True
 
         horlogeMain.Restart()
-        timerMain.Start()
 
         ' Démarrer le chronomètre si ce n'est pas déjà fait
         If timerMain.Enabled = False Then

@@ -299,6 +299,7 @@ Partial Public Class Kumite
         CheckForDiff()
 
         Timer3.Stop()
+        Timer4.Stop() ' sinon son prochain tick relance Timer3 et le clignotement
         TickCounter = 0
         ' The clock restarts from the NumericUpDown5 and NumericUpDown6 values, not from the time
         ' last shown.
@@ -596,6 +597,9 @@ Partial Public Class Kumite
             frm.TimerFlash10.Stop()
         Next
         Timer13.Stop()
+        ' The blink stopped here may have left the time hidden.
+        Label27.Visible = True
+        Label28.Visible = True
 
     End Sub
 

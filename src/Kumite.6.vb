@@ -318,9 +318,8 @@ Partial Public Class Kumite
                 Dim platBleu = CheckBox12.Checked
 
 
-                ' Inside the screen loop, so one result row is added for each secondary screen
-                ' opened: two secondary screens give two rows.
-                AjouterLigneKumite(Label29.Text, NomRouge.Text, Label13.Text, Label15.Text, Label17.Text, PointageRouge.Text, If(CheckBox11.Checked, "Oui", "Non"), Label200.Text, TextBox4.Text, Label22.Text, Label20.Text, Label18.Text, PointageBleu.Text, If(CheckBox12.Checked, "Oui", "Non"), Label201.Text, TextBox22.Text)
+                ' The bout is recorded once, with the first window, however many screens open.
+                If i = 0 Then AjouterLigneKumite(Label29.Text, NomRouge.Text, Label13.Text, Label15.Text, Label17.Text, PointageRouge.Text, If(CheckBox11.Checked, "Oui", "Non"), Label200.Text, TextBox4.Text, Label22.Text, Label20.Text, Label18.Text, PointageBleu.Text, If(CheckBox12.Checked, "Oui", "Non"), Label201.Text, TextBox22.Text)
                 GagnantRougeForms.Add(f)
             Next
         End If

@@ -218,6 +218,7 @@ Partial Public Class Kumite
 
 
         Timer3.Stop() 'arete le timer
+        Timer4.Stop() ' sinon son prochain tick relance Timer3 et le clignotement
         timerMain.Stop()
         MDX.TickCounter = 0 '0 hr ,0 min, 0 sec
         MDX.MNTE = Val(NumericUpDown5.Text) 'mon reglage de temps

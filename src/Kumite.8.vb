@@ -43,10 +43,10 @@ Partial Public Class Kumite
                 frm.TopMost = True
                 frm.Show()
                 frm.BringToFront()
-                ' Inside the loop, so one bout row is added per window opened: two secondary
-                ' screens give two identical rows. The tie-break flags are logged as "Oui"/"Non",
-                ' blue (CheckBox12) then red (CheckBox11).
-                AjouterLigneKumite(
+                ' The bout is recorded once, with the first window, however many screens open.
+                ' The tie-break flags are logged as "Oui"/"Non", blue (CheckBox12) then red
+                ' (CheckBox11).
+                If i = 0 Then AjouterLigneKumite(
                     Label29.Text,
                     TextBox4.Text,
                     Label22.Text,

@@ -114,10 +114,9 @@ Partial Public Class Kumite
                 f.StartPosition = FormStartPosition.Manual
                 f.Location = screens(i).Bounds.Location
                 f.Show()
-                ' AjouterLigneKata runs inside the loop, so it adds one row per window opened; two
-                ' secondary screens give two identical rows. The blue values come before the red
-                ' ones here.
-                AjouterLigneKata(Label29.Text, TextBox19.Text, Label133.Text, TextBox17.Text, TextBox16.Text, Label132.Text, TextBox14.Text, TextBox20.Text)
+                ' The bout is recorded once, with the first window, however many screens open.
+                ' The blue values come before the red ones here.
+                If i = 0 Then AjouterLigneKata(Label29.Text, TextBox19.Text, Label133.Text, TextBox17.Text, TextBox16.Text, Label132.Text, TextBox14.Text, TextBox20.Text)
                 GagnantBleuForms.Add(f)
             Next
         End If
@@ -170,7 +169,7 @@ Partial Public Class Kumite
                 f.Show()
 
                 ' Same as the blue case, but the red values come first in the row.
-                AjouterLigneKata(Label29.Text, TextBox16.Text, Label132.Text, TextBox14.Text, TextBox19.Text, Label133.Text, TextBox17.Text, TextBox20.Text)
+                If i = 0 Then AjouterLigneKata(Label29.Text, TextBox16.Text, Label132.Text, TextBox14.Text, TextBox19.Text, Label133.Text, TextBox17.Text, TextBox20.Text)
                 GagnantRougeForms.Add(f)
             Next
         End If

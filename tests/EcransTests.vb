@@ -116,7 +116,8 @@ Public Class EcransTests
 
     ''' <summary>
     ''' Les six boutons gagnants : chacun ouvre l'écran de son côté avec le nom, l'équipe et la photo
-    ''' saisis, enregistre le combat (une ligne par écran) et se ferme au second clic.
+    ''' saisis, enregistre le combat une fois quel que soit le nombre d'écrans, et se ferme au
+    ''' second clic.
     ''' </summary>
     <Test>
     Public Sub ChaqueVictoireOuvreLEcranDuGagnantAvecSonNomEtSaPhoto()
@@ -151,7 +152,7 @@ Public Class EcransTests
             Assert.IsTrue(ecran.IsDisposed, c.Gagnant.Name)
             c.Nom.Text = "" : c.Equipe.Text = ""
         Next
-        ' Un écran secondaire : chaque grille reçoit une ligne par victoire.
+        ' Chaque grille reçoit une ligne par victoire.
         Assert.AreEqual({lignes(0) + 2, lignes(1) + 2, lignes(2) + 2},
                         {k.DataGridView1.Rows.Count, k.DataGridView2.Rows.Count, k.DataGridView3.Rows.Count})
         ' L'équipe rouge modifiée pendant que l'écran du gagnant bleu est ouvert n'y va pas.

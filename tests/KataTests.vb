@@ -139,7 +139,7 @@ Public Class KataTests
             Dim lignes = k.DataGridView2.Rows.Count
             k.Button79.PerformClick()
             Assert.AreEqual(1, Application.OpenForms.OfType(Of Form3)().Count())
-            Assert.AreEqual(lignes + 1, k.DataGridView2.Rows.Count, "une ligne par écran secondaire")
+            Assert.AreEqual(lignes + 1, k.DataGridView2.Rows.Count, "une ligne par victoire")
             Dim ligne = k.DataGridView2.Rows(0)
             Assert.AreEqual({"Aiko", k.Label132.Text, "Ben", "Kata U18"}, {ligne.Cells(2).Value, ligne.Cells(3).Value, ligne.Cells(5).Value, ligne.Cells(8).Value})
             k.Button79.PerformClick()

@@ -104,6 +104,12 @@ Public Class CombatKumiteTests
         k.NumericUpDown6.Value = 30
         k.Button35.PerformClick()
         Assert.AreEqual("01:30 ", k.Label27.Text)
+        ' Un départ qui n'est pas une reprise part du temps réglé, même changé sans l'appliquer.
+        FinDuTemps(k)
+        k.Button35.PerformClick()
+        k.NumericUpDown5.Value = 1
+        k.Button18.PerformClick()
+        Assert.IsTrue(Attendre(Function() k.Label27.Text.StartsWith("00:59")), k.Label27.Text)
         Onglet()
     End Sub
 
@@ -179,6 +185,10 @@ Public Class CombatKumiteTests
         Assert.IsTrue(Attendre(Function() Not k.PointageRouge.Visible), "le rouge gagnant clignote")
         Assert.IsTrue(k.PointageBleu.Visible)
         Assert.IsTrue(Attendre(Function() Not k.Label27.Visible), "le temps écoulé clignote")
+        ' Le temps remis en place arrête ce clignotement, le temps affiché.
+        k.Button35.PerformClick()
+        Attendre(Function() False, 600)
+        Assert.IsTrue(k.Label27.Visible And Not k.Timer13.Enabled, "le temps remis ne clignote plus")
 
         ' 1-1 : le senshu bleu l'emporte.
         Cliquer(k.Button8)
@@ -312,6 +322,17 @@ Public Class CombatKumiteTests
                 AvecDialogues(Sub() Appeler(k, paire.Item1(0), fichier))
                 Appeler(k, paire.Item1(1), fichier)
                 Assert.AreEqual(avant, Contenu(k.DataGridView1), paire.Item2)
+            Next
+            ' Un classeur à la feuille vide ou illisible : un message, et la grille reste.
+            Dim vide = Path.Combine(dossier, "vide.xlsx"), illisible = Path.Combine(dossier, "illisible.xlsx")
+            Using classeur As New ClosedXML.Excel.XLWorkbook()
+                classeur.Worksheets.Add("Feuille1")
+                classeur.SaveAs(vide)
+            End Using
+            File.WriteAllText(illisible, "pas un classeur")
+            For Each fichier In {vide, illisible}
+                Assert.AreEqual(1, AvecDialogues(Sub() Appeler(k, "ChargerDepuisExcel", fichier)).Count, fichier)
+                Assert.AreEqual(avant, Contenu(k.DataGridView1), fichier)
             Next
         Finally
             k.DataGridView1.Rows.Clear()

@@ -38,22 +38,30 @@ Public Class ListesTests
     End Function
 
     ''' <summary>
-    ''' Met de côté le fichier de session d'une liste (dossier courant), lance l'action, ferme les
-    ''' listes restées ouvertes et remet le fichier tel qu'il était.
+    ''' Met de côté le fichier de session d'une liste (dossier du programme), lance l'action dans un
+    ''' autre dossier courant, comme après un dialogue de fichier sous Windows, ferme les listes
+    ''' restées ouvertes et remet le fichier tel qu'il était.
     ''' </summary>
     Private Shared Sub AvecSession(nom As String, action As Action)
-        Dim chemin = Path.GetFullPath(nom)
+        Dim chemin = Session(nom)
         Dim avant As Byte() = If(File.Exists(chemin), File.ReadAllBytes(chemin), Nothing)
         File.Delete(chemin)
+        Dim courant = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.GetTempPath()
         Try
             action()
         Finally
+            Environment.CurrentDirectory = courant
             For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is Form12 OrElse TypeOf x Is Form13 OrElse TypeOf x Is Form14).ToList()
                 f.Close()
             Next
             If avant Is Nothing Then File.Delete(chemin) Else File.WriteAllBytes(chemin, avant)
         End Try
     End Sub
+
+    Private Shared Function Session(nom As String) As String
+        Return Path.Combine(Application.StartupPath, nom)
+    End Function
 
     ''' <summary>Tape une rencontre dans les champs d'une liste (les katas seulement si la liste en a) et l'ajoute.</summary>
     Private Shared Function Ajouter(liste As Form, rouge As String, bleu As String) As List(Of String)
@@ -103,14 +111,17 @@ Public Class ListesTests
             grille.Rows.Clear()
             Appeler(liste, "ChargerDepuis2CSV", texte)
             CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargée du CSV")
-            ' Un classeur sans rencontre : un message, et la liste reste.
-            Dim vide = Path.Combine(dossier, "vide.xlsx")
+            ' Un classeur sans rencontre ou illisible : un message, et la liste reste.
+            Dim vide = Path.Combine(dossier, "vide.xlsx"), illisible = Path.Combine(dossier, "illisible.xlsx")
             Using classeurVide As New ClosedXML.Excel.XLWorkbook()
                 classeurVide.Worksheets.Add("Feuille1").Cell(2, 1).Value = "Tatami"
                 classeurVide.SaveAs(vide)
             End Using
-            Assert.AreEqual(1, AvecDialogues(Sub() Appeler(liste, "ChargerDepuis2Excel", vide)).Count)
-            CollectionAssert.AreEqual(attendu, Lignes(grille), vide)
+            File.WriteAllText(illisible, "pas un classeur")
+            For Each fichier In {vide, illisible}
+                Assert.AreEqual(1, AvecDialogues(Sub() Appeler(liste, "ChargerDepuis2Excel", fichier)).Count, fichier)
+                CollectionAssert.AreEqual(attendu, Lignes(grille), fichier)
+            Next
         Finally
             Directory.Delete(dossier, True)
         End Try
@@ -122,7 +133,7 @@ Public Class ListesTests
             Sub()
                 ' La deuxième ligne a un champ de trop (un ';' tapé dans un nom) : elle est écartée
                 ' sans empêcher l'ouverture.
-                File.WriteAllLines("data.csv", {"🗑️;✏️;➕;2;Aiko;Lyon;Bruno;Nice;Seniors;10:00:00",
+                File.WriteAllLines(Session("data.csv"), {"🗑️;✏️;➕;2;Aiko;Lyon;Bruno;Nice;Seniors;10:00:00",
                                                 "🗑️;✏️;➕;2;Ai;ko;Lyon;Bruno;Nice;Seniors;10:00:00"})
                 Dim f = Ouvrir(Of Form12)(Function(x) x.Button135)
                 Assert.AreEqual(1, f.DataGridView1.Rows.Count)
@@ -146,12 +157,14 @@ Public Class ListesTests
                 Ajouter(f, "Aiko", "Bruno")
                 Ajouter(f, "Chloé", "Dana")
                 Assert.AreEqual("", f.TextBox2.Text, "les champs sont vidés après l'ajout")
-                ' ✏️ charge la rencontre dans les champs ; Button6 l'y remet modifiée.
+                ' ✏️ charge la rencontre dans les champs ; Button6 l'y remet modifiée, même si une
+                ' case d'une autre ligne a été cliquée entre-temps.
                 AvecDialogues(Sub() Cliquer(g, 1, 1), DialogResult.OK)
                 Assert.AreEqual("Chloé", f.TextBox2.Text)
                 f.TextBox2.Text = "Chloe"
+                AvecDialogues(Sub() Cliquer(g, 5, 0), DialogResult.No)
                 AvecDialogues(Sub() f.Button6.PerformClick())
-                Assert.AreEqual("Chloe", g.Rows(1).Cells(4).Value)
+                Assert.AreEqual({"Aiko", "Chloe"}, {g.Rows(0).Cells(4).Value, g.Rows(1).Cells(4).Value})
                 ' 🗑️ et Button7 demandent confirmation : Non garde, Oui retire.
                 AvecDialogues(Sub() Cliquer(g, 0, 0), DialogResult.No)
                 Assert.AreEqual(2, g.Rows.Count)
@@ -184,6 +197,10 @@ Public Class ListesTests
                 choix.SelectedItem = "Combattant(e) Rouge"
                 CollectionAssert.AreEqual({"Bruno", "Nice", "Bruno"}, Textes(k.NomRouge, k.EquipeRouge, k.TextBox4))
                 Assert.IsFalse(choix.Visible)
+                ' La même action choisie à nouveau agit encore.
+                Cliquer(f.DataGridView1, 4, 0)
+                choix.SelectedItem = "Combattant(e) Rouge"
+                CollectionAssert.AreEqual({"Aiko", "Lyon"}, Textes(k.NomRouge, k.EquipeRouge))
             End Sub)
         k.Button32.PerformClick()
         remettre()
@@ -206,7 +223,7 @@ Public Class ListesTests
         Dim remettre = Noter(k.TextBox16, k.TextBox15, k.TextBox14, k.TextBox19, k.TextBox18, k.TextBox17, k.TextBox20, k.Label29)
         AvecSession("dataKata13.csv",
             Sub()
-                File.WriteAllText("dataKata13.csv", "🗑️;✏️;➕;2;Ai;ko;Lyon;Unsu;Bruno;Nice;Jion;Seniors;10:00:00" & vbLf)
+                File.WriteAllText(Session("dataKata13.csv"), "🗑️;✏️;➕;2;Ai;ko;Lyon;Unsu;Bruno;Nice;Jion;Seniors;10:00:00" & vbLf)
                 Dim f = Ouvrir(Of Form13)(Function(x) x.Button136)
                 Assert.AreEqual(0, f.DataGridView1.Rows.Count, "la ligne au champ de trop est écartée")
                 f.NumericUpDown1.Value = 4
@@ -215,12 +232,19 @@ Public Class ListesTests
                 CollectionAssert.AreEqual({"Aiko", "Lyon", "Unsu", "Bruno", "Nice", "Jion", "Seniors", "4"},
                                           Textes(k.TextBox16, k.TextBox15, k.TextBox14, k.TextBox19, k.TextBox18, k.TextBox17, k.TextBox20, k.Label29))
                 ' Un nom envoyé d'un seul côté emporte le tatami et la catégorie de sa rencontre.
-                For Each cote In {"Combattant(e) Rouge", "Combattant(e) Bleu"}
+                For Each cote In {"Combattant(e) Rouge", "Combattant(e) Bleu", "Combattant(e) Bleu"}
                     k.Label29.Text = "1" : k.TextBox20.Text = ""
                     Cliquer(f.DataGridView1, 7, 0)
                     f.Controls.OfType(Of ComboBox)().Single(Function(c) c.Visible).SelectedItem = cote
                     CollectionAssert.AreEqual({"4", "Seniors"}, Textes(k.Label29, k.TextBox20), cote)
                 Next
+                ' ✏️ puis un clic dans une autre ligne : Button6 modifie la ligne chargée.
+                Ajouter(f, "Chloé", "Dana")
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 1, 0), DialogResult.OK)
+                f.TextBox2.Text = "Aika"
+                AvecDialogues(Sub() Cliquer(f.DataGridView1, 5, 1), DialogResult.No)
+                AvecDialogues(Sub() f.Button6.PerformClick())
+                Assert.AreEqual({"Aika", "Chloé"}, {f.DataGridView1.Rows(0).Cells(4).Value, f.DataGridView1.Rows(1).Cells(4).Value})
                 EnregistrerEtRecharger(f)
                 Dim gardees = Lignes(f.DataGridView1)
                 f.Button1.PerformClick()
@@ -294,6 +318,17 @@ Public Class ListesTests
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du classeur")
                     Appeler(k, "ChargerDepuis" & n & "CSV", texte)
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du CSV")
+                    ' Une feuille vide ou un fichier illisible : un message, et la grille reste.
+                    Dim vide = Path.Combine(dossier, "vide.xlsx"), illisible = Path.Combine(dossier, "illisible.xlsx")
+                    Using classeurVide As New ClosedXML.Excel.XLWorkbook()
+                        classeurVide.Worksheets.Add("Feuille1")
+                        classeurVide.SaveAs(vide)
+                    End Using
+                    File.WriteAllText(illisible, "pas un classeur")
+                    For Each fichier In {vide, illisible}
+                        Assert.AreEqual(1, AvecDialogues(Sub() Appeler(k, "ChargerDepuis" & n & "Excel", fichier)).Count, fichier)
+                        CollectionAssert.AreEqual(attendu, Lignes(grille), fichier)
+                    Next
                 Finally
                     grille.Rows.Clear()
                     grille.Columns.Clear()
