@@ -440,13 +440,13 @@ Partial Public Class Form10
     End Sub
     ''' <summary>
     ''' Stores a clone, so the PictureBox keeps its own copy after the caller disposes or changes
-    ''' its image. If the argument is Nothing, the previous image stays in place. The replaced image
-    ''' is not disposed here.
+    ''' its image. If the argument is Nothing, the previous image stays in place. The replaced clone
+    ''' is disposed.
     ''' </summary>
     Public Sub SetImage1(img As Image)
 
         If img IsNot Nothing Then
-            PictureBox3.Image = CType(img.Clone(), Image)
+            RemplacerImage(PictureBox3, CType(img.Clone(), Image))
         End If
     End Sub
     ''' <summary>
@@ -455,7 +455,7 @@ Partial Public Class Form10
     Public Sub SetImage1r(img As Image)
 
         If img IsNot Nothing Then
-            PictureBox2.Image = CType(img.Clone(), Image)
+            RemplacerImage(PictureBox2, CType(img.Clone(), Image))
         End If
     End Sub
     ''' <summary>
@@ -464,7 +464,7 @@ Partial Public Class Form10
     Public Sub SetImage1b(img As Image)
 
         If img IsNot Nothing Then
-            PictureBox1.Image = CType(img.Clone(), Image)
+            RemplacerImage(PictureBox1, CType(img.Clone(), Image))
         End If
     End Sub
     ''' <summary>

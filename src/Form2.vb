@@ -73,7 +73,7 @@ Public Class Form2
     ''' </summary>
     Public Sub SetImage(img As Image)
         If img IsNot Nothing Then
-            PictureBox2.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox2, DirectCast(img.Clone(), Image))
         End If
     End Sub
 
@@ -82,7 +82,7 @@ Public Class Form2
     ''' </summary>
     Public Sub SetImage1(img As Image)
         If img IsNot Nothing Then
-            PictureBox3.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox3, DirectCast(img.Clone(), Image))
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Public Class Form2
     ''' </summary>
     Public Sub SetImage2(img As Image)
         If img IsNot Nothing Then
-            PictureBox1.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox1, DirectCast(img.Clone(), Image))
         End If
     End Sub
 

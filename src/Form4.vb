@@ -39,7 +39,7 @@ Public Class Form4
     ''' </summary>
     Public Sub Set3Image(img As Image)
         If img IsNot Nothing Then
-            PictureBox3.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox3, DirectCast(img.Clone(), Image))
         End If
     End Sub
 
@@ -48,7 +48,7 @@ Public Class Form4
     ''' </summary>
     Public Sub Set4Image(img As Image)
         If img IsNot Nothing Then
-            PictureBox1.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox1, DirectCast(img.Clone(), Image))
         End If
     End Sub
 End Class

@@ -35,7 +35,7 @@ Public Class Form6
     ''' </summary>
     Public Sub Set6Image(img As Image)
         If img IsNot Nothing Then
-            PictureBox1.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox1, DirectCast(img.Clone(), Image))
         End If
     End Sub
 

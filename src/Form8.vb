@@ -22,7 +22,7 @@ Public Class Form8
     ''' </summary>
     Public Sub SetImage(img As Image)
         If img IsNot Nothing Then
-            PictureBox4.Image = DirectCast(img.Clone(), Image)
+            RemplacerImage(PictureBox4, DirectCast(img.Clone(), Image))
         End If
     End Sub
 

@@ -100,7 +100,7 @@ Partial Public Class Kumite
         openImg.Filter = "Choose Image(*.jpg;*.png;*.gif;*.jpeg)|*.jpg;*.png;*.gif;*.jpeg"
         If openImg.ShowDialog() = DialogResult.OK Then
             ' Image.FromFile keeps the file locked while the image is in use.
-            PictureBox2.Image = Image.FromFile(openImg.FileName)
+            RemplacerImage(PictureBox2, Image.FromFile(openImg.FileName))
         End If
         ' The sync runs even when the dialog is cancelled, and then re-pushes the current image.
         Sync2ImageToForm10r()
@@ -112,7 +112,7 @@ Partial Public Class Kumite
         ' l'utilisateur peut choisir un fichier
         openImg.Filter = "Choose Image(*.jpg;*.png;*.gif;*.jpeg)|*.jpg;*.png;*.gif;*.jpeg"
         If openImg.ShowDialog() = DialogResult.OK Then
-            PictureBox7.Image = Image.FromFile(openImg.FileName)
+            RemplacerImage(PictureBox7, Image.FromFile(openImg.FileName))
         End If
         Sync2ImageToForm10b()
         SyncImageToForm4b()
@@ -126,7 +126,7 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub Button116_Click(sender As Object, e As EventArgs) Handles Button116.Click
-        PictureBox7.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox7, Image.FromFile("REP/placeholder.png"))
         Sync2ImageToForm10b()
         SyncImageToForm4b()
     End Sub

@@ -183,23 +183,25 @@ Partial Public Class Kumite
 
     Public Function TrouverPortBluetooth(nomBluetooth As String) As String
         Try
-            Dim devicesKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\BTHPORT\Parameters\Devices")
-            If devicesKey Is Nothing Then Return Nothing
-            For Each deviceName As String In devicesKey.GetSubKeyNames()
-                Dim deviceKey As RegistryKey = devicesKey.OpenSubKey(deviceName)
-                Dim nameValue As Object = deviceKey.GetValue("Name")
-                If nameValue IsNot Nothing AndAlso nameValue.ToString().Contains(nomBluetooth) Then
-                    For Each portName As String In SerialPort.GetPortNames()
-                        Dim testPort As New SerialPort(portName)
-                        Try
-                            testPort.Open()
-                            testPort.Close()
-                            Return portName
-                        Catch ex As Exception
-                        End Try
-                    Next
-                End If
-            Next
+            Using devicesKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\BTHPORT\Parameters\Devices")
+                If devicesKey Is Nothing Then Return Nothing
+                For Each deviceName As String In devicesKey.GetSubKeyNames()
+                    Using deviceKey As RegistryKey = devicesKey.OpenSubKey(deviceName)
+                        Dim nameValue As Object = deviceKey.GetValue("Name")
+                        If nameValue IsNot Nothing AndAlso nameValue.ToString().Contains(nomBluetooth) Then
+                            For Each portName As String In SerialPort.GetPortNames()
+                                Dim testPort As New SerialPort(portName)
+                                Try
+                                    testPort.Open()
+                                    testPort.Close()
+                                    Return portName
+                                Catch ex As Exception
+                                End Try
+                            Next
+                        End If
+                    End Using
+                Next
+            End Using
         Catch ex As Exception
             MessageBox.Show("Erreur détection COM : " & ex.Message)
         End Try

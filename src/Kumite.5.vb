@@ -103,7 +103,7 @@ Partial Public Class Kumite
         If openDialog.ShowDialog() = DialogResult.OK Then
             ' Charger l'image dans la PictureBox
 
-            PictureBox1.Image = Image.FromFile(openDialog.FileName)
+            RemplacerImage(PictureBox1, Image.FromFile(openDialog.FileName))
 
         End If
     End Sub
@@ -111,7 +111,7 @@ Partial Public Class Kumite
     Private Sub Button12_Click(sender As Object, e As EventArgs)
         ' The relative path is resolved against the process working directory, not the
         ' executable's folder.
-        PictureBox1.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox1, Image.FromFile("REP/placeholder.png"))
 
         'On peut toujours supprimer mais juste mettre une image par défaut
     End Sub
@@ -133,7 +133,7 @@ Partial Public Class Kumite
         openDialog.Filter = "Choose Image(*.jpg;*.png;*.gif;*.jpeg)|*.jpg;*.png;*.gif;*.jpeg"
         If openDialog.ShowDialog() = DialogResult.OK Then
             ' Charger l'image dans la PictureBox
-            PictureBox3.Image = Image.FromFile(openDialog.FileName)
+            RemplacerImage(PictureBox3, Image.FromFile(openDialog.FileName))
         End If
     End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class Kumite
         openDialog.Filter = "Choose Image(*.jpg;*.png;*.gif;*.jpeg)|*.jpg;*.png;*.gif;*.jpeg"
         If openDialog.ShowDialog() = DialogResult.OK Then
             ' Charger l'image dans la PictureBox
-            PictureBox4.Image = Image.FromFile(openDialog.FileName)
+            RemplacerImage(PictureBox4, Image.FromFile(openDialog.FileName))
         End If
         ' These syncs run even when the dialog is cancelled, so the current PictureBox4 image is
         ' pushed to every display either way.
@@ -689,12 +689,12 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub Button13_Click(sender As Object, e As EventArgs)
-        PictureBox3.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox3, Image.FromFile("REP/placeholder.png"))
 
     End Sub
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
-        PictureBox4.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox4, Image.FromFile("REP/placeholder.png"))
         ' The open timer screens (form8Instances) get a copy of the placeholder.
         SyncImage2ToForm8()
 

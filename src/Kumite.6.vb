@@ -239,7 +239,7 @@ Partial Public Class Kumite
         ' Image.FromFile keeps the file open while the image is in use. On Cancel the picture is
         ' unchanged, but the syncs below still push the current image, which may be Nothing.
         If dialog.ShowDialog() = DialogResult.OK Then
-            PictureBox1.Image = Image.FromFile(dialog.FileName)
+            RemplacerImage(PictureBox1, Image.FromFile(dialog.FileName))
         End If
         SyncImageToForm2()
         SyncImageToForm3()

@@ -109,7 +109,7 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub Button12_Click_1(sender As Object, e As EventArgs) Handles Button12.Click
-        PictureBox1.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox1, Image.FromFile("REP/placeholder.png"))
         For Each frm In form2Instances
             frm.PictureBox2.Image = Nothing
         Next
@@ -127,7 +127,7 @@ Partial Public Class Kumite
         OpenFile.Filter = "Choose Image(*.jpg;*.png;*.gif;*.jpeg)|*.jpg;*.png;*.gif;*.jpeg"
         If OpenFile.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Image.FromFile keeps the file open for as long as the image lives.
-            PictureBox3.Image = Image.FromFile(OpenFile.FileName)
+            RemplacerImage(PictureBox3, Image.FromFile(OpenFile.FileName))
         End If
         ' Runs even when the dialog is cancelled, so open screens get the current image again.
         SyncImage1ToForm2()
@@ -152,7 +152,7 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub Button13_Click_1(sender As Object, e As EventArgs) Handles Button13.Click
-        PictureBox3.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox3, Image.FromFile("REP/placeholder.png"))
         For Each frm In form2Instances
             frm.PictureBox3.Image = Nothing
         Next
@@ -305,7 +305,7 @@ Partial Public Class Kumite
     End Sub
 
     Private Sub Button75_Click(sender As Object, e As EventArgs) Handles Button75.Click
-        PictureBox2.Image = Image.FromFile("REP/placeholder.png")
+        RemplacerImage(PictureBox2, Image.FromFile("REP/placeholder.png"))
         Sync2ImageToForm10r()
         SyncImageToForm3r()
     End Sub

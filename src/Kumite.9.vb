@@ -241,7 +241,7 @@ Partial Public Class Kumite
         If ofd.ShowDialog() = DialogResult.OK Then
             ' Image.FromFile keeps the file locked until the image is disposed. If the dialog is
             ' cancelled, the previous image stays and the sync below still runs.
-            PictureBox5.Image = Image.FromFile(ofd.FileName)
+            RemplacerImage(PictureBox5, Image.FromFile(ofd.FileName))
         End If
         ' Appel interne pour synchroniser l'image sur tous les formulaires 4b existants
         SyncImageToForm4b()
