@@ -272,7 +272,7 @@ Partial Public Class Form13
                 TextBox6.Text = DataGridView1.Rows(e.RowIndex).Cells(10).Value.ToString()    ' Catégorie
 
 
-                ' Button6 saves into the row kept in this Tag, whichever cell is clicked before.
+                ' Button6 saves into the row kept in this Tag, whichever cell is clicked before saving.
                 Button3.Tag = e.RowIndex ' Stocke l'index de la ligne à modifier
                 ' Affichage d'un message d'information
                 MessageBox.Show("Modifiez les champs et cliquez sur 'Enregistrer'.")
