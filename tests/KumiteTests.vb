@@ -324,13 +324,7 @@ Public Class CombatKumiteTests
                 Assert.AreEqual(avant, Contenu(k.DataGridView1), paire.Item2)
             Next
             ' Un classeur à la feuille vide ou illisible : un message, et la grille reste.
-            Dim vide = Path.Combine(dossier, "vide.xlsx"), illisible = Path.Combine(dossier, "illisible.xlsx")
-            Using classeur As New ClosedXML.Excel.XLWorkbook()
-                classeur.Worksheets.Add("Feuille1")
-                classeur.SaveAs(vide)
-            End Using
-            File.WriteAllText(illisible, "pas un classeur")
-            For Each fichier In {vide, illisible}
+            For Each fichier In ClasseursVideEtIllisible(dossier)
                 Assert.AreEqual(1, AvecDialogues(Sub() Appeler(k, "ChargerDepuisExcel", fichier)).Count, fichier)
                 Assert.AreEqual(avant, Contenu(k.DataGridView1), fichier)
             Next

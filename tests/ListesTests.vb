@@ -319,13 +319,7 @@ Public Class ListesTests
                     Appeler(k, "ChargerDepuis" & n & "CSV", texte)
                     CollectionAssert.AreEqual(attendu, Lignes(grille), "rechargés du CSV")
                     ' Une feuille vide ou un fichier illisible : un message, et la grille reste.
-                    Dim vide = Path.Combine(dossier, "vide.xlsx"), illisible = Path.Combine(dossier, "illisible.xlsx")
-                    Using classeurVide As New ClosedXML.Excel.XLWorkbook()
-                        classeurVide.Worksheets.Add("Feuille1")
-                        classeurVide.SaveAs(vide)
-                    End Using
-                    File.WriteAllText(illisible, "pas un classeur")
-                    For Each fichier In {vide, illisible}
+                    For Each fichier In ClasseursVideEtIllisible(dossier)
                         Assert.AreEqual(1, AvecDialogues(Sub() Appeler(k, "ChargerDepuis" & n & "Excel", fichier)).Count, fichier)
                         CollectionAssert.AreEqual(attendu, Lignes(grille), fichier)
                     Next

@@ -51,6 +51,17 @@ Public Module Programme
         Return titres
     End Function
 
+    ''' <summary>Writes into the folder a workbook whose sheet is empty and an unreadable .xlsx file.</summary>
+    Public Function ClasseursVideEtIllisible(dossier As String) As String()
+        Dim vide = Path.Combine(dossier, "vide.xlsx"), illisible = Path.Combine(dossier, "illisible.xlsx")
+        Using classeur As New ClosedXML.Excel.XLWorkbook()
+            classeur.Worksheets.Add("Feuille1")
+            classeur.SaveAs(vide)
+        End Using
+        File.WriteAllText(illisible, "pas un classeur")
+        Return {vide, illisible}
+    End Function
+
     ''' <summary>Calls a private file step of a window, where its button would first open a file dialog.</summary>
     Public Sub Appeler(cible As Object, methode As String, chemin As String)
         cible.GetType().GetMethod(methode, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cible, {chemin})
