@@ -14,7 +14,7 @@ Partial Public Class Form10
     ''' judges beats 5 and 5 beats 7. If a button text is changed, or neither radio button is
     ''' checked, no branch runs and nothing is updated.
     ''' </summary>
-    Public Sub Calcule()
+    Public Sub AfficherPanneauRouge()
         ' The 3-judge branches call no colour routine, so nothing is highlighted for three judges.
         If Kumite.Button110.Text = "3 Juges activé" And Kumite.RadioButton1.Checked = True Then
             Call Juge3f10(Kumite.RadioButton1.Checked)

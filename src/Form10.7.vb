@@ -57,7 +57,7 @@ Partial Public Class Form10
 
     ''' <summary>
     ''' Same colour reset as Juge7B1, and also sets Visible on every label it touches to isVisible.
-    ''' Calcul only calls it inside a branch where RadioButton1.Checked is True, so from there it
+    ''' AfficherPanneauBleu only calls it inside a branch where RadioButton1.Checked is True, so from there it
     ''' always shows the panel.
     ''' </summary>
     Public Sub Juge71f10b(isVisible As Boolean)
@@ -261,7 +261,7 @@ Partial Public Class Form10
     ''' matching branch wins: if the 3-judge caption is active, the 5- and 7-judge captions are
     ''' never checked. If neither radio button is checked, nothing changes.
     ''' </summary>
-    Public Sub Calcul()
+    Public Sub AfficherPanneauBleu()
         If Kumite.Button110.Text = "3 Juges activé" And Kumite.RadioButton1.Checked = True Then
             ' The argument is RadioButton1.Checked, which is always True inside this branch.
             Juge3f10b(Kumite.RadioButton1.Checked)

@@ -249,11 +249,9 @@ Public Class Form12
 
         ' From here on nothing happens unless a Kumite window is open, except in the ✏️ column,
         ' which never uses that window.
-        Dim f As Kumite
         If Not Application.OpenForms.OfType(Of Kumite).Any() AndAlso e.ColumnIndex <> 1 Then
             Return
         End If
-        f = Application.OpenForms.OfType(Of Kumite).FirstOrDefault()
 
 
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
@@ -382,9 +380,7 @@ Public Class Form12
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ' The string "1" is converted to Decimal at run time, which compiles only with Option
-        ' Strict Off.
-        NumericUpDown1.Value = "1"
+        NumericUpDown1.Value = 1
         TextBox2.Clear()
         TextBox3.Clear()
         TextBox4.Clear()
@@ -540,7 +536,7 @@ Public Class Form12
     End Sub
 
 
-    Private Function IsFil2eInUse(filePath As String) As Boolean
+    Private Function IsFile2InUse(filePath As String) As Boolean
         Try
             ' FileShare.None fails while any other handle is open. FileNotFoundException and
             ' DirectoryNotFoundException derive from IOException, so a missing file also reports

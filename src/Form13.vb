@@ -249,7 +249,6 @@ Partial Public Class Form13
                 Exit Sub
             End If
             ' The edit button in column 1 loads the row whether or not a Kumite form is open.
-            Dim fKumite As Kumite = Application.OpenForms().OfType(Of Kumite).FirstOrDefault()
 
             ' Vérifier que la ligne est bien dans la table
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
@@ -494,9 +493,9 @@ Partial Public Class Form13
                 Dim ws = wb.Worksheets.Add("Feuille1")
 
                 ' Colonnes à exclure pour l'export Excel (les colonnes boutons)
-                Dim excludedColumnsCsv As New List(Of Integer) From {0, 1, 2}
+                Dim excludedColumns As New List(Of Integer) From {0, 1, 2}
                 ' With the twelve grid columns this count is 9, so the title spans A1 to I1.
-                Dim visibleColumnCount As Integer = DataGridView1.Columns.Cast(Of DataGridViewColumn).Count(Function(col) Not excludedColumnsCsv.Contains(col.Index))
+                Dim visibleColumnCount As Integer = DataGridView1.Columns.Cast(Of DataGridViewColumn).Count(Function(col) Not excludedColumns.Contains(col.Index))
 
                 ' Title
                 ws.Cell(1, 1).Value = Label1.Text
@@ -512,7 +511,7 @@ Partial Public Class Form13
                 ' This is the layout ChargerDepuis2Excel expects when reading back: title in row
                 ' 1, headers in row 2, data from row 3.
                 For j As Integer = 0 To DataGridView1.Columns.Count - 1
-                    If Not excludedColumnsCsv.Contains(j) Then
+                    If Not excludedColumns.Contains(j) Then
                         ws.Cell(2, targetExcelColumn).Value = DataGridView1.Columns(j).HeaderText
                         ws.Cell(2, targetExcelColumn).Style.Font().Bold = True
                         targetExcelColumn += 1
@@ -525,7 +524,7 @@ Partial Public Class Form13
                     If Not row.IsNewRow Then
                         targetExcelColumn = 1
                         For j As Integer = 0 To DataGridView1.Columns.Count - 1
-                            If Not excludedColumnsCsv.Contains(j) Then
+                            If Not excludedColumns.Contains(j) Then
                                 Dim cellValue = row.Cells(j).Value
                                 ws.Cell(excelRow, targetExcelColumn).Value = If(cellValue IsNot Nothing AndAlso Not TypeOf cellValue Is DBNull, cellValue.ToString(), "")
                                 targetExcelColumn += 1
@@ -542,7 +541,7 @@ Partial Public Class Form13
             MessageBox.Show("Erreur lors de l'export : " & ex.Message)
         End Try
     End Sub
-    Private Function IsFil2eInUse(filePath As String) As Boolean
+    Private Function IsFile2InUse(filePath As String) As Boolean
         Try
             ' FileNotFoundException derives from IOException, so a missing file also returns True.
             Using fs As New System.IO.FileStream(filePath, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)

@@ -52,18 +52,18 @@ Public Class Form2
     ''' Colour of the red side: the red score. Called with Color.Red after SetColor(White) to put
     ''' the score back after a flash.
     ''' </summary>
-    Public Sub SetColo(ByVal colo As Color)
+    Public Sub SetRedScoreColor(ByVal col As Color)
 
-        PointageRouge.ForeColor = colo
+        PointageRouge.ForeColor = col
 
     End Sub
 
     ''' <summary>
     ''' Colour of the blue side: the blue score.
     ''' </summary>
-    Public Sub SetCo(ByVal co As Color)
+    Public Sub SetBlueScoreColor(ByVal col As Color)
 
-        PointageBleu.ForeColor = co
+        PointageBleu.ForeColor = col
 
     End Sub
 
@@ -329,7 +329,7 @@ Public Class Form2
     ''' <summary>
     ''' Flashes the red score between bright red and a dark red that nearly disappears on the
     ''' black background. The phase is read from the label itself. Stopping the timer leaves the
-    ''' last colour; the console restores it (CheckForDiff, Updatepointagerouge, SetColo).
+    ''' last colour; the console restores it (CheckForDiff, Updatepointagerouge, SetRedScoreColor).
     ''' </summary>
     Private Sub TimerFlashPR_Tick(sender As Object, e As EventArgs) Handles TimerFlashPR.Tick
         If PointageRouge.ForeColor.ToArgb() = Color.FromArgb(60, 0, 0).ToArgb() Then

@@ -2,7 +2,7 @@ Public Class Form6
     Private isLoading As Boolean = True
     Private lblAffichage As New Label
 
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         lblAffichage.AutoSize = True
         lblAffichage.Font = New Font("Arial", 20, FontStyle.Bold)
@@ -21,8 +21,8 @@ Public Class Form6
         lblAffichage.Text = texte
     End Sub
 
-    Public Sub UpdateLabel2(Text As String)
-        Label2.Text = Text
+    Public Sub UpdateLabel2(texte As String)
+        Label2.Text = texte
     End Sub
 
     Public Sub UpdateLabel3Visible(visible As Boolean)
@@ -45,7 +45,7 @@ Public Class Form6
     Private Sub KeyBoardCodes(KBCODE As Integer)
 
         Select Case KBCODE
-            Case 27  ' Escape key
+            Case Keys.Escape
                 Hide()
         End Select
 

@@ -61,19 +61,19 @@ Partial Public Class Kumite
             ' Five-judge panel: one highest and one lowest mark are dropped. Subtracting Max and
             ' Min removes exactly one copy even when marks tie. For example, {8.0, 7.5, 7.5, 7.0,
             ' 7.0} gives 37.0 - 8.0 - 7.0 = 22.0, the sum of the middle three.
-            Dim context1 As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value}
-            NumericUpDown33.Value = context1.Max()
-            NumericUpDown41.Value = context1.Min()
+            Dim notesATRouge As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value}
+            NumericUpDown33.Value = notesATRouge.Max()
+            NumericUpDown41.Value = notesATRouge.Min()
             ' NumericUpDown33 and NumericUpDown41 must be set before this line, because it reads
             ' the dropped marks back from them.
-            NumericUpDown32.Value = context1.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
+            NumericUpDown32.Value = notesATRouge.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
             high1.Text = NumericUpDown33.Value.ToString()
             low1.Text = NumericUpDown41.Value.ToString()
 
-            Dim context2 As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value}
-            NumericUpDown49.Value = context2.Max()
-            NumericUpDown50.Value = context2.Min()
-            NumericUpDown35.Value = context2.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
+            Dim notesATBleu As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value}
+            NumericUpDown49.Value = notesATBleu.Max()
+            NumericUpDown50.Value = notesATBleu.Min()
+            NumericUpDown35.Value = notesATBleu.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
             Label162.Text = NumericUpDown49.Value.ToString()
             Label168.Text = NumericUpDown50.Value.ToString()
 
@@ -91,19 +91,19 @@ Partial Public Class Kumite
             If RadioButton2.Checked = True Then
                 ' The second mark set must be totalled into NumericUpDown31 before the products
                 ' below read it.
-                Dim context3 As Decimal() = {NumericUpDown19.Value, NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value, NumericUpDown10.Value}
-                NumericUpDown42.Value = context3.Max()
-                NumericUpDown43.Value = context3.Min()
-                NumericUpDown31.Value = context3.Sum() - NumericUpDown42.Value - NumericUpDown43.Value
+                Dim notesTechRouge As Decimal() = {NumericUpDown19.Value, NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value, NumericUpDown10.Value}
+                NumericUpDown42.Value = notesTechRouge.Max()
+                NumericUpDown43.Value = notesTechRouge.Min()
+                NumericUpDown31.Value = notesTechRouge.Sum() - NumericUpDown42.Value - NumericUpDown43.Value
                 high3.Text = NumericUpDown42.Value.ToString()
                 low3.Text = NumericUpDown43.Value.ToString()
 
                 ' Repeats the first-set calculation from the same controls, so NumericUpDown32
                 ' holds the same value as above when the products read it.
-                Dim contextt1 As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value}
-                NumericUpDown33.Value = contextt1.Max()
-                NumericUpDown41.Value = contextt1.Min()
-                NumericUpDown32.Value = contextt1.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
+                Dim notesATRougeRecalc As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value}
+                NumericUpDown33.Value = notesATRougeRecalc.Max()
+                NumericUpDown41.Value = notesATRougeRecalc.Min()
+                NumericUpDown32.Value = notesATRougeRecalc.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
                 high1.Text = NumericUpDown33.Value.ToString()
                 low1.Text = NumericUpDown41.Value.ToString()
 
@@ -111,19 +111,19 @@ Partial Public Class Kumite
                 NumericUpDown60.Value = NumericUpDown31.Value * NumericUpDown3.Value
                 NumericUpDown69.Value = NumericUpDown59.Value + NumericUpDown60.Value
 
-                Dim contexttt1 As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value}
-                NumericUpDown49.Value = contexttt1.Max()
-                NumericUpDown50.Value = contexttt1.Min()
-                NumericUpDown35.Value = contexttt1.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
+                Dim notesATBleuRecalc As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value}
+                NumericUpDown49.Value = notesATBleuRecalc.Max()
+                NumericUpDown50.Value = notesATBleuRecalc.Min()
+                NumericUpDown35.Value = notesATBleuRecalc.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
                 Label162.Text = NumericUpDown49.Value.ToString()
                 Label168.Text = NumericUpDown50.Value.ToString()
 
                 ' The second competitor's second mark set; its dropped marks are shown in Label164
                 ' and Label171.
-                Dim context22 As Decimal() = {NumericUpDown39.Value, NumericUpDown34.Value, NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value}
-                NumericUpDown53.Value = context22.Max()
-                NumericUpDown54.Value = context22.Min()
-                NumericUpDown36.Value = context22.Sum() - NumericUpDown53.Value - NumericUpDown54.Value
+                Dim notesTechBleu As Decimal() = {NumericUpDown39.Value, NumericUpDown34.Value, NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value}
+                NumericUpDown53.Value = notesTechBleu.Max()
+                NumericUpDown54.Value = notesTechBleu.Min()
+                NumericUpDown36.Value = notesTechBleu.Sum() - NumericUpDown53.Value - NumericUpDown54.Value
 
                 NumericUpDown65.Value = NumericUpDown35.Value * NumericUpDown4.Value
                 NumericUpDown66.Value = NumericUpDown36.Value * NumericUpDown3.Value
@@ -153,17 +153,17 @@ Partial Public Class Kumite
             ' Seven-judge panel with one mark dropped at each end, so five of the seven marks
             ' count. For example, {6.5, 7.0, 7.2, 7.4, 7.6, 8.0, 8.5} gives 52.2 - 8.5 - 6.5 =
             ' 37.2.
-            Dim context1 As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
-            NumericUpDown33.Value = context1.Max()
-            NumericUpDown41.Value = context1.Min()
-            NumericUpDown32.Value = context1.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
+            Dim notesATRouge As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
+            NumericUpDown33.Value = notesATRouge.Max()
+            NumericUpDown41.Value = notesATRouge.Min()
+            NumericUpDown32.Value = notesATRouge.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
             high1.Text = NumericUpDown33.Value.ToString()
             low1.Text = NumericUpDown41.Value.ToString()
 
-            Dim context2 As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
-            NumericUpDown49.Value = context2.Max()
-            NumericUpDown50.Value = context2.Min()
-            NumericUpDown35.Value = context2.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
+            Dim notesATBleu As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
+            NumericUpDown49.Value = notesATBleu.Max()
+            NumericUpDown50.Value = notesATBleu.Min()
+            NumericUpDown35.Value = notesATBleu.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
             Label162.Text = NumericUpDown49.Value.ToString()
             Label168.Text = NumericUpDown50.Value.ToString()
 
@@ -178,17 +178,17 @@ Partial Public Class Kumite
             Next
 
             If RadioButton2.Checked = True Then
-                Dim context22 As Decimal() = {NumericUpDown39.Value, NumericUpDown34.Value, NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value, NumericUpDown23.Value, NumericUpDown21.Value}
-                NumericUpDown53.Value = context22.Max()
-                NumericUpDown54.Value = context22.Min()
-                NumericUpDown36.Value = context22.Sum() - NumericUpDown53.Value - NumericUpDown54.Value
+                Dim notesTechBleu As Decimal() = {NumericUpDown39.Value, NumericUpDown34.Value, NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value, NumericUpDown23.Value, NumericUpDown21.Value}
+                NumericUpDown53.Value = notesTechBleu.Max()
+                NumericUpDown54.Value = notesTechBleu.Min()
+                NumericUpDown36.Value = notesTechBleu.Sum() - NumericUpDown53.Value - NumericUpDown54.Value
 
                 ' NumericUpDown35 is recalculated here so that it is current when it is multiplied
                 ' by its weight just below.
-                Dim contexttt1 As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
-                NumericUpDown49.Value = contexttt1.Max()
-                NumericUpDown50.Value = contexttt1.Min()
-                NumericUpDown35.Value = contexttt1.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
+                Dim notesATBleuRecalc As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
+                NumericUpDown49.Value = notesATBleuRecalc.Max()
+                NumericUpDown50.Value = notesATBleuRecalc.Min()
+                NumericUpDown35.Value = notesATBleuRecalc.Sum() - NumericUpDown49.Value - NumericUpDown50.Value
 
                 NumericUpDown65.Value = NumericUpDown35.Value * NumericUpDown4.Value
                 NumericUpDown66.Value = NumericUpDown36.Value * NumericUpDown3.Value
@@ -200,10 +200,10 @@ Partial Public Class Kumite
                 Label164.Text = NumericUpDown53.Value.ToString()
                 Label171.Text = NumericUpDown54.Value.ToString()
 
-                Dim contextt1 As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
-                NumericUpDown33.Value = contextt1.Max()
-                NumericUpDown41.Value = contextt1.Min()
-                NumericUpDown32.Value = contextt1.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
+                Dim notesATRougeRecalc As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
+                NumericUpDown33.Value = notesATRougeRecalc.Max()
+                NumericUpDown41.Value = notesATRougeRecalc.Min()
+                NumericUpDown32.Value = notesATRougeRecalc.Sum() - NumericUpDown33.Value - NumericUpDown41.Value
                 high1.Text = NumericUpDown33.Value.ToString()
                 low1.Text = NumericUpDown41.Value.ToString()
 
@@ -212,10 +212,10 @@ Partial Public Class Kumite
 
                 ' The first competitor's second set must be totalled into NumericUpDown31 before
                 ' the products below read it.
-                Dim context3 As Decimal() = {NumericUpDown19.Value, NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value, NumericUpDown10.Value, NumericUpDown12.Value, NumericUpDown14.Value}
-                NumericUpDown42.Value = context3.Max()
-                NumericUpDown43.Value = context3.Min()
-                NumericUpDown31.Value = context3.Sum() - NumericUpDown42.Value - NumericUpDown43.Value
+                Dim notesTechRouge As Decimal() = {NumericUpDown19.Value, NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value, NumericUpDown10.Value, NumericUpDown12.Value, NumericUpDown14.Value}
+                NumericUpDown42.Value = notesTechRouge.Max()
+                NumericUpDown43.Value = notesTechRouge.Min()
+                NumericUpDown31.Value = notesTechRouge.Sum() - NumericUpDown42.Value - NumericUpDown43.Value
                 high3.Text = NumericUpDown42.Value.ToString()
                 low3.Text = NumericUpDown43.Value.ToString()
 
@@ -244,27 +244,27 @@ Partial Public Class Kumite
             ' and only positions 2 to 4 are kept. With {6.5, 7.0, 7.2, 7.4, 7.6, 8.0, 8.5},
             ' Skip(2).Take(3) gives 7.2 + 7.4 + 7.6 = 22.2. Index 1 (7.0) and Count - 2 (8.0) are
             ' the second-lowest and second-highest marks.
-            Dim context1 As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
-            Dim sortedList1 As List(Of Decimal) = context1.OrderBy(Function(x) x).ToList()
-            NumericUpDown33.Value = sortedList1.Last()
-            NumericUpDown41.Value = sortedList1.First()
+            Dim notesATRouge As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
+            Dim sortedATRouge As List(Of Decimal) = notesATRouge.OrderBy(Function(x) x).ToList()
+            NumericUpDown33.Value = sortedATRouge.Last()
+            NumericUpDown41.Value = sortedATRouge.First()
             ' The array literal always holds seven marks, so index 1 and Count - 2 never coincide
             ' with First or Last.
-            NumericUpDown46.Value = sortedList1(sortedList1.Count - 2)
-            NumericUpDown47.Value = sortedList1(1)
-            NumericUpDown32.Value = sortedList1.Skip(2).Take(3).Sum()
+            NumericUpDown46.Value = sortedATRouge(sortedATRouge.Count - 2)
+            NumericUpDown47.Value = sortedATRouge(1)
+            NumericUpDown32.Value = sortedATRouge.Skip(2).Take(3).Sum()
             high1.Text = NumericUpDown33.Value.ToString()
             low1.Text = NumericUpDown41.Value.ToString()
             high2.Text = NumericUpDown46.Value.ToString()
             low2.Text = NumericUpDown47.Value.ToString()
 
-            Dim context2 As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
-            Dim sortedList2 As List(Of Decimal) = context2.OrderBy(Function(x) x).ToList()
-            NumericUpDown49.Value = sortedList2.Last()
-            NumericUpDown50.Value = sortedList2.First()
-            NumericUpDown51.Value = sortedList2(sortedList2.Count - 2)
-            NumericUpDown52.Value = sortedList2(1)
-            NumericUpDown35.Value = sortedList2.Skip(2).Take(3).Sum()
+            Dim notesATBleu As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
+            Dim sortedATBleu As List(Of Decimal) = notesATBleu.OrderBy(Function(x) x).ToList()
+            NumericUpDown49.Value = sortedATBleu.Last()
+            NumericUpDown50.Value = sortedATBleu.First()
+            NumericUpDown51.Value = sortedATBleu(sortedATBleu.Count - 2)
+            NumericUpDown52.Value = sortedATBleu(1)
+            NumericUpDown35.Value = sortedATBleu.Skip(2).Take(3).Sum()
             Label162.Text = NumericUpDown49.Value.ToString()
             Label168.Text = NumericUpDown50.Value.ToString()
             Label167.Text = NumericUpDown51.Value.ToString()
@@ -282,21 +282,21 @@ Partial Public Class Kumite
             Next
 
             If RadioButton2.Checked = True Then
-                Dim context3 As Decimal() = {NumericUpDown19.Value, NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value, NumericUpDown10.Value, NumericUpDown12.Value, NumericUpDown14.Value}
-                Dim sortedList3 As List(Of Decimal) = context3.OrderBy(Function(x) x).ToList()
-                NumericUpDown42.Value = sortedList3.Last()
-                NumericUpDown43.Value = sortedList3.First()
-                NumericUpDown44.Value = sortedList3(sortedList3.Count - 2)
-                NumericUpDown45.Value = sortedList3(1)
-                NumericUpDown31.Value = sortedList3.Skip(2).Take(3).Sum()
+                Dim notesTechRouge As Decimal() = {NumericUpDown19.Value, NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value, NumericUpDown10.Value, NumericUpDown12.Value, NumericUpDown14.Value}
+                Dim sortedTechRouge As List(Of Decimal) = notesTechRouge.OrderBy(Function(x) x).ToList()
+                NumericUpDown42.Value = sortedTechRouge.Last()
+                NumericUpDown43.Value = sortedTechRouge.First()
+                NumericUpDown44.Value = sortedTechRouge(sortedTechRouge.Count - 2)
+                NumericUpDown45.Value = sortedTechRouge(1)
+                NumericUpDown31.Value = sortedTechRouge.Skip(2).Take(3).Sum()
 
-                Dim contextt1 As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
-                Dim sortedList4 As List(Of Decimal) = contextt1.OrderBy(Function(x) x).ToList()
-                NumericUpDown33.Value = sortedList4.Last()
-                NumericUpDown41.Value = sortedList4.First()
-                NumericUpDown46.Value = sortedList4(sortedList4.Count - 2)
-                NumericUpDown47.Value = sortedList4(1)
-                NumericUpDown32.Value = sortedList4.Skip(2).Take(3).Sum()
+                Dim notesATRougeRecalc As Decimal() = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value, NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value, NumericUpDown13.Value}
+                Dim sortedATRougeRecalc As List(Of Decimal) = notesATRougeRecalc.OrderBy(Function(x) x).ToList()
+                NumericUpDown33.Value = sortedATRougeRecalc.Last()
+                NumericUpDown41.Value = sortedATRougeRecalc.First()
+                NumericUpDown46.Value = sortedATRougeRecalc(sortedATRougeRecalc.Count - 2)
+                NumericUpDown47.Value = sortedATRougeRecalc(1)
+                NumericUpDown32.Value = sortedATRougeRecalc.Skip(2).Take(3).Sum()
                 high1.Text = NumericUpDown33.Value.ToString()
                 low1.Text = NumericUpDown41.Value.ToString()
                 high2.Text = NumericUpDown46.Value.ToString()
@@ -310,21 +310,21 @@ Partial Public Class Kumite
                 NumericUpDown60.Value = NumericUpDown31.Value * NumericUpDown3.Value
                 NumericUpDown69.Value = NumericUpDown59.Value + NumericUpDown60.Value
 
-                Dim context22 As Decimal() = {NumericUpDown39.Value, NumericUpDown34.Value, NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value, NumericUpDown23.Value, NumericUpDown21.Value}
-                Dim sortedList22 As List(Of Decimal) = context22.OrderBy(Function(x) x).ToList()
-                NumericUpDown53.Value = sortedList22.Last()
-                NumericUpDown54.Value = sortedList22.First()
-                NumericUpDown55.Value = sortedList22(sortedList22.Count - 2)
-                NumericUpDown56.Value = sortedList22(1)
-                NumericUpDown36.Value = sortedList22.Skip(2).Take(3).Sum()
+                Dim notesTechBleu As Decimal() = {NumericUpDown39.Value, NumericUpDown34.Value, NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value, NumericUpDown23.Value, NumericUpDown21.Value}
+                Dim sortedTechBleu As List(Of Decimal) = notesTechBleu.OrderBy(Function(x) x).ToList()
+                NumericUpDown53.Value = sortedTechBleu.Last()
+                NumericUpDown54.Value = sortedTechBleu.First()
+                NumericUpDown55.Value = sortedTechBleu(sortedTechBleu.Count - 2)
+                NumericUpDown56.Value = sortedTechBleu(1)
+                NumericUpDown36.Value = sortedTechBleu.Skip(2).Take(3).Sum()
 
-                Dim contexttt1 As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
-                Dim sortedList32 As List(Of Decimal) = contexttt1.OrderBy(Function(x) x).ToList()
-                NumericUpDown49.Value = sortedList32.Last()
-                NumericUpDown50.Value = sortedList32.First()
-                NumericUpDown51.Value = sortedList32(sortedList32.Count - 2)
-                NumericUpDown52.Value = sortedList32(1)
-                NumericUpDown35.Value = sortedList32.Skip(2).Take(3).Sum()
+                Dim notesATBleuRecalc As Decimal() = {NumericUpDown40.Value, NumericUpDown38.Value, NumericUpDown30.Value, NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value, NumericUpDown22.Value}
+                Dim sortedATBleuRecalc As List(Of Decimal) = notesATBleuRecalc.OrderBy(Function(x) x).ToList()
+                NumericUpDown49.Value = sortedATBleuRecalc.Last()
+                NumericUpDown50.Value = sortedATBleuRecalc.First()
+                NumericUpDown51.Value = sortedATBleuRecalc(sortedATBleuRecalc.Count - 2)
+                NumericUpDown52.Value = sortedATBleuRecalc(1)
+                NumericUpDown35.Value = sortedATBleuRecalc.Skip(2).Take(3).Sum()
 
                 NumericUpDown65.Value = NumericUpDown35.Value * NumericUpDown4.Value
                 NumericUpDown66.Value = NumericUpDown36.Value * NumericUpDown3.Value

@@ -252,10 +252,9 @@ Partial Public Class Kumite
 
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim firstValue As Decimal = notes(0)
             ' The target's Minimum..Maximum must cover every judge mark, or setting Value throws
             ' ArgumentOutOfRangeException.
-            NumericUpDown50.Value = firstValue
+            NumericUpDown50.Value = notes(0)
         Else
         End If
     End Sub
@@ -273,8 +272,7 @@ Partial Public Class Kumite
 
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim firstValue As Decimal = notes(0)
-            NumericUpDown41.Value = firstValue
+            NumericUpDown41.Value = notes(0)
         Else
 
         End If
@@ -295,9 +293,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown49.Value = maxValue
+        NumericUpDown49.Value = sortedNotes(0)
     End Sub
     ''' <summary>
     ''' Puts the highest of the five AT Rouge marks into NumericUpDown33.
@@ -313,9 +309,7 @@ Partial Public Class Kumite
 
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown33.Value = maxValue
+        NumericUpDown33.Value = sortedNotes(0)
     End Sub
     ''' <summary>
     ''' Puts the highest of the five Tech Bleu marks into NumericUpDown53.
@@ -331,9 +325,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown53.Value = maxValue
+        NumericUpDown53.Value = sortedNotes(0)
     End Sub
     ''' <summary>
     ''' Puts the highest of the five Tech Rouge marks into NumericUpDown42.
@@ -350,9 +342,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown42.Value = maxValue
+        NumericUpDown42.Value = sortedNotes(0)
     End Sub
     ''' <summary>
     ''' Puts the lowest of the five Tech Bleu marks into NumericUpDown54.
@@ -367,8 +357,7 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim firstValue As Decimal = notes(0)
-            NumericUpDown54.Value = firstValue
+            NumericUpDown54.Value = notes(0)
 
         Else
 
@@ -388,8 +377,7 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim firstValue As Decimal = notes(0)
-            NumericUpDown43.Value = firstValue
+            NumericUpDown43.Value = notes(0)
         Else
 
         End If
@@ -412,8 +400,7 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            NumericUpDown54.Value = first
+            NumericUpDown54.Value = notes(0)
 
         Else
 
@@ -436,8 +423,7 @@ Partial Public Class Kumite
 
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            NumericUpDown43.Value = first
+            NumericUpDown43.Value = notes(0)
         Else
 
         End If
@@ -459,8 +445,7 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            NumericUpDown50.Value = first
+            NumericUpDown50.Value = notes(0)
         Else
 
         End If
@@ -482,10 +467,8 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            Dim second As Decimal = notes(1)
-            NumericUpDown41.Value = first
-            NumericUpDown47.Value = second
+            NumericUpDown41.Value = notes(0)
+            NumericUpDown47.Value = notes(1)
         Else
 
         End If
@@ -507,10 +490,8 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            Dim second As Decimal = notes(1)
-            NumericUpDown54.Value = first
-            NumericUpDown56.Value = second
+            NumericUpDown54.Value = notes(0)
+            NumericUpDown56.Value = notes(1)
         Else
 
         End If
@@ -532,11 +513,9 @@ Partial Public Class Kumite
 
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            Dim second As Decimal = notes(1)
 
-            NumericUpDown43.Value = first
-            NumericUpDown45.Value = second
+            NumericUpDown43.Value = notes(0)
+            NumericUpDown45.Value = notes(1)
         Else
 
         End If
@@ -557,11 +536,9 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            Dim second As Decimal = notes(1)
 
-            NumericUpDown50.Value = first
-            NumericUpDown52.Value = second
+            NumericUpDown50.Value = notes(0)
+            NumericUpDown52.Value = notes(1)
         Else
 
         End If
@@ -583,11 +560,9 @@ Partial Public Class Kumite
     }
         notes.Sort()
         If notes.Count >= 2 Then
-            Dim first As Decimal = notes(0)
-            Dim second As Decimal = notes(1)
 
-            NumericUpDown41.Value = first
-            NumericUpDown47.Value = second
+            NumericUpDown41.Value = notes(0)
+            NumericUpDown47.Value = notes(1)
         Else
 
         End If
@@ -604,9 +579,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown53.Value = maxValue
+        NumericUpDown53.Value = sortedNotes(0)
     End Sub
     Sub Techmaximum1Rouge7()
         Dim notes As New List(Of Decimal) From {
@@ -620,9 +593,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown42.Value = maxValue
+        NumericUpDown42.Value = sortedNotes(0)
     End Sub
     Sub ATmaximum1Bleu7()
         Dim notes As New List(Of Decimal) From {
@@ -636,9 +607,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown49.Value = maxValue
+        NumericUpDown49.Value = sortedNotes(0)
     End Sub
     Sub ATmaximum1Rouge7()
         Dim notes As New List(Of Decimal) From {
@@ -652,9 +621,7 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown33.Value = maxValue
+        NumericUpDown33.Value = sortedNotes(0)
     End Sub
     ''' <summary>
     ''' Puts the two highest Tech Bleu marks into NumericUpDown53 and NumericUpDown55. Ties are
@@ -672,10 +639,8 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown53.Value = maxValue
-        NumericUpDown55.Value = secondMaxValue
+        NumericUpDown53.Value = sortedNotes(0)
+        NumericUpDown55.Value = sortedNotes(1)
     End Sub
     ''' <summary>
     ''' Puts the two highest Tech Rouge marks into NumericUpDown42 and NumericUpDown44.
@@ -692,10 +657,8 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown42.Value = maxValue
-        NumericUpDown44.Value = secondMaxValue
+        NumericUpDown42.Value = sortedNotes(0)
+        NumericUpDown44.Value = sortedNotes(1)
     End Sub
     ''' <summary>
     ''' Puts the two highest AT Bleu marks into NumericUpDown49 and NumericUpDown51.
@@ -713,10 +676,8 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown49.Value = maxValue
-        NumericUpDown51.Value = secondMaxValue
+        NumericUpDown49.Value = sortedNotes(0)
+        NumericUpDown51.Value = sortedNotes(1)
     End Sub
     ''' <summary>
     ''' Puts the two highest AT Rouge marks into NumericUpDown33 and NumericUpDown46.
@@ -733,10 +694,8 @@ Partial Public Class Kumite
     }
 
         Dim sortedNotes As List(Of Decimal) = notes.OrderByDescending(Function(n) n).ToList()
-        Dim maxValue As Decimal = sortedNotes(0)
-        Dim secondMaxValue As Decimal = sortedNotes(1)
-        NumericUpDown33.Value = maxValue
-        NumericUpDown46.Value = secondMaxValue
+        NumericUpDown33.Value = sortedNotes(0)
+        NumericUpDown46.Value = sortedNotes(1)
     End Sub
     ''' <summary>
     ''' Fires for every judge-mark control read by the min and max methods below, plus

@@ -3,48 +3,36 @@ Partial Public Class Kumite
 
 
     Private Sub EffectuerCalcul()
-        ' Liste des valeurs possibles pour effectuer le calcul
-        Dim valeurs() As Decimal = {NumericUpDown7.Value, NumericUpDown9.Value,
-                               NumericUpDown16.Value, NumericUpDown18.Value, NumericUpDown20.Value,
-                               NumericUpDown11.Value, NumericUpDown13.Value, NumericUpDown20.Value,
-                               NumericUpDown11.Value, NumericUpDown13.Value, NumericUpDown19.Value,
-                               NumericUpDown17.Value, NumericUpDown15.Value, NumericUpDown8.Value,
-                               NumericUpDown10.Value, NumericUpDown12.Value, NumericUpDown14.Value,
-                               NumericUpDown38.Value, NumericUpDown40.Value, NumericUpDown30.Value,
-                               NumericUpDown28.Value, NumericUpDown26.Value, NumericUpDown24.Value,
-                               NumericUpDown22.Value, NumericUpDown34.Value, NumericUpDown39.Value,
-                               NumericUpDown29.Value, NumericUpDown27.Value, NumericUpDown25.Value,
-                               NumericUpDown23.Value, NumericUpDown21.Value}
-        Dim TotalMin As Decimal = 0
-        Dim TotalMax As Decimal = 0
+        Dim totalATRouge As Decimal = 0
+        Dim totalTechRouge As Decimal = 0
 
         ' The judging mode is the first of these buttons painted green, tested in this order, so
         ' if several are green the first one wins. Color equality also compares whether the color
         ' is a named color, so a BackColor built with Color.FromArgb in the same shade does not
-        ' match Color.Green. When no button matches, TotalMin stays 0 and 0 is written out.
+        ' match Color.Green. When no button matches, totalATRouge stays 0 and 0 is written out.
         If Button110.BackColor = Color.Green Then
-            ' In this mode no mark is dropped. TotalMin is the plain sum of three marks of the
-            ' first set, and TotalMax is the sum of three marks of the second set.
-            TotalMin = NumericUpDown16.Value + NumericUpDown18.Value + NumericUpDown20.Value
-            TotalMax = NumericUpDown19.Value + NumericUpDown17.Value + NumericUpDown15.Value
+            ' In this mode no mark is dropped. totalATRouge is the plain sum of three marks of the
+            ' first set, and totalTechRouge is the sum of three marks of the second set.
+            totalATRouge = NumericUpDown16.Value + NumericUpDown18.Value + NumericUpDown20.Value
+            totalTechRouge = NumericUpDown19.Value + NumericUpDown17.Value + NumericUpDown15.Value
         ElseIf Button111.BackColor = Color.Green Then
-            Dim Top3Values() As Decimal = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value,
+            Dim notesATRouge() As Decimal = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value,
                                        NumericUpDown7.Value, NumericUpDown9.Value}
-            Dim Max As Decimal = Top3Values.Max()
-            Dim Min As Decimal = Top3Values.Min()
+            Dim Max As Decimal = notesATRouge.Max()
+            Dim Min As Decimal = notesATRouge.Min()
             ' Only one copy of the highest and one of the lowest mark are removed, leaving the
             ' middle three of five. Example: 7.0, 7.2, 7.4, 7.6, 7.8 sums to 37.0, and minus 7.8
             ' and 7.0 gives 22.2. With 7, 7, 8, 8, 9 the result is 39 - 9 - 7 = 23.
-            TotalMin = (Top3Values.Sum() - Max - Min)
+            totalATRouge = (notesATRouge.Sum() - Max - Min)
         ElseIf Button113.BackColor = Color.Green Then
-            Dim Top3Values() As Decimal = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value,
+            Dim notesATRouge() As Decimal = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value,
                                        NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value,
                                        NumericUpDown13.Value}
-            Dim Max As Decimal = Top3Values.Max()
-            Dim Min As Decimal = Top3Values.Min()
+            Dim Max As Decimal = notesATRouge.Max()
+            Dim Min As Decimal = notesATRouge.Min()
             ' Same rule over seven marks, keeping five. Example: 6.8 to 8.0 in steps of 0.2 sums
             ' to 51.8, and minus 8.0 and 6.8 gives 37.0.
-            TotalMin = (Top3Values.Sum() - Max - Min)
+            totalATRouge = (notesATRouge.Sum() - Max - Min)
         ElseIf Button114.BackColor = Color.Green Then
             Dim sortedValues = {NumericUpDown20.Value, NumericUpDown18.Value, NumericUpDown16.Value,
                             NumericUpDown7.Value, NumericUpDown9.Value, NumericUpDown11.Value,
@@ -53,13 +41,13 @@ Partial Public Class Kumite
             ' The seven marks are sorted ascending, the two lowest are skipped and the next three
             ' are taken, which drops the two lowest and the two highest. Example: 6.8, 7.0, 7.2,
             ' 7.4, 7.6, 7.8, 8.0 gives 7.2 + 7.4 + 7.6 = 22.2. Ties do not change the sum.
-            TotalMin = sortedValues.Skip(2).Take(3).Sum()
+            totalATRouge = sortedValues.Skip(2).Take(3).Sum()
         End If
 
         ' NumericUpDown.Value throws ArgumentOutOfRangeException for a number outside
         ' Minimum..Maximum, so the total must fit the range of NumericUpDown32.
-        NumericUpDown32.Value = TotalMin
-        Label153.Text = TotalMin.ToString()
+        NumericUpDown32.Value = totalATRouge
+        Label153.Text = totalATRouge.ToString()
     End Sub
 
     Private Sub NumericUpDown36_ValueChanged(sender As Object, e As EventArgs)
@@ -104,7 +92,7 @@ Partial Public Class Kumite
             ' its own button is checked, so the two handlers do not call each other in a loop.
             RadioButton2.Checked = False
             ' Hiding changes only Visible. The hidden fields keep their values, and
-            ' EffectuerCalcul still reads NumericUpDown19, 17 and 15 for TotalMax.
+            ' EffectuerCalcul still reads NumericUpDown19, 17 and 15 for totalTechRouge.
             NumericUpDown19.Visible = False
             NumericUpDown17.Visible = False
             NumericUpDown15.Visible = False

@@ -714,8 +714,7 @@ Partial Public Class Kumite
             ' Ouvrir une seule instance de Form8
             Dim newScreenForm As New Form8()
 
-            Dim allScreens = Screen.AllScreens
-            Dim secondaryScreens = allScreens.Where(Function(s) Not s.Primary).ToList()
+            Dim secondaryScreens = Screen.AllScreens.Where(Function(s) Not s.Primary).ToList()
 
             If secondaryScreens.Count = 0 Then
                 MessageBox.Show("Aucun écran secondaire détecté.")
@@ -731,7 +730,6 @@ Partial Public Class Kumite
             ' one used.
             For i = 0 To screensToUse - 1
                 If secondaryScreens Is Nothing Then Continue For
-                newScreenForm.StartPosition = FormStartPosition.Manual
                 newScreenForm.StartPosition = FormStartPosition.Manual
                 newScreenForm.Location = secondaryScreens(i).Bounds.Location
                 newScreenForm.Text = $"Form2 - Écran {i + 1}"

@@ -187,8 +187,7 @@ Partial Public Class Kumite
                 For rowIndex = 3 To rowCount
                     Dim rowValues As New List(Of String)
                     rowValues.Add("Supprimer")
-                    Dim colCount2 = range.ColumnCount()
-                    For cellIndex = 1 To colCount2
+                    For cellIndex = 1 To range.ColumnCount()
                         rowValues.Add(worksheet.Cell(rowIndex, cellIndex).GetValue(Of String)())
                     Next
                     DataGridView1.Rows.Add(rowValues.ToArray())
@@ -539,7 +538,7 @@ Partial Public Class Kumite
         End Try
     End Sub
 
-    Private Function IsFil2eInUse(filePath As String) As Boolean
+    Private Function IsFile2InUse(filePath As String) As Boolean
         Try
             ' A missing path also returns True, because FileNotFoundException derives from
             ' IOException.
@@ -614,8 +613,7 @@ Partial Public Class Kumite
                 For rowIndex = 3 To rowCount
                     Dim rowValues As New List(Of String)
                     rowValues.Add("Supprimer")
-                    Dim colCount2 = range.ColumnCount()
-                    For cellIndex = 1 To colCount2
+                    For cellIndex = 1 To range.ColumnCount()
                         rowValues.Add(worksheet.Cell(rowIndex, cellIndex).GetValue(Of String)())
                     Next
                     DataGridView2.Rows.Add(rowValues.ToArray())

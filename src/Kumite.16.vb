@@ -29,12 +29,12 @@ Partial Public Class Kumite
                 Dim ws As IXLWorksheet = workbook.Worksheets.Add("Feuille1")
 
                 ' Titre
-                Dim nbColonnesRouge As Integer = DataGridView3.Columns.Cast(Of DataGridViewColumn)() _
+                Dim nbColonnesDonnees As Integer = DataGridView3.Columns.Cast(Of DataGridViewColumn)() _
                                            .Count(Function(col) col.HeaderText.ToLower() <> "supprimer")
 
                 ws.Cell(1, 1).Value = Label203.Text
-                ws.Range(1, 1, 1, nbColonnesRouge).Merge()
-                With ws.Range(1, 1, 1, nbColonnesRouge).Style
+                ws.Range(1, 1, 1, nbColonnesDonnees).Merge()
+                With ws.Range(1, 1, 1, nbColonnesDonnees).Style
                     .Font.Bold = True
                     .Font.FontSize = 14
                     .Alignment.Horizontal = XLAlignmentHorizontalValues.Center
@@ -81,7 +81,7 @@ Partial Public Class Kumite
         End Try
     End Sub
 
-    Private Function IsFil3eInUse(filePath As String) As Boolean
+    Private Function IsFile3InUse(filePath As String) As Boolean
         Try
             ' FileShare.None fails while any other handle is open. A missing file also returns
             ' True, because FileNotFoundException is an IOException.
@@ -463,10 +463,9 @@ Partial Public Class Kumite
         ' The clip is global and other windows can change it, so it is set again on each tick
         ' rather than once.
         Cursor.Clip = primaryScreen
-        ' ES_CONTINUOUS (&H80000000) with ES_SYSTEM_REQUIRED (&H1) and ES_DISPLAY_REQUIRED (&H2)
-        ' keeps the system and the display from sleeping. It is reapplied on every tick together
-        ' with the cursor clip.
-        SetThreadExecutionState(&H80000001UI Or &H2UI)
+        ' ES_CONTINUOUS with ES_SYSTEM_REQUIRED and ES_DISPLAY_REQUIRED keeps the system and the
+        ' display from sleeping. It is reapplied on every tick together with the cursor clip.
+        SetThreadExecutionState(ES_CONTINUOUS Or ES_SYSTEM_REQUIRED Or ES_DISPLAY_REQUIRED)
     End Sub
 
     Private Sub TabPage1_Click(sender As Object, e As EventArgs) Handles TabPage1.Click

@@ -34,7 +34,7 @@ Partial Public Class Kumite
     Dim flashing As Boolean = False
     Dim flashing_inter As Boolean = False
     Dim running As Boolean = False
-    Private form2List As New List(Of Form8)()
+    Private form8List As New List(Of Form8)()
     Dim alarme15sJouee As Boolean = False
     Dim couleurChangee As Boolean = False
     Dim finTraitee As Boolean = False
@@ -96,18 +96,18 @@ Partial Public Class Kumite
 
     Private Sub KeyBoardCodes(KBCODE As Integer)
         Select Case KBCODE
-            Case 97
-            Case 98
-            Case 103
+            Case Keys.NumPad1
+            Case Keys.NumPad2
+            Case Keys.NumPad7
                 NumericUpDown5.UpButton()
-            Case 100
+            Case Keys.NumPad4
                 NumericUpDown5.DownButton()
-            Case 104
+            Case Keys.NumPad8
                 NumericUpDown6.UpButton()
-            Case 101
+            Case Keys.NumPad5
                 NumericUpDown6.DownButton()
-            Case 99
-            Case 102
+            Case Keys.NumPad3
+            Case Keys.NumPad6
                 If NumericUpDown5.Text <> "" And NumericUpDown6.Text <> "" Then
                     MDX.MNTE = CInt(Val(NumericUpDown5.Text))
                     MDX.Seconds = CInt(Val(NumericUpDown6.Text))

@@ -16,12 +16,12 @@ Partial Public Class Kumite
     Public Sub TraiterMessage(message As String)
         If String.IsNullOrWhiteSpace(message) Then Exit Sub
 
-        Dim msger As String = message.ToLower()
+        Dim commande As String = message.ToLower()
         ' Stripping "kata-" lets form-event messages reuse the same handlers, e.g.
         ' "kata-note-1-x-2-8.5" is handled as "note-1-x-2-8.5". The original message keeps the
         ' prefix.
-        If msger.StartsWith("kata-") Then
-            msger = msger.Substring(5)
+        If commande.StartsWith("kata-") Then
+            commande = commande.Substring(5)
         End If
 
         ' === Messages spécifiques ===
@@ -38,7 +38,7 @@ Partial Public Class Kumite
         End If
 
         ' === Switch principal ===
-        Select Case msger
+        Select Case commande
             Case "kumite-button35"
                 If Button35 IsNot Nothing Then Button35.PerformClick()
             Case "kumite-button18"
@@ -101,7 +101,7 @@ Partial Public Class Kumite
         End Select
 
         ' === Messages principaux ===
-        Select Case msger
+        Select Case commande
 
             ' The text is set after the click, so "Drapeau" replaces any text the click handler
             ' gave the button.
@@ -192,15 +192,15 @@ Partial Public Class Kumite
                 Label146.Text = "0"
                 Label147.Text = "0"
         End Select
-        If msger.StartsWith("reset_juge") Then UpdateLabel132() : UpdateLabel133()
+        If commande.StartsWith("reset_juge") Then UpdateLabel132() : UpdateLabel133()
 
         ' === 🔹 TRAITEMENTS SUPPLÉMENTAIRES ===
 
         ' 📌 Traitement des messages "note"
-        If msger.StartsWith("note-") Then
+        If commande.StartsWith("note-") Then
             ' Format is note-<judge>-<category>-<number>-<value>, exactly five fields. A value
             ' containing "-" breaks the count and is ignored.
-            Dim parts = msger.Split("-"c)
+            Dim parts = commande.Split("-"c)
             If parts.Length = 5 Then
                 Dim juge = "juge" & parts(1)
                 Dim categorie = parts(2)
@@ -223,8 +223,8 @@ Partial Public Class Kumite
                 End If
             End If
 
-        ElseIf msger.StartsWith("reset-") Then
-            Dim parts = msger.Split("-"c)
+        ElseIf commande.StartsWith("reset-") Then
+            Dim parts = commande.Split("-"c)
             ' Format is reset-<judge>-<category>. Every control the lookup returns is set back to
             ' 0.
             If parts.Length = 3 Then
@@ -238,15 +238,15 @@ Partial Public Class Kumite
         Else
             ' Only messages that are neither "note-" nor "reset-" reach this branch. "resettime"
             ' has no dash, so it arrives here.
-            If msger = "starttimer" Then
+            If commande = "starttimer" Then
                 If Button120 IsNot Nothing Then Button120.PerformClick()
-            ElseIf msger = "pausetimer" Then
+            ElseIf commande = "pausetimer" Then
                 If Button124 IsNot Nothing Then Button124.PerformClick()
-            ElseIf msger = "resettime" Then
+            ElseIf commande = "resettime" Then
                 If Button123 IsNot Nothing Then Button123.PerformClick()
-            ElseIf msger = "valider" Then
+            ElseIf commande = "valider" Then
                 If Button73 IsNot Nothing Then Button73.PerformClick()
-            ElseIf msger = "button73" Then
+            ElseIf commande = "button73" Then
                 If Button73 IsNot Nothing Then Button73.PerformClick()
             End If
 
@@ -263,13 +263,13 @@ Partial Public Class Kumite
             End If
 
             ' 📌 Gestion des CheckBoxes dynamiques (checkbox<numéro>=true/false)
-            If msger.StartsWith("checkbox") Then
-                Dim parts = msger.Split("="c)
+            If commande.StartsWith("checkbox") Then
+                Dim parts = commande.Split("="c)
                 If parts.Length = 2 Then
                     Dim indexStr = parts(0).Substring("checkbox".Length)
                     Dim numero As Integer
                     If Integer.TryParse(indexStr, numero) Then
-                        Dim estChecked = parts(1).Trim().ToLower() = "true"
+                        Dim estChecked = parts(1).Trim() = "true"
                         Dim chkName = "CheckBox" & numero.ToString()
                         Dim foundControls = Me.Controls.Find(chkName, True)
 
@@ -282,11 +282,11 @@ Partial Public Class Kumite
             End If
 
             ' 📌 Gestion des CheckBoxes de couleur
-            If msger.StartsWith("checkbox_couleur") Then
-                Dim parts = msger.Split("="c)
+            If commande.StartsWith("checkbox_couleur") Then
+                Dim parts = commande.Split("="c)
                 If parts.Length = 2 Then
-                    Dim estChecked = parts(1).ToLower() = "true"
-                    Select Case parts(0).ToLower()
+                    Dim estChecked = parts(1) = "true"
+                    Select Case parts(0)
                         Case "checkbox_couleurrouge" : If CheckBoxRed IsNot Nothing Then CheckBoxRed.Checked = estChecked
                         Case "checkbox_couleurbleu" : If CheckBoxBlue IsNot Nothing Then CheckBoxBlue.Checked = estChecked
                         Case "checkbox_couleurjaune" : If CheckBoxYellow IsNot Nothing Then CheckBoxYellow.Checked = estChecked
@@ -295,14 +295,14 @@ Partial Public Class Kumite
                 End If
 
             ' 📌 Mise à jour des NumericUpDowns des couleurs
-            ElseIf msger.StartsWith("couleur") Then
+            ElseIf commande.StartsWith("couleur") Then
                 ' Format is couleur<colour>_<unit>=<integer>. The value must fit the target
                 ' control's range.
-                Dim parts = msger.Split("="c)
+                Dim parts = commande.Split("="c)
                 If parts.Length = 2 Then
                     Dim valeur As Integer
                     If Integer.TryParse(parts(1), valeur) Then
-                        Select Case parts(0).ToLower()
+                        Select Case parts(0)
                             Case "couleurrouge_heure" : NudRedH.Value = valeur
                             Case "couleurrouge_minute" : NudRedM.Value = valeur
                             Case "couleurrouge_seconde" : NudRedS.Value = valeur
@@ -319,16 +319,16 @@ Partial Public Class Kumite
                     End If
                 End If
 
-            ElseIf msger = "click_button125" Then
+            ElseIf commande = "click_button125" Then
                 If Button125 IsNot Nothing Then Button125_Click(Button125, EventArgs.Empty)
             End If
 
             ' 📌 Gestion des alarmes
-            If msger.StartsWith("checkbox_alarme") Then
-                Dim parts = msger.Split("="c)
+            If commande.StartsWith("checkbox_alarme") Then
+                Dim parts = commande.Split("="c)
                 If parts.Length = 2 Then
-                    Dim estChecked = parts(1).ToLower() = "true"
-                    Select Case parts(0).ToLower()
+                    Dim estChecked = parts(1) = "true"
+                    Select Case parts(0)
                         Case "checkbox_alarme1" : CheckBoxAlarm1.Checked = estChecked
                         Case "checkbox_alarme2" : CheckBoxAlarm2.Checked = estChecked
                         Case "checkbox_alarme3" : CheckBoxAlarm3.Checked = estChecked
@@ -336,12 +336,12 @@ Partial Public Class Kumite
                     End Select
                 End If
 
-            ElseIf msger.StartsWith("alarme") AndAlso Not msger.StartsWith("alarmefin") Then
-                Dim parts = msger.Split("="c)
+            ElseIf commande.StartsWith("alarme") AndAlso Not commande.StartsWith("alarmefin") Then
+                Dim parts = commande.Split("="c)
                 If parts.Length = 2 Then
                     Dim valeur As Integer
                     If Integer.TryParse(parts(1), valeur) Then
-                        Select Case parts(0).ToLower()
+                        Select Case parts(0)
                             Case "alarme1_heure" : Alarm1HourUpDown.Value = valeur
                             Case "alarme1_minute" : Alarm1MinuteUpDown.Value = valeur
                             Case "alarme1_seconde" : Alarm1SecondUpDown.Value = valeur
@@ -360,9 +360,9 @@ Partial Public Class Kumite
                     End If
                 End If
 
-            ElseIf msger = "alarmefin=true" Then
+            ElseIf commande = "alarmefin=true" Then
                 CheckBox15.Checked = True
-            ElseIf msger = "alarmefin=false" Then
+            ElseIf commande = "alarmefin=false" Then
                 CheckBox15.Checked = False
             End If
 

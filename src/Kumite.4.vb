@@ -272,7 +272,7 @@ Partial Public Class Kumite
         Label50.Text = "5000"
     End Sub
 
-    Public Sub Kubite_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Public Sub Kumite_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         AddHandler SystemEvents.DisplaySettingsChanged, AddressOf ResolutionChanged
 
         Me.StartPosition = FormStartPosition.Manual
@@ -559,25 +559,25 @@ Partial Public Class Kumite
         Label28.Text = tempsRestant.ToString("\ \ f")
     End Sub
 
-    Private _Form1Ref As Form8
-    Public Property Form1Ref As Form8
+    Private _Form8Ref As Form8
+    Public Property Form8Ref As Form8
         Get
-            Return _Form1Ref
+            Return _Form8Ref
         End Get
         Set(value As Form8)
-            _Form1Ref = value
+            _Form8Ref = value
         End Set
     End Property
     Private Sub Button18_Click(sender As Object, e As EventArgs) Handles Button18.Click
         Dim min As Integer
         Dim sec As Integer
 
-        Dim ref() As String = CStr(Label27.Text).Split(":")
+        Dim ref() As String = Label27.Text.Split(":")
 
         min = Integer.Parse(ref(0))
         sec = Integer.Parse(ref(1))
 
-        Dim refi As Integer = Integer.Parse(CStr(Label28.Text))
+        Dim refi As Integer = Integer.Parse(Label28.Text)
         refi = refi * 100
 
         totalMilliseconds = (min * 60 * 1000) + (sec * 1000) + refi

@@ -346,7 +346,7 @@ Partial Public Class Kumite
     ''' partway through a blink. Label27 and Form8.Label22 are formatted from MNTE and Seconds
     ''' before these are reloaded from NumericUpDown5 and NumericUpDown6 below.
     ''' </summary>
-    Private Sub Button33Click_twice()
+    Private Sub ResetClockDisplay()
 
         Label27.Text = Format(MNTE, "00") & ":" & Format(Seconds, "00")
         Form8.Label22.Text = Format(MNTE, "00") & ":" & Format(Seconds, "00")
@@ -374,7 +374,7 @@ Partial Public Class Kumite
     ''' <summary>
     ''' Both timers are stopped because either one left running restarts the other.
     ''' </summary>
-    Private Sub Button36Click_twice()
+    Private Sub StopClockBlink()
         Timer3.Stop()
         Timer4.Stop()
     End Sub
@@ -606,7 +606,7 @@ Partial Public Class Kumite
     ''' <summary>
     ''' Two calls in a row restore the original state.
     ''' </summary>
-    Public Sub handleEnablance()
+    Public Sub ToggleEnabled()
         Me.Enabled = Not Me.Enabled
 
     End Sub

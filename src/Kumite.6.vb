@@ -83,7 +83,7 @@ Partial Public Class Kumite
         Flash()
     End Sub
     Private Sub Button36_Click(sender As Object, e As EventArgs)
-        Button36Click_twice()
+        StopClockBlink()
     End Sub
     Private Sub Button37_Click_1(sender As Object, e As EventArgs)
 
@@ -313,9 +313,6 @@ Partial Public Class Kumite
                 f.TopMost = True
                 f.Show()
                 f.BringToFront()
-                ' Avant l'ajout dans Excel
-                Dim platRouge = CheckBox11.Checked
-                Dim platBleu = CheckBox12.Checked
 
 
                 ' The bout is recorded once, with the first window, however many screens open.

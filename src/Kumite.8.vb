@@ -285,11 +285,8 @@ Partial Public Class Kumite
         ' high3 = 9 and high4 = 9.
         Dim triées = listeNumeric.OrderByDescending(Function(n) n).ToList()
 
-        Dim valeur1 = triées(0)
-        Dim valeur2 = triées(1)
-
-        high3.Text = valeur1
-        high4.Text = valeur2
+        high3.Text = triées(0)
+        high4.Text = triées(1)
     End Sub
 
     Private Sub Button72_Click(sender As Object, e As EventArgs)
@@ -351,7 +348,7 @@ Partial Public Class Kumite
         End If
 
         ' mon form 8
-        For Each frm In form2List
+        For Each frm In form8List
             frm.MettreAJourChrono(formatted)
         Next
     End Sub
@@ -371,13 +368,13 @@ Partial Public Class Kumite
     ''' Toggle for the Form8 clock windows; the button reads "Afficher" after closing.
     ''' </summary>
     Private Sub Button76_Click(sender As Object, e As EventArgs) Handles Button76.Click
-        If form2List.Count > 0 Then
+        If form8List.Count > 0 Then
             ' Le form2 est déjà ouvert ? Fermer toutes les fenêtres
             Timer10.Stop()
-            For Each frm In form2List
+            For Each frm In form8List
                 frm.Close()
             Next
-            form2List.Clear()
+            form8List.Clear()
             Button76.Text = "Afficher"
             Return
         End If
@@ -407,8 +404,8 @@ Partial Public Class Kumite
             newForm.FormBorderStyle = FormBorderStyle.None
             newForm.WindowState = FormWindowState.Maximized
             newForm.Show()
-            '*Ajoute le formulaire à la liste form2List*
-            form2List.Add(newForm)
+            '*Ajoute le formulaire à la liste form8List*
+            form8List.Add(newForm)
 
             count += 1
         Next
@@ -502,15 +499,15 @@ Partial Public Class Kumite
         Next
     End Sub
 
-    Private Sub UpdateForm2Red(colo As Color)
+    Private Sub UpdateForm2Red(col As Color)
         For Each frm In form2Instances
-            frm.SetColo(colo)
+            frm.SetRedScoreColor(col)
         Next
     End Sub
 
-    Private Sub UpdateForm2blue(co As Color)
+    Private Sub UpdateForm2blue(col As Color)
         For Each frm In form2Instances
-            frm.SetCo(co)
+            frm.SetBlueScoreColor(col)
         Next
     End Sub
 

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Microsoft.Win32
 
 ''' <summary>
-''' The Bluetooth remote (issue 10): the HC-05 lookup in the registry and the commands of
+''' The Bluetooth remote: the HC-05 lookup in the registry and the commands of
 ''' TraiterCommande. Mono never raises SerialPort.DataReceived, so the commands
 ''' are given to the private TraiterCommande by reflection, as bluetoothPort_DataReceived would.
 ''' </summary>
