@@ -1,4 +1,0 @@
-Partial Public Class Kumite
-    Inherits Form
-
-End Class
