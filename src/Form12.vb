@@ -9,6 +9,9 @@ Public Class Form12
     Private LastExportedDataGridForm12 As List(Of Dictionary(Of String, Object))
     Private clickedRow As Integer = -1
     Private clickedColumn As Integer = -1
+    ' Fichier de session, dans le dossier du programme, quel que soit le dossier courant qu'un
+    ' dialogue de fichier a laissé.
+    Private ReadOnly FichierSession As String = Path.Combine(Application.StartupPath, "data.csv")
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
         ' The header row has index -1 and is ignored, and the confirmation comes before removal.
@@ -27,8 +30,8 @@ Public Class Form12
     End Sub
 
     Private Sub Form12_Load(sender As Object, e As EventArgs) Handles Me.Load
-        If System.IO.File.Exists(Path.Combine(Application.StartupPath, "data.csv")) Then
-            Dim lignes As String() = System.IO.File.ReadAllLines(Path.Combine(Application.StartupPath, "data.csv"))
+        If System.IO.File.Exists(FichierSession) Then
+            Dim lignes As String() = System.IO.File.ReadAllLines(FichierSession)
             If lignes.Length > 0 Then
                 For Each ligne As String In lignes
                     Dim valeurs As String() = ligne.Split(";"c)
@@ -712,8 +715,7 @@ Public Class Form12
     End Sub
 
     Private Sub Form12_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        ' data.csv stays in the program's folder, whatever folder a file dialog has made current.
-        Using writer As New StreamWriter(Path.Combine(Application.StartupPath, "data.csv"))
+        Using writer As New StreamWriter(FichierSession)
             For Each row As DataGridViewRow In DataGridView1.Rows
                 If Not row.IsNewRow Then
                     ' Every cell is written, the three button columns included, with no header

@@ -8,15 +8,17 @@ Partial Public Class Form13
     Private LastExportedDataGridForm13 As List(Of Dictionary(Of String, Object))
     Private clickedRow As Integer = -1
     Private clickedColumn As Integer = -1
+    ' Fichier de session, dans le dossier du programme, quel que soit le dossier courant qu'un
+    ' dialogue de fichier a laissé.
+    Private ReadOnly FichierSession As String = Path.Combine(Application.StartupPath, "dataKata13.csv")
 
     Private isDragging As Boolean = False
     Private startPoint As Point
 
     Private Sub Form13_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Kept in the program's folder, whatever folder a file dialog has made current.
-        If System.IO.File.Exists(Path.Combine(Application.StartupPath, "dataKata13.csv")) Then
-            Dim lignes = System.IO.File.ReadAllLines(Path.Combine(Application.StartupPath, "dataKata13.csv"))
+        If System.IO.File.Exists(FichierSession) Then
+            Dim lignes = System.IO.File.ReadAllLines(FichierSession)
             If lignes.Length > 0 Then
                 For Each ligne In lignes
                     ' A value containing ';' splits into extra fields here. A line with more
@@ -713,7 +715,7 @@ Partial Public Class Form13
         ' button columns, and no header line. Form13_Load can then re-add each line at the same
         ' column indexes. This differs from the exported CSV, which drops columns 0 to 2 and
         ' starts with a header.
-        Using writer As New StreamWriter(Path.Combine(Application.StartupPath, "dataKata13.csv"))
+        Using writer As New StreamWriter(FichierSession)
             For Each row As DataGridViewRow In DataGridView1.Rows
                 If Not row.IsNewRow Then
                     Dim cells = row.Cells.Cast(Of DataGridViewCell)().Select(Function(cell) Convert.ToString(cell.Value))
