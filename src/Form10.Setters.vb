@@ -57,8 +57,8 @@ Partial Public Class Form10
 
     ''' <summary>
     ''' Same colour reset as Juge7B1, and also sets Visible on every label it touches to isVisible.
-    ''' AfficherPanneauBleu only calls it inside a branch where RadioButton1.Checked is True, so from there it
-    ''' always shows the panel.
+    ''' AfficherPanneauBleu only calls it inside a branch where RadioButton1.Checked is True, so
+    ''' from there it always shows the panel.
     ''' </summary>
     Public Sub Juge71f10b(isVisible As Boolean)
         Label63.Visible = isVisible
